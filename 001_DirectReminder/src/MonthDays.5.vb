@@ -1,0 +1,416 @@
+Partial Public Class MonthDays
+    Inherits System.Windows.Forms.UserControl
+
+    'This variable is done to have the calendar point to the correct calendar if there are
+    'two calendars in the same visual studio, for example here with the tabCal and the "big" calendar
+    'frmDirectReminder as the main that launches the MonthDays component is always referred to as DRForm.
+
+    ''' <summary>
+    ''' The drop date is built as month/day/year from curFecha and the label text. For example,
+    ''' month 3, label "28" and year 2024 give "3/28/2024", and Date.Parse reads it in the current
+    ''' culture's date order. The dropped text must convert with CInt. Any exception in this handler
+    ''' is swallowed, so nothing is saved, refreshed or hidden.
+    ''' </summary>
+    Private Sub lblDay28_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay28.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay28.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            ' This runs only after changeDate returns, so the refresh happens after the new date
+            ' is saved.
+            DRForm.refreshReminderTA()
+            ' Hide is skipped when an earlier step throws, so the month view stays open after a
+            ' failed drop.
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Label N maps to index N-1 in fieldArr, so lblDay28 uses 27. Every DragEnter and MouseHover
+    ''' handler keeps this offset.
+    ''' </summary>
+    Private Sub lblDay28_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay28.DragEnter
+        Try
+            ' The highlight moves as soon as the drag enters, before the data is checked, so
+            ' labels highlight even for drags this control refuses.
+            resetColor(27)
+            ' Only drags carrying text get the Copy effect. Effect is not set here for anything
+            ' else.
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay29_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay29.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay29.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay29_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay29.DragEnter
+        Try
+            resetColor(28)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay30_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay30.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay30.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay30_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay30.DragEnter
+        Try
+            resetColor(29)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay31_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay31.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay31.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay31_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay31.DragEnter
+        Try
+            resetColor(30)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay32_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay32.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay32.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay32_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay32.DragEnter
+        Try
+            resetColor(31)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay33_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay33.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay33.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay33_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay33.DragEnter
+        Try
+            resetColor(32)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay34_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay34.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay34.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay34_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay34.DragEnter
+        Try
+            resetColor(33)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay35_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay35.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay35.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay35_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay35.DragEnter
+        Try
+            resetColor(34)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay36_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay36.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay36.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay36_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay36.DragEnter
+        Try
+            resetColor(35)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay37_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay37.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay37.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay37_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay37.DragEnter
+        Try
+            resetColor(36)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay38_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay38.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay38.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay38_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay38.DragEnter
+        Try
+            resetColor(37)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay39_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay39.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay39.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay39_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay39.DragEnter
+        Try
+            resetColor(38)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay40_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay40.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay40.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay40_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay40.DragEnter
+        Try
+            resetColor(39)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay41_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay41.DragDrop
+        Try
+            'save the change in DB
+            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay41.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.refreshReminderTA()
+            wrapper.Hide()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub lblDay41_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay41.DragEnter
+        Try
+            resetColor(40)
+            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
+            If bFlag Then
+                e.Effect = DragDropEffects.Copy
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Moves the highlight. It restores the previous label's normal colours, colours the new one
+    ''' and disables wrapper.tmrAutoClose on every call. It always returns True, even when it fails.
+    ''' </summary>
+    Private Function resetColor(ByVal newIndex As Integer) As Boolean
+        'The return boolean was created so that resetColor could be used in the "OR" condition in do while
+        'unused, as the method proved to be too slow and the design had to be changed to fix the quick DragEnter-DragLeave events
+
+        Try
+            ' selectedIndex starts at 0, so the first call restores slot 0. fieldArr must be
+            ' filled before the first hover or drag; otherwise this line throws and nothing is
+            ' highlighted.
+            fieldArr(selectedIndex).ForeColor = lblForeColor
+            fieldArr(selectedIndex).BackColor = lblBackColor
+            ' This is set before the new label is coloured. If colouring fails, selectedIndex
+            ' still holds newIndex, and the click handlers read it.
+            selectedIndex = newIndex
+            fieldArr(selectedIndex).ForeColor = Color.AliceBlue
+            fieldArr(selectedIndex).BackColor = Color.DarkOrange
+            wrapper.tmrAutoClose.Enabled = False
+            Return True
+        Catch ex As Exception
+            ' The failure path also returns True, so the result never tells the caller anything
+            ' went wrong.
+            Return True
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' inday is a label's day-of-month text. It is joined with curFecha's month and year in the
+    ''' same month/day/year form as a drop.
+    ''' </summary>
+    Private Sub addRec(ByVal inday As String)
+        Try
+            ' A new record is passed to the editor, so the dialog opens for a new reminder rather
+            ' than an existing one.
+            Dim newRec As New curConf.aRecord(Nothing)
+            Dim rForm As New frmEditReminder(DRForm, newRec)
+            ' selDate and fromCalendar are set after the editor form is constructed but before it
+            ' is shown.
+            DRForm.oCurConf.selDate = Date.Parse(curFecha.Month.ToString() & "/" & inday & "/" & curFecha.Year.ToString)
+            DRForm.oCurConf.fromCalendar = True
+
+            ' ShowDialog is modal, so the lines below run only after the editor closes.
+            rForm.ShowDialog()
+            newRec = Nothing
+            ' The month view hides only after the editor closes. If anything above throws, it
+            ' stays open.
+            wrapper.Hide()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lblDay1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay1.Click
+        ' The day comes from the label last highlighted through selectedIndex, not from sender. A
+        ' click therefore opens the date of whichever label resetColor most recently selected.
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    ''' <summary>
+    ''' Hover sets selectedIndex, which the matching Click handler uses; lblDay1 is index 0.
+    ''' </summary>
+    Private Sub lblDay1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay1.MouseHover
+        resetColor(0)
+    End Sub
+
+    Private Sub lblDay2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay2.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay2.MouseHover
+        resetColor(1)
+    End Sub
+
+    Private Sub lblDay3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay3.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay3_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay3.MouseHover
+        resetColor(2)
+    End Sub
+
+End Class

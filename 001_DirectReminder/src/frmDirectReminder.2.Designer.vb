@@ -1,0 +1,53 @@
+Partial Class frmDirectReminder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents HangUpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DefaultOptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Operations As System.Windows.Forms.Timer
+    Friend WithEvents ComboDevice As System.Windows.Forms.ComboBox
+    Friend WithEvents OptionsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VoiceReminderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DefaultOptionsToolStripNotifyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddNewReminderToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReviewRemindersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListDateCreated As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListTimeCreated As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListReference As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cbxReminderID As System.Windows.Forms.ComboBox
+    Friend WithEvents ReminderDS As DirectReminder.ProgramDS
+    Friend WithEvents ReminderBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ReminderTableAdapter As DirectReminder.ProgramDSTableAdapters.ReminderTableAdapter
+    Friend WithEvents cbxReminderType As System.Windows.Forms.ComboBox
+    Friend WithEvents ReminderTypeBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ReminderTypeTableAdapter As DirectReminder.ProgramDSTableAdapters.ReminderTypeTableAdapter
+    Friend WithEvents AnounceReminder As System.Windows.Forms.Timer
+    Friend WithEvents MsgNotify As System.Windows.Forms.NotifyIcon
+    Friend WithEvents DataRestoreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataBackupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataCompactToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AboutVoiceReminderToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContentToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Compact As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ActivateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeactivateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Restore As System.Windows.Forms.ToolStripButton
+    Friend WithEvents EditReminderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeactivateReminderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteReminderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddReminderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RegistrationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents endCall As System.Windows.Forms.Timer
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmDirectReminder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusBar As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ProgressBar As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents DateBar As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents VRNotify As System.Windows.Forms.NotifyIcon
+    Friend WithEvents NotifyMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents listMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents AddNewReminderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TestNotifyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VRTimer As System.Windows.Forms.Timer
+    Friend WithEvents MainContainer As System.Windows.Forms.SplitContainer
+    Friend WithEvents reminderBox As System.Windows.Forms.GroupBox
+    Friend WithEvents txtReminder As System.Windows.Forms.TextBox
+    Friend WithEvents SubContainer As System.Windows.Forms.SplitContainer
+    Friend WithEvents TypeList As System.Windows.Forms.ListView
+    Friend WithEvents VRType As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ReminderList As System.Windows.Forms.ListView
+    Friend WithEvents ListDate As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListTime As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListTries As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListTryInterval As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListOnCell As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListVoiceSMS As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListCellNumber As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VRToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents PlayReminder As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CallReminder As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StopReminder As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NewReminder As System.Windows.Forms.ToolStripButton
+    Public WithEvents TimerAutomatedAnsweringDevice As System.Windows.Forms.Timer
+    Friend WithEvents hangUp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Options As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DefaultOptions As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DataBackup As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PromptTimer As System.Windows.Forms.Timer
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutVoiceReminderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemindersToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayReminderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StopReminderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayOnPhoneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DBBackupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DBCompactToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DBRestoreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
