@@ -1,0 +1,1 @@
+' Jet stand-in: to come.
