@@ -794,13 +794,13 @@ Public Class calendarDay
 
 
     ''' <summary>
-    ''' activateIt only chooses which message is shown. A count of zero shows no message, but the
-    ''' table is still reloaded.
+    ''' activateIt is the new Active state and chooses which message is shown. A count of zero
+    ''' shows no message, but the table is still reloaded.
     ''' </summary>
     Private Sub deActivateReminder(ByVal activateIt As Boolean)
         Dim deActivateNumber As Integer = 0
         Try
-            deActivateNumber = DRForm.ReminderTA.deletePermanently(curSelectedID)
+            deActivateNumber = DRForm.ReminderTA.deactivatebyID(activateIt, curSelectedID)
             enableMenues(False)
             If deActivateNumber > 0 Then
                 If activateIt Then

@@ -18,7 +18,7 @@ Partial Public Class frmDirectReminder
             Select Case oCurConf.curLanguage
                 Case language.Language.English
                     rCount = Me.ReminderTypeTableAdapter.deleteReminderType(TypeList.SelectedItems(0).Text)
-                Case language.Language.Spanish
+                Case language.Language.Español
                     rCount = Me.TipoDeMensajeTableAdapter.deleteTipoDeMensaje(TypeList.SelectedItems(0).Text)
             End Select
             ' rCount is the number of rows the delete removed, and the list is refilled
@@ -50,7 +50,7 @@ Partial Public Class frmDirectReminder
                         If cbxReminderType.SelectedValue.ToString <> Nothing Then TypeList.Items.Add(cbxReminderType.SelectedValue)
                         tCount += 1
                     End While
-                Case language.Language.Spanish
+                Case language.Language.Español
                     Me.TipoDeMensajeTableAdapter.Fill(Me.ReminderDS.TipoDeMensaje)
                     While tCount < cbxTipoDeMensaje.Items.Count
                         cbxTipoDeMensaje.SelectedIndex = tCount

@@ -281,7 +281,7 @@ Partial Public Class frmDirectReminder
 
 #Region "Answer machine"
     'On call connection
-    Private Sub mTAPIEx_OnConnected(ByVal sender As Object, ByVal e As AxTAPIEXLib._ITAPIExEvents_OnConnectedEvent)
+    Private Sub mTAPIEx_OnConnected(ByVal sender As Object, ByVal e As AxTAPIEXLib._ITAPIExEvents_OnConnectedEvent) Handles mTAPIEx.OnConnected
         Try
             'Also add a 9.5 secs for first beep before prompting when a call is answered
             TimerAutomatedAnsweringDevice.Interval = 9500 + (oCurConf.estimatedPromptTime * 1000)
@@ -330,7 +330,7 @@ Partial Public Class frmDirectReminder
         End Try
     End Sub
     'On call disconnection
-    Private Sub mTAPIEx_OnDisConnected(ByVal sender As Object, ByVal e As AxTAPIEXLib._ITAPIExEvents_OnDisConnectedEvent)
+    Private Sub mTAPIEx_OnDisConnected(ByVal sender As Object, ByVal e As AxTAPIEXLib._ITAPIExEvents_OnDisConnectedEvent) Handles mTAPIEx.OnDisConnected
         Try
             aCallIsInProgress = False
             endCall.Enabled = False
@@ -372,7 +372,7 @@ Partial Public Class frmDirectReminder
     End Sub
 
     'On DTMF press
-    Private Sub mTAPIEx_OnDTMF(ByVal sender As Object, ByVal e As AxTAPIEXLib._ITAPIExEvents_OnDTMFEvent)
+    Private Sub mTAPIEx_OnDTMF(ByVal sender As Object, ByVal e As AxTAPIEXLib._ITAPIExEvents_OnDTMFEvent) Handles mTAPIEx.OnDTMF
         Try
             ' The first key press stops the repeating prompt for the rest of the call.
             If cloop Then

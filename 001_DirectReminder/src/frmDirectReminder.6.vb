@@ -43,7 +43,7 @@ Partial Public Class frmDirectReminder
                     ' cleared before dialing.
                     If oCurConf.curReminder.cellPhoneNumber <> Nothing Then
                         aCallIsInProgress = False
-                        CallCellPhone()
+                        makeCall()
                         MsgNotify.Visible = False
                     End If
                 End If
@@ -434,7 +434,7 @@ Partial Public Class frmDirectReminder
                 Case language.Language.English
                     ' LabelEditEventArgs.Label is Nothing when the edit ends with no change.
                     ReminderTypeTableAdapter.Insert(e.Label)
-                Case language.Language.Spanish
+                Case language.Language.Español
                     TipoDeMensajeTableAdapter.Insert(e.Label)
             End Select
             fillReminderType()

@@ -574,9 +574,9 @@ Partial Public Class frmDirectReminder
         Dim tmp As Integer = 0
         Dim aEx As Exception    'Standard exception type
         Try
-            ' The row ID is taken from column 10 of the selected item. tmp is the number of rows
+            ' The row ID is taken from column 12 of the selected item. tmp is the number of rows
             ' changed, and a message appears only when it is above zero.
-            tmp = ReminderTA.deactivatebyID(activateIt, Int32.Parse(ReminderList.SelectedItems(0).SubItems(10).Text))
+            tmp = ReminderTA.deactivatebyID(activateIt, Int32.Parse(ReminderList.SelectedItems(0).SubItems(12).Text))
             editMenues(False)
             If tmp > 0 Then
                 If activateIt Then

@@ -8,13 +8,13 @@ Partial Public Class frmDirectReminder
 #Region "Reminder Actions Methods and events"
 
     ''' <summary>
-    ''' Column 10 of the selected row holds the record id. With no row selected, or a non-numeric
+    ''' Column 12 of the selected row holds the record id. With no row selected, or a non-numeric
     ''' id, this throws and the catch hides it without a message.
     ''' </summary>
     Private Sub deleteRecord()
         Dim result As Integer = 0
         Try
-            result = ReminderTA.deletePermanently(Integer.Parse(ReminderList.SelectedItems.Item(0).SubItems(10).Text))
+            result = ReminderTA.deletePermanently(Integer.Parse(ReminderList.SelectedItems.Item(0).SubItems(12).Text))
             ' The deleted row was the selection, so commands that need one are disabled.
             editMenues(False) 'Disable menuses
             ' The message starts with the count returned by deletePermanently.
@@ -184,7 +184,7 @@ Partial Public Class frmDirectReminder
             Dim overwrite As Boolean = (MsgBox(oCurConf.programLanguage.curLanguage.sureDelete, MsgBoxStyle.YesNo, Me.Text) = MsgBoxResult.Yes)
             If overwrite = True Then
                 stopRead()
-                ReminderTA.deletePermanently(Integer.Parse(ReminderList.SelectedItems.Item(0).SubItems(10).Text))
+                ReminderTA.deletePermanently(Integer.Parse(ReminderList.SelectedItems.Item(0).SubItems(12).Text))
                 editMenues(False)
                 refreshReminderList()
             Else

@@ -85,7 +85,7 @@ Public Class frmEditReminder
                     Me.cbxReminderType.DisplayMember = "ReminderType"
                     Me.cbxReminderType.Refresh()
 
-                Case language.Language.Spanish
+                Case language.Language.Español
                     Me.cbxTries.DataSource = System.Enum.GetNames(GetType(language.Tries_Spa))
                     Me.cbxInterval.DataSource = System.Enum.GetNames(GetType(language.tryInterval_Spa))
                     TipoDeMensajeTableAdapter.Connection.ConnectionString = aCurconf.GetConnection
@@ -158,7 +158,7 @@ Public Class frmEditReminder
                         dbReminderTypeTa.Connection.ConnectionString = aCurconf.GetConnection
                         dbReminderTypeTa.Insert(cbxReminderType.Text)
                         dbReminderTypeTa = Nothing
-                    Case language.Language.Spanish
+                    Case language.Language.Español
                         Dim dbTTa As New ProgramDSTableAdapters.TipoDeMensajeTableAdapter
                         dbTTa.Connection.ConnectionString = aCurconf.GetConnection
                         dbTTa.Insert(cbxReminderType.Text)

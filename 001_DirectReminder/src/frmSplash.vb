@@ -47,7 +47,7 @@ Friend Class frmSplash
             Select Case curLanguage
                 Case language.Language.English
                     Me.lblInfo.Text = "Warning: This computer program is protected by copyright laws and international treaties.  Unauthorized" & vbCrLf & "distribution or reproduction in any form of this  program, or any portion of it, may result in severe civil" & vbCrLf & "and criminal penalties.  Any such illigal activity will be prosecuted to the maximun possible extent by law."
-                Case language.Language.Spanish
+                Case language.Language.Español
                     Me.lblInfo.Text = "Advertencia: Este programa de computadora está protegido por las leyes de autor locales e internacionales." & vbCrLf &
                                               "La distribción o reproducción desautorizados de cualquier parte de este programa, puede resultar en" & vbCrLf &
                                               "severas penalidades ya sean criminales y/o civiles.  Cualesquiera de estas actividades ilegales va a ser procesada " & vbCrLf &
