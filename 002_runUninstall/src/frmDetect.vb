@@ -43,7 +43,7 @@ Public Class frmDetect
     Private Sub copyFile()
         Dim i As Integer = 0
         Try
-            i = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData).LastIndexOf("\")
+            i = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData).LastIndexOf(Path.DirectorySeparatorChar)
             tempDir = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData).Substring(0, i) & "\Temp"
             If Not Directory.Exists(tempDir) Then
                 Directory.CreateDirectory(tempDir)

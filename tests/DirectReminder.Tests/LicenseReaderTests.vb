@@ -1,0 +1,32 @@
+Imports System.IO
+Imports Microsoft.Win32
+Imports Xunit
+
+''' <summary>licenseReader's job: it writes EULA.txt and the help files of the registry's language.</summary>
+Public Class LicenseReaderTests
+    Public Sub New()
+        TestEnv.Init()
+    End Sub
+
+    <Theory>
+    <InlineData(0, "End User License Agreement", "DirectReminderHelp", "Purchase")>
+    <InlineData(1, "Contrato de licencia", "DirectReminderHSpa", "purchaseSpa")>
+    Public Sub WritesFilesOfTheLanguage(language As Integer, eula As String, help As String, purchase As String)
+        Registry.LocalMachine.CreateSubKey("SOFTWARE\LorsaLin\DirectReminder\Settings\Reminders").SetValue("language", language, RegistryValueKind.DWord)
+        Dim dir As String = TestEnv.NewFolder()
+        Dim oldDir As String = Directory.GetCurrentDirectory()
+        Directory.SetCurrentDirectory(dir)
+        Try
+            Using form As New licenseReader.frmLReader()
+                form.Show()
+            End Using
+        Finally
+            Directory.SetCurrentDirectory(oldDir)
+        End Try
+
+        Dim resources As New Resources.ResourceManager("licenseReader.Resources", GetType(licenseReader.frmLReader).Assembly)
+        Assert.Contains(eula, File.ReadAllText(Path.Combine(dir, "EULA.txt")))
+        Assert.Equal(DirectCast(resources.GetObject(help), Byte()), File.ReadAllBytes(Path.Combine(dir, "DirectReminderHelp.chm")))
+        Assert.Equal(DirectCast(resources.GetObject(purchase), Byte()), File.ReadAllBytes(Path.Combine(dir, "Purchase.chm")))
+    End Sub
+End Class
