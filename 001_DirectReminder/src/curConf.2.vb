@@ -564,6 +564,25 @@ Partial Public Class curConf
             End Try
         End Set
     End Property
+    Private m_nextBackupDate As String
+    Public Property nextBackupDate() As String
+        Get
+            Return m_nextBackupDate
+        End Get
+        Set(ByVal Value As String)
+            Dim objRegkey As RegistryKey = Nothing
+            Try
+                m_nextBackupDate = Value
+                objRegkey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
+                objRegkey.CreateSubKey(getCorpAppName & "\Settings\Backup")
+                objRegkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & getCorpAppName & "\Settings\Backup", True)
+                objRegkey.SetValue("nextBackupDate", m_nextBackupDate)
+                objRegkey.Close()
+            Catch ex As Exception
+                objRegkey.Close()
+            End Try
+        End Set
+    End Property
 #End Region
 
 End Class

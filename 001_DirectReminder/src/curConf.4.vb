@@ -300,6 +300,95 @@ Partial Public Class curConf
         End Try
 
     End Function
+    ''' <summary>
+    ''' A copy of the settings. Objects such as programLanguage and curReminder stay shared with
+    ''' this instance.
+    ''' </summary>
+    Public Function doClone() As curConf
+        Return CType(Me.MemberwiseClone(), curConf)
+    End Function
+    ''' <summary>
+    ''' The days of a backupInterval or updateInterval index: Daily 1, Weekly 7, Biweekly 14,
+    ''' Monthly 30.
+    ''' </summary>
+    Public Shared Function calcDays(ByVal index As Int32) As Int32
+        Select Case index
+            Case backupInterval.Daily
+                Return 1
+            Case backupInterval.Weekly
+                Return 7
+            Case backupInterval.Biweekly
+                Return 14
+            Case Else
+                Return 30
+        End Select
+    End Function
+    ''' <summary>
+    ''' From the weekday (Sunday 0) of a day of the month, the weekday of the 1st counted Sunday 1
+    ''' to Saturday 7. For example a Tuesday the 5th gives 6, a Friday the 1st.
+    ''' </summary>
+    Public Shared Function daysOfWeek(ByVal dayOfWeek As Int32, ByVal day As Int32) As Int32
+        Return ((dayOfWeek - day + 1) Mod 7 + 7) Mod 7 + 1
+    End Function
+    ''' <summary>
+    ''' Wraps text at the spaces into lines of at most width characters; a longer word keeps a line
+    ''' of its own.
+    ''' </summary>
+    Public Shared Function toParagraph(ByVal text As String, ByVal width As Int32) As String
+        Dim paragraph As String = Nothing, line As String = Nothing
+        If text = Nothing Then Return text
+        For Each word As String In text.Split(" "c)
+            If line = Nothing Then
+                line = word
+            ElseIf line.Length + 1 + word.Length > width Then
+                paragraph &= line & vbCrLf
+                line = word
+            Else
+                line &= " " & word
+            End If
+        Next
+        Return paragraph & line
+    End Function
+    ''' <summary>
+    ''' The text at url, or Nothing when it cannot be read.
+    ''' </summary>
+    Public Shared Function rURL(ByVal url As String) As String
+        Dim client As New System.Net.WebClient
+        Try
+            Return client.DownloadString(url)
+        Catch ex As Exception
+            If False Then
+                mDebug.WriteTest(ex.ToString, Application.ProductName, True)
+                MsgBox(ex.ToString)
+            End If
+            Return Nothing
+        Finally
+            client.Dispose()
+        End Try
+    End Function
+    Private Shared m_engineUsers As New List(Of System.Threading.Thread)
+    ''' <summary>
+    ''' A thread claims the speech engine before it speaks (True) and frees it after (False). True
+    ''' comes back while another thread still speaks with it, as when the options open during a
+    ''' reading; a thread that has ended holds nothing. The engine number ("409", "C0A") does not
+    ''' change this.
+    ''' </summary>
+    Public Shared Function printEngine(ByVal inUse As Boolean, ByVal engine As String) As Boolean
+        Dim current As System.Threading.Thread = System.Threading.Thread.CurrentThread
+        SyncLock m_engineUsers
+            m_engineUsers.RemoveAll(Function(user) user Is current OrElse Not user.IsAlive)
+            printEngine = inUse AndAlso m_engineUsers.Count > 0
+            If inUse Then m_engineUsers.Add(current)
+        End SyncLock
+    End Function
+    ''' <summary>
+    ''' The program's language edition.
+    ''' </summary>
+    Public Shared ReadOnly Property languageVersion() As language.Language
+        Get
+            Return language.Language.English
+        End Get
+    End Property
     Public Class aReminder
         Public reminderMSeconds As Double = -1
         Public trackMaxMinsPerCall As Double = 0

@@ -577,5 +577,144 @@ Partial Public Class curConf
     ''' </summary>
     Public Shared mDebug As debug
 
+    ''' <summary>
+    ''' The key under HKEY_LOCAL_MACHINE\SOFTWARE that holds every setting, the same as part 003's.
+    ''' </summary>
+    Public Shared ReadOnly Property getCorpAppName() As String
+        Get
+            Return "LorsaLin\DirectReminder"
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Program state that is never saved.
+    ''' </summary>
+    Public curReminder As aReminder
+    Public DropCallManager As dCallsManager
+    Public popUpMonth As frmCurMonth
+    Public calendarDate, selDate As Date
+    Public selectedDate, selectedTime, curSelectedReminderType As String
+    Public selectedReminderIndex As Integer
+    Public fromCalendar, tipLoaded As Boolean
+    ''' <summary>
+    ''' Debug switches that guard the logging in Catch blocks: off.
+    ''' </summary>
+    Public dbg As Boolean = False
+    Public Const mDevMode As Boolean = False
+
+    ''' <summary>
+    ''' The one the program starts with: every saved setting is loaded.
+    ''' </summary>
+    Public Sub New()
+        Me.New(False, Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Loads each setting from the subkey and value name its setter writes (Booleans as "True" or
+    ''' "False", numbers and enums as DWORDs), with the default below where nothing is stored. The
+    ''' prompts default to the texts of the stored language. With restoreDefaults the stored options
+    ''' (Settings and the update choice under Program) are removed first, so the defaults hold now
+    ''' and after a restart, and only device and engine are kept.
+    ''' </summary>
+    Public Sub New(ByVal restoreDefaults As Boolean, ByVal device As String, ByVal engine As String)
+        Dim regKey As RegistryKey = Nothing
+        mDebug = New debug(False)
+        progDirectory()
+        If restoreDefaults Then
+            Try
+                regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" + getCorpAppName, True)
+                regKey.DeleteSubKeyTree("Settings", False)
+                regKey = regKey.OpenSubKey("Program", True)
+                regKey.DeleteValue("updateManually", False)
+                regKey.DeleteValue("selectedUpdate", False)
+                regKey.Close()
+            Catch ex As Exception
+                If regKey IsNot Nothing Then regKey.Close()
+            End Try
+        End If
+        m_positionX = readSetting("Program", "positionX", 0)
+        m_positionY = readSetting("Program", "positionY", 0)
+        m_maximized = readSetting("Program", "maximized", False)
+        m_sizeH = readSetting("Program", "sizeH", 0)
+        m_sizeW = readSetting("Program", "sizeW", 0)
+        m_editAutoClose = readSetting("Program", "editAutoClose", True)
+        m_registrationMenu = readSetting("Program", "registrationMenu", True)
+        m_updateManually = readSetting("Program", "updateManually", False)
+        m_selectedUpdate = CType(readSetting("Program", "selectedUpdate", updateInterval.Weekly), updateInterval)
+        m_updateDays = readSetting("Program", "updateDays", 0)
+        m_nextUpdateDate = readSetting("Program", "nextUpdateDate", Nothing)
+        m_enableCalendarMode = readSetting("Settings\General", "enableCalendarMode", False)
+        m_enablePhoneReminders = readSetting("Settings\General", "enablePhoneReminders", True)
+        m_enableTimeReminder = readSetting("Settings\General", "enableTimeReminder", False)
+        m_timeReminderInterval = CType(readSetting("Settings\General", "timeReminderInterval", timeInterval.One_Hour), timeInterval)
+        m_enableVoicePrompts = readSetting("Settings\General", "enableVoicePrompts", False)
+        m_closeToTaskBar = readSetting("Settings\General", "closeToTaskBar", False)
+        m_startWithWindows = readSetting("Settings\General", "startWithWindows", False)
+        m_startMinimized = readSetting("Settings\General", "startMinimized", False)
+        m_previouslyStarted = readSetting("Settings\General", "previouslyStarted", False)
+        m_onNotifyDClick = readSetting("Settings\General", "onNotifyDClick", False)
+        m_defaultType = readSetting("Settings\General", "defaultType", Nothing)
+        m_nextScheduleInDays = readSetting("Settings\General", "nextScheduleInDays", 7)
+        m_estimatedPromptTime = readSetting("Settings\Connection", "estimatedPromptTime", 10)
+        m_selectedDevice = readSetting("Settings\Connection", "selectedDevice", Nothing)
+        m_enableVM = readSetting("Settings\Connection", "enableVM", False)
+        m_VMPrompt = readSetting("Settings\Connection", "VMPrompt", 0)
+        m_CallingMinutes = readSetting("Settings\Connection", "CallingMinutes", 5)
+        m_MinBetweenCalls = readSetting("Settings\Connection", "MinBetweenCalls", 2)
+        m_MaxMinperCall = readSetting("Settings\Connection", "MaxMinperCall", 3)
+        m_choosenEngine = readSetting("Settings\Reminders", "choosenEngine", Nothing)
+        m_savedVolume = readSetting("Settings\Reminders", "savedVolume", 100)
+        m_savedRate = readSetting("Settings\Reminders", "savedRate", 0)
+        m_enableTextMessage = readSetting("Settings\Reminders", "enableTextMessage", False)
+        m_phoneReminderInterval = readSetting("Settings\Reminders", "phoneReminderInterval", 0)
+        m_enableIncludeDate = readSetting("Settings\Reminders", "enableIncludeDate", False)
+        m_language = CType(readSetting("Settings\Reminders", "language", languageVersion), language.Language)
+        m_minuteSlider = readSetting("Settings\Reminders", "minuteSlider", False)
+        m_reminderRetry = readSetting("Settings\Reminders", "reminderRetry", 10)
+        programLanguage = New language
+        programLanguage.selLanguage(m_language)
+        m_enableGoodByePrompt = readSetting("Settings\Prompts", "enableGoodByePrompt", True)
+        m_goodByePrompt = readSetting("Settings\Prompts", "goodByePrompt", programLanguage.curLanguage.goodByePrompt)
+        m_enableGreetingPrompt = readSetting("Settings\Prompts", "enableGreetingPrompt", True)
+        m_greetingPrompt = readSetting("Settings\Prompts", "greetingPrompt", programLanguage.curLanguage.greetingPrompt)
+        m_includeMsgOriginator = readSetting("Settings\Prompts", "includeMsgOriginator", True)
+        m_enableMissKeyPrompt = readSetting("Settings\Prompts", "enableMissKeyPrompt", True)
+        m_missKeyPrompt = readSetting("Settings\Prompts", "missKeyPrompt", programLanguage.curLanguage.missKeyPrompt)
+        m_automaticDataCompact = readSetting("Settings\Backup", "automaticDataCompact", False)
+        m_automaticDataBackup = readSetting("Settings\Backup", "automaticDataBackup", False)
+        m_backupInterval = CType(readSetting("Settings\Backup", "backupInterval", backupInterval.Weekly), backupInterval)
+        m_backupDirectory = readSetting("Settings\Backup", "backupDirectory", getBackupDir())
+        m_backupDays = readSetting("Settings\Backup", "backupDays", 0)
+        m_nextBackupDate = readSetting("Settings\Backup", "nextBackupDate", Nothing)
+        ' doBackup and doRestore copy to and from this file, in the folder doBackup creates.
+        m_backupFile = getBackupDir() & "\Backup\DirectReminder.mad"
+        curReminder = New aReminder
+        DropCallManager = New dCallsManager
+        popUpMonth = New frmCurMonth
+        calendarDate = Now
+        If restoreDefaults Then
+            selectedDevice = device
+            choosenEngine = engine
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The value stored under SOFTWARE\getCorpAppName\group, or byDefault when the key or the value
+    ''' is missing or cannot be read.
+    ''' </summary>
+    Private Shared Function readSetting(ByVal group As String, ByVal name As String, ByVal byDefault As Object) As Object
+        Dim regKey As RegistryKey = Nothing
+        Try
+            regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" + getCorpAppName + "\" + group, False)
+            If regKey IsNot Nothing Then
+                readSetting = regKey.GetValue(name, byDefault)
+                regKey.Close()
+                Return readSetting
+            End If
+        Catch ex As Exception
+            If regKey IsNot Nothing Then regKey.Close()
+        End Try
+        Return byDefault
+    End Function
 
 End Class

@@ -128,7 +128,7 @@ Partial Public Class frmDirectReminder
                 prompt = oCurConf.programLanguage.curLanguage.timeAnnouncement
 
                 Select Case oCurConf.timeReminderInterval
-                    Case curConf.timeInterval.fivePast
+                    Case curConf.timeInterval.Five_Minutes
                         If Now.Minute Mod 5 = 0 Then
                             If speak Then
                                 speak = False
@@ -136,7 +136,7 @@ Partial Public Class frmDirectReminder
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
-                    Case curConf.timeInterval.tenPast
+                    Case curConf.timeInterval.Ten_Minutes
                         If Now.Minute Mod 10 = 0 Then
                             If speak Then
                                 speak = False
@@ -144,8 +144,8 @@ Partial Public Class frmDirectReminder
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
-                    Case curConf.timeInterval.quarterPast
-                        ' quarterPast matches minute 15 only, while fifteenPast matches 0, 15, 30
+                    Case curConf.timeInterval.At_15_Minutes
+                        ' At_15_Minutes matches minute 15 only, while Fifteen_Minutes matches 0, 15, 30
                         ' and 45.
                         If Now.Minute = 15 Then
                             If speak Then
@@ -154,7 +154,7 @@ Partial Public Class frmDirectReminder
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
-                    Case curConf.timeInterval.fifteenPast
+                    Case curConf.timeInterval.Fifteen_Minutes
                         If Now.Minute Mod 15 = 0 Then
                             If speak Then
                                 speak = False
@@ -162,7 +162,7 @@ Partial Public Class frmDirectReminder
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
-                    Case curConf.timeInterval.halfPast
+                    Case curConf.timeInterval.At_30_Minutes
                         If Now.Minute = 30 Then
                             If speak Then
                                 speak = False
@@ -170,7 +170,7 @@ Partial Public Class frmDirectReminder
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
-                    Case curConf.timeInterval.thirtyPast
+                    Case curConf.timeInterval.Half_Hour
                         If Now.Minute Mod 30 = 0 Then
                             If speak Then
                                 speak = False
@@ -178,8 +178,8 @@ Partial Public Class frmDirectReminder
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
-                    Case curConf.timeInterval.thClockStart
-                        ' thClockStart matches minute 45 and thClockTo matches minute 0, as the
+                    Case curConf.timeInterval.At_45_Minutes
+                        ' At_45_Minutes matches minute 45 and One_Hour matches minute 0, as the
                         ' names stand.
                         If Now.Minute = 45 Then
                             If speak Then
@@ -188,7 +188,7 @@ Partial Public Class frmDirectReminder
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
-                    Case curConf.timeInterval.thClockTo
+                    Case curConf.timeInterval.One_Hour
                         If Now.Minute = 0 Then
                             If speak Then
                                 speak = False

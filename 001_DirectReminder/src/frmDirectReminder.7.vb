@@ -181,19 +181,19 @@ Partial Public Class frmDirectReminder
                 ' The reminder ID is handed to DropCallManager before the new time is computed.
                 oCurConf.DropCallManager.addCall(oCurConf.curReminder.reminderID)
                 Select Case dtInt
-                    Case curConf.autoInterval.fiveMinutes
-                        ' Each automatic interval adds CallingMinutes on top. Example: fiveMinutes
+                    Case curConf.autoInterval.Five_Minutes
+                        ' Each automatic interval adds CallingMinutes on top. Example: Five_Minutes
                         ' with CallingMinutes 2 moves the reminder 7 minutes later.
                         newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 5 + oCurConf.CallingMinutes)
 
                         newInterval = validateReminderDate(newDate, newInterval)
-                    Case curConf.autoInterval.tenMinutes
+                    Case curConf.autoInterval.Ten_Minutes
                         newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 10 + oCurConf.CallingMinutes)
                         newInterval = validateReminderDate(newDate, newInterval)
-                    Case curConf.autoInterval.fifteenMinutes
+                    Case curConf.autoInterval.Fifteen_Minutes
                         newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 15 + oCurConf.CallingMinutes)
                         newInterval = validateReminderDate(newDate, newInterval)
-                    Case curConf.autoInterval.thirtyMinutes
+                    Case curConf.autoInterval.Half_Hour
                         newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 30 + oCurConf.CallingMinutes)
                         newInterval = validateReminderDate(newDate, newInterval)
                 End Select
@@ -221,16 +221,16 @@ Partial Public Class frmDirectReminder
                         newInterval = validateReminderDate(newDate, newInterval)
                     ' Day, week, month and year intervals advance the date and keep the time. The
                     ' hour intervals above let calculateHour roll the date instead.
-                    Case curConf.tryInterval.oneDay
+                    Case curConf.tryInterval.NextDay
                         newDate = Date.Parse(oCurConf.curReminder.curReminderDate).AddDays(1).ToShortDateString
                         newInterval = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
-                    Case curConf.tryInterval.oneWeek
+                    Case curConf.tryInterval.Weekly
                         newDate = Date.Parse(oCurConf.curReminder.curReminderDate).AddDays(7).ToShortDateString
                         newInterval = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
-                    Case curConf.tryInterval.oneMonth
+                    Case curConf.tryInterval.Monthly
                         newDate = Date.Parse(oCurConf.curReminder.curReminderDate).AddMonths(1).ToShortDateString
                         newInterval = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
-                    Case curConf.tryInterval.oneYear
+                    Case curConf.tryInterval.Yearly
                         newDate = Date.Parse(oCurConf.curReminder.curReminderDate).AddYears(1).ToShortDateString
                         newInterval = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
                 End Select

@@ -152,3 +152,11 @@ Partial Class curConf     'sub-class for storing "obscured" information
         End Function
     End Class
 End Class
+''' <summary>
+''' Debug switches that guard the logging in the Catch blocks of frmDirectReminder (DR_DEBUG) and
+''' frmSplash (bTestMode): off.
+''' </summary>
+Friend Module debugSwitches
+    Public Const DR_DEBUG As Boolean = False
+    Public Const bTestMode As Boolean = False
+End Module

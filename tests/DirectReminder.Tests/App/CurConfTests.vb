@@ -1,0 +1,133 @@
+Imports System.IO
+Imports Microsoft.Win32
+Imports DirectReminder
+Imports Xunit
+
+''' <summary>
+''' curConf: the day arithmetic the schedules and the calendar rest on, the tooltip wrap, the
+''' speech engine's busy rule the options lock on, settings that survive a restart (a new curConf
+''' reads what the setters wrote), the defaults restored, and backup then restore of the data file
+''' (job 19).
+''' </summary>
+Public Class CurConfTests
+    Public Sub New()
+        TestEnv.Init()
+    End Sub
+
+    <Fact>
+    Public Sub CalcDaysGivesTheDaysOfEachInterval()
+        Assert.Equal(1, curConf.calcDays(curConf.backupInterval.Daily))
+        Assert.Equal(7, curConf.calcDays(curConf.backupInterval.Weekly))
+        Assert.Equal(14, curConf.calcDays(curConf.updateInterval.Biweekly))
+        Assert.Equal(30, curConf.calcDays(curConf.updateInterval.Monthly))
+    End Sub
+
+    <Fact>
+    Public Sub DaysOfWeekLessOneIsTheWeekdayOfTheFirst()
+        For month As Integer = 1 To 12
+            For day As Integer = 1 To 6
+                Dim d As New Date(2025, month, day)
+                Assert.Equal(CInt(New Date(2025, month, 1).DayOfWeek), curConf.daysOfWeek(CInt(d.DayOfWeek), d.Day) - 1)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ToParagraphWrapsAtTheSpaces()
+        Assert.Equal("Call the" & vbCrLf & "dentist" & vbCrLf & "tomorrow", curConf.toParagraph("Call the dentist tomorrow", 8))
+    End Sub
+
+    <Fact>
+    Public Sub TheEngineIsBusyWhileAnotherThreadSpeaks()
+        Dim claimed As New Threading.ManualResetEvent(False), spoken As New Threading.ManualResetEvent(False)
+        Dim reader As New Threading.Thread(Sub()
+                                               curConf.printEngine(True, "409")
+                                               claimed.Set()
+                                               spoken.WaitOne()
+                                               curConf.printEngine(False, "409")
+                                           End Sub)
+        reader.Start()
+        claimed.WaitOne()
+        Assert.True(curConf.printEngine(True, "409"))
+        spoken.Set()
+        reader.Join()
+        Assert.False(curConf.printEngine(True, "409"))
+        curConf.printEngine(False, "409")
+    End Sub
+
+    <Fact>
+    Public Sub SettingsAreReadBackByANewCurConf()
+        Dim conf As New curConf()
+        Try
+            conf.positionX = 120
+            conf.maximized = True
+            conf.selectedUpdate = curConf.updateInterval.Monthly
+            conf.timeReminderInterval = curConf.timeInterval.At_45_Minutes
+            conf.closeToTaskBar = True
+            conf.CallingMinutes = 7
+            conf.selectedDevice = "Modem 2"
+            conf.enableGoodByePrompt = False
+            conf.greetingPrompt = "Hi there"
+            conf.curLanguage = language.Language.Español
+            conf.savedRate = -3
+            conf.backupIntervalProperty = curConf.backupInterval.Biweekly
+            conf.nextBackupDate = "5/6/2030"
+
+            Dim read As New curConf()
+            Assert.Equal(120, read.positionX)
+            Assert.True(read.maximized)
+            Assert.Equal(curConf.updateInterval.Monthly, read.selectedUpdate)
+            Assert.Equal(curConf.timeInterval.At_45_Minutes, read.timeReminderInterval)
+            Assert.True(read.closeToTaskBar)
+            Assert.Equal(7, read.CallingMinutes)
+            Assert.Equal("Modem 2", read.selectedDevice)
+            Assert.False(read.enableGoodByePrompt)
+            Assert.Equal("Hi there", read.greetingPrompt)
+            Assert.Equal(language.Language.Español, read.curLanguage)
+            Assert.Equal(-3, read.savedRate)
+            Assert.Equal(curConf.backupInterval.Biweekly, read.backupIntervalProperty)
+            Assert.Equal("5/6/2030", read.nextBackupDate)
+            ' Not stored: the stored language's text, and the program speaks that language.
+            Assert.Equal("C0A", read.programLanguage.curLanguage.speechEngineNumber)
+            Assert.Equal(read.programLanguage.curLanguage.missKeyPrompt, read.missKeyPrompt)
+        Finally
+            conf = New curConf(True, Nothing, Nothing)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RestoringDefaultsKeepsDeviceAndVoice()
+        Dim conf As New curConf()
+        conf.CallingMinutes = 9
+        conf.goodByePrompt = "Bye"
+        conf.curLanguage = language.Language.Español
+        conf = New curConf(True, "Modem 1", "Voice A")
+
+        Dim read As New curConf()
+        Assert.Equal("Modem 1", read.selectedDevice)
+        Assert.Equal("Voice A", read.choosenEngine)
+        Assert.Equal(5, read.CallingMinutes)
+        Assert.Equal(language.Language.English, read.curLanguage)
+        Assert.Equal(New language.dLanguage().goodByePrompt, read.goodByePrompt)
+    End Sub
+
+    <Fact>
+    Public Sub BackupThenRestoreBringsTheDataFileBack()
+        Dim folder As String = TestEnv.NewFolder()
+        Dim data As String = Path.Combine(folder, "data", "DirectReminder.mad")
+        Dim backup As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "DirectReminderData", "Backup", "DirectReminder.mad")
+        Dim hadBackup As Boolean = File.Exists(backup)
+        Directory.CreateDirectory(Path.GetDirectoryName(data))
+        File.WriteAllText(data, "reminders")
+        Registry.LocalMachine.CreateSubKey("SOFTWARE\" & curConf.getCorpAppName & "\Program").SetValue("progDirectory", folder)
+        Try
+            Dim conf As New curConf()
+            Assert.Equal(conf.programLanguage.curLanguage.backupSucceeded, conf.doBackup())
+            File.WriteAllText(data, "damaged")
+            Assert.Equal(conf.programLanguage.curLanguage.restoreSuceeded, conf.doRestore())
+            Assert.Equal("reminders", File.ReadAllText(data))
+        Finally
+            If Not hadBackup Then File.Delete(backup)
+        End Try
+    End Sub
+End Class
