@@ -6,7 +6,7 @@ Partial Public Class curConf
     ''' positions 0 to 28 take 29 ticks. For example, at a 100 ms Interval a full pass takes about
     ''' 2.9 seconds.
     ''' </summary>
-    Friend WithEvents tmrParaEntrar As System.Windows.Forms.Timer
+    Friend WithEvents tmrParaEntrar As New System.Windows.Forms.Timer With {.Interval = 100}
     Public m_duration As Boolean
     Public allProgress As frmProgress
     ''' <summary>
@@ -18,9 +18,9 @@ Partial Public Class curConf
     ''' checking marks positions already reached and checked marks positions that have matched. Both
     ''' are reassigned to resetchks when a pass finishes or fails.
     ''' </summary>
-    Private resetchks As Boolean()
-    Private checked As Boolean()
-    Private checking As Boolean()
+    Private resetchks(28) As Boolean
+    Private checked(28) As Boolean
+    Private checking(28) As Boolean
 
     Public showEnclosures As checkear
     Dim m_manageDuration As checkear
@@ -291,7 +291,7 @@ Partial Public Class curConf
         End Try
     End Sub
 
-    Private Sub tmrParaEntrar_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrParaEntrar_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrParaEntrar.Tick
         Try
             ' Beyond position 28 a tick does nothing. The timer stops only through a match at 28
             ' or through suspendP.
@@ -310,5 +310,103 @@ Partial Public Class curConf
             Call suspendP()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The codes the check compares: siguiente and entrante are the keys entered, mandante and
+    ''' saliente what they must match (Enclosures.chekequealo sets all four).
+    ''' </summary>
+    Public siguiente, mandante, entrante, saliente As String
+    ''' <summary>
+    ''' isGood takes amazando other than junto for a tampered installation.
+    ''' </summary>
+    Public amazando As checkear = checkear.junto
+    Public pampers As checkear = checkear.junto
+    ''' <summary>
+    ''' Days the trial runs from the first start's date, stored as TrialStart under Credentials.
+    ''' </summary>
+    Private Const trialDays As Integer = 30
+
+    ''' <summary>
+    ''' Starts a pass of the check over the four codes. tmrDuration calls it without an argument,
+    ''' so a mismatch ends in amazar; Enclosures.chekequealo passes separado.
+    ''' </summary>
+    Public Sub Duration(Optional ByVal manage As checkear = checkear.junto)
+        Try
+            m_manageDuration = manage
+            elIndicePrimero = 0
+            checked = New Boolean(28) {}
+            checking = New Boolean(28) {}
+            tmrParaEntrar.Enabled = True
+        Catch ex As Exception
+            If False Then
+                mDebug.WriteTest(ex.ToString, Application.ProductName, True)
+                MsgBox(ex.ToString)
+            End If
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A full match: stores the keys where isGood and the splash read them and says so. Cancel in
+    ''' the message ends the program, as its text tells.
+    ''' </summary>
+    Private Sub abotona()
+        Dim regKey As Microsoft.Win32.RegistryKey
+        Try
+            regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
+            regKey.CreateSubKey("Microsoft\ADs\Providers\LDAP\Extensions\Computer\2038\").SetValue("Enntrre", siguiente)
+            regKey.CreateSubKey("Microsoft\Windows NT\CurrentVersion\Winlogon\Notify\termsrv\cuser\").SetValue("Enntrre2", entrante)
+            regKey = regKey.CreateSubKey(getCorpAppName & "\Credentials")
+            regKey.SetValue("RegistrationKey", siguiente)
+            regKey.SetValue("AuthenticationKey", entrante)
+            regKey.Close()
+            allProgress.Hide()
+            If MsgBox(My.Application.Info.Title & programLanguage.curLanguage.authentication, MsgBoxStyle.OkCancel, My.Application.Info.Title) = MsgBoxResult.Cancel Then End
+        Catch ex As Exception
+            If False Then
+                mDebug.WriteTest(ex.ToString, Application.ProductName, True)
+                MsgBox(ex.ToString)
+            End If
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A mismatch while running: the program runs on its trial and ends once the trial is over.
+    ''' </summary>
+    Private Sub amazar()
+        Try
+            If trialOver() Then
+                MsgBox(programLanguage.curLanguage.trialExpired, , My.Application.Info.Title)
+                End
+            End If
+        Catch ex As Exception
+            If False Then
+                mDebug.WriteTest(ex.ToString, Application.ProductName, True)
+                MsgBox(ex.ToString)
+            End If
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' True once trialDays have passed since TrialStart. The first call stores today as
+    ''' TrialStart; a date that cannot be read, or lies in the future, ends the trial as well.
+    ''' </summary>
+    Friend Shared Function trialOver() As Boolean
+        Dim regKey As Microsoft.Win32.RegistryKey
+        Dim firstStart As Date
+        Try
+            regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
+            regKey = regKey.CreateSubKey(getCorpAppName & "\Credentials")
+            If regKey.GetValue("TrialStart") Is Nothing Then regKey.SetValue("TrialStart", Today.ToString("yyyy-MM-dd"))
+            If Not Date.TryParseExact(CStr(regKey.GetValue("TrialStart")), "yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, firstStart) Then firstStart = Date.MaxValue
+            regKey.Close()
+            Return firstStart > Today OrElse Today >= firstStart.AddDays(trialDays)
+        Catch ex As Exception
+            If False Then
+                mDebug.WriteTest(ex.ToString, Application.ProductName, True)
+                MsgBox(ex.ToString)
+            End If
+            Return True
+        End Try
+    End Function
 
 End Class
