@@ -413,4 +413,308 @@ Partial Public Class MonthDays
         resetColor(2)
     End Sub
 
+    Private Sub lblDay4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay4.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay4_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay4.MouseHover
+        resetColor(3)
+    End Sub
+
+    Private Sub lblDay5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay5.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay5_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay5.MouseHover
+        resetColor(4)
+    End Sub
+
+    Private Sub lblDay6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay6.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay6_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay6.MouseHover
+        resetColor(5)
+    End Sub
+
+    Private Sub lblDay7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay7.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay7_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay7.MouseHover
+        resetColor(6)
+    End Sub
+
+    Private Sub lblDay8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay8.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay8_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay8.MouseHover
+        resetColor(7)
+    End Sub
+
+    Private Sub lblDay9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay9.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay9_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay9.MouseHover
+        resetColor(8)
+    End Sub
+
+    Private Sub lblDay10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay10.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay10_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay10.MouseHover
+        resetColor(9)
+    End Sub
+
+    Private Sub lblDay11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay11.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay11_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay11.MouseHover
+        resetColor(10)
+    End Sub
+
+    Private Sub lblDay12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay12.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay12_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay12.MouseHover
+        resetColor(11)
+    End Sub
+
+    Private Sub lblDay13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay13.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay13_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay13.MouseHover
+        resetColor(12)
+    End Sub
+
+    Private Sub lblDay14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay14.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay14_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay14.MouseHover
+        resetColor(13)
+    End Sub
+
+    Private Sub lblDay15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay15.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay15_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay15.MouseHover
+        resetColor(14)
+    End Sub
+
+    Private Sub lblDay16_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay16.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay16_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay16.MouseHover
+        resetColor(15)
+    End Sub
+
+    Private Sub lblDay17_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay17.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay17_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay17.MouseHover
+        resetColor(16)
+    End Sub
+
+    Private Sub lblDay18_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay18.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay18_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay18.MouseHover
+        resetColor(17)
+    End Sub
+
+    Private Sub lblDay19_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay19.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay19_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay19.MouseHover
+        resetColor(18)
+    End Sub
+
+    Private Sub lblDay20_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay20.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay20_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay20.MouseHover
+        resetColor(19)
+    End Sub
+
+    Private Sub lblDay21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay21.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay21_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay21.MouseHover
+        resetColor(20)
+    End Sub
+
+    Private Sub lblDay22_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay22.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay22_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay22.MouseHover
+        resetColor(21)
+    End Sub
+
+    Private Sub lblDay23_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay23.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay23_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay23.MouseHover
+        resetColor(22)
+    End Sub
+
+    Private Sub lblDay24_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay24.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay24_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay24.MouseHover
+        resetColor(23)
+    End Sub
+
+    Private Sub lblDay25_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay25.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay25_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay25.MouseHover
+        resetColor(24)
+    End Sub
+
+    Private Sub lblDay26_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay26.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay26_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay26.MouseHover
+        resetColor(25)
+    End Sub
+
+    Private Sub lblDay27_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay27.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay27_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay27.MouseHover
+        resetColor(26)
+    End Sub
+
+    Private Sub lblDay28_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay28.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay28_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay28.MouseHover
+        resetColor(27)
+    End Sub
+
+    Private Sub lblDay29_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay29.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay29_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay29.MouseHover
+        resetColor(28)
+    End Sub
+
+    Private Sub lblDay30_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay30.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay30_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay30.MouseHover
+        resetColor(29)
+    End Sub
+
+    Private Sub lblDay31_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay31.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay31_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay31.MouseHover
+        resetColor(30)
+    End Sub
+
+    Private Sub lblDay32_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay32.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay32_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay32.MouseHover
+        resetColor(31)
+    End Sub
+
+    Private Sub lblDay33_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay33.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay33_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay33.MouseHover
+        resetColor(32)
+    End Sub
+
+    Private Sub lblDay34_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay34.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay34_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay34.MouseHover
+        resetColor(33)
+    End Sub
+
+    Private Sub lblDay35_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay35.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay35_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay35.MouseHover
+        resetColor(34)
+    End Sub
+
+    Private Sub lblDay36_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay36.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay36_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay36.MouseHover
+        resetColor(35)
+    End Sub
+
+    Private Sub lblDay37_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay37.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay37_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay37.MouseHover
+        resetColor(36)
+    End Sub
+
+    Private Sub lblDay38_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay38.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay38_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay38.MouseHover
+        resetColor(37)
+    End Sub
+
+    Private Sub lblDay39_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay39.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay39_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay39.MouseHover
+        resetColor(38)
+    End Sub
+
+    Private Sub lblDay40_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay40.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay40_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay40.MouseHover
+        resetColor(39)
+    End Sub
+
+    Private Sub lblDay41_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay41.Click
+        addRec(fieldArr(selectedIndex).Text)
+    End Sub
+
+    Private Sub lblDay41_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay41.MouseHover
+        resetColor(40)
+    End Sub
+
 End Class
