@@ -9,7 +9,8 @@ Imports Microsoft.Win32
 Module Uninstall
     Private ReadOnly progFiles() As String = {"DirectReminder.exe", "licenseReader.exe", "runUninstall.exe", "drupdate.exe", _
         "Interop.SpeechLib.dll", "Interop.TAPIEXLib.dll", "AxInterop.TAPIEXLib.dll", "Microsoft.Office.Interop.Access.dll", _
-        "DirectReminder.mad", "EULA.txt", "DirectReminderHelp.chm", "Purchase.chm"}
+        "System.Resources.Extensions.dll", "System.Memory.dll", "System.Buffers.dll", "System.Numerics.Vectors.dll", _
+        "System.Runtime.CompilerServices.Unsafe.dll", "DirectReminder.mad", "drupdate.dru", "EULA.txt", "DirectReminderHelp.chm", "Purchase.chm"}
 
     Sub Main()
         Dim progDir As String = Nothing
