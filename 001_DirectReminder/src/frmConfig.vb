@@ -430,6 +430,21 @@ Partial Public Class frmConfig
 
     Private changeLanguageThread As Threading.Thread = Nothing
 
+    'switch the program's language, once readSettings has filled the list
+    Private Sub cbxLanguage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            If loadedLanguage Then
+                inConf.curLanguage = [Enum].Parse(GetType(language.Language), cbxLanguage.SelectedItem.ToString)
+                inConf.programLanguage.selLanguage(inConf.curLanguage)
+                changeLanguageThread = New Threading.Thread(AddressOf changeLanguage)
+                changeLanguageThread.Start()
+                VRForm.changeLanguageThread = New Threading.Thread(AddressOf VRForm.changeLanguage)
+                VRForm.changeLanguageThread.Start()
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
     'change the language on this form
     Private Sub changeLanguage()
         Try

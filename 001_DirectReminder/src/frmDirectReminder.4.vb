@@ -106,6 +106,9 @@ Partial Public Class frmDirectReminder
             initializeLines(Me.ComboDevice)
             initializeTimers()
             setVoices()
+            ' The form's auto-scaling resized the container after SizeChanged had sized it from
+            ' the scaled form, scaling it twice: its layout is applied again once, saving nothing.
+            wState()
             ' programLoaded must be True before winPos and winSize, which do nothing otherwise.
             ' winPos runs first so the saved position is applied before the size.
             programLoaded = True
@@ -440,6 +443,12 @@ Partial Public Class frmDirectReminder
         Try
             ' This call is required by the designer.
             InitializeComponent()
+            ' The settings come first: the options dialog reads them from this form.
+            oCurConf = New curConf
+            setOptions = New frmConfig(Me)
+            ReminderTA = New ProgramDSTableAdapters.ReminderTableAdapter
+            ' setVoices lists this voice's voices at Load to choose the default one.
+            oVoice = New SpeechLib.SpVoice
         Catch uie As Exception
             If False Then
                 curConf.mDebug.WriteTest(uie.ToString, Application.ProductName, True)

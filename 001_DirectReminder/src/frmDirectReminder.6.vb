@@ -369,6 +369,8 @@ Partial Public Class frmDirectReminder
                         ' The new defaults keep the selected device and the chosen engine. doClone
                         ' then replaces the whole configuration object.
                         tmp = New curConf(True, oCurConf.selectedDevice, oCurConf.choosenEngine)
+                        ' The licence check goes on as it ran (tmrDuration follows m_duration).
+                        tmp.m_duration = oCurConf.m_duration
                         oCurConf = tmp.doClone
                         tmp = Nothing
                     Else
@@ -587,6 +589,8 @@ Partial Public Class frmDirectReminder
             ' Subitem 12 is the ReminderID column filled by refreshReminderList.
             txtReminder.Text = ReminderTA.retrieveReminder(Integer.Parse(ReminderList.SelectedItems(0).SubItems(12).Text))
             oCurConf.curReminder.listReminder = txtReminder.Text
+            ' The row's ID, as a calendar label sets it: Enter in txtReminder saves to this reminder.
+            oCurConf.curReminder.reminderID = Integer.Parse(ReminderList.SelectedItems(0).SubItems(12).Text)
             oCurConf.curReminder.listOwner = ReminderTA.retrieveParticipant(Integer.Parse(ReminderList.SelectedItems(0).SubItems(12).Text))
             oCurConf.curReminder.listPhoneNumber = ReminderTA.retrieveCellNumber(Integer.Parse(ReminderList.SelectedItems(0).SubItems(12).Text))
             editMenues(True)

@@ -138,8 +138,8 @@ Partial Public Class frmDirectReminder
     End Sub
 
     Private Sub UpdateToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateToolStripMenuItem1.Click
-        ' There is no Try here, so an exception from doCheck, or from a Nothing setOptions,
-        ' reaches the application's own handler.
+        ' There is no Try here, so an exception from doCheck reaches the application's own
+        ' handler.
         setOptions.doCheck()
 
     End Sub

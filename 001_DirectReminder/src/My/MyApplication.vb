@@ -1,0 +1,15 @@
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        ''' <summary>
+        ''' The program's own single-instance guard: a second start shows chkInstance's message and
+        ''' ends there; a first start sets the flag, which the main form clears when it closes.
+        ''' </summary>
+        Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
+            If chkInstance.onInstance() Then chkInstance.instancetiate()
+        End Sub
+
+    End Class
+
+End Namespace
