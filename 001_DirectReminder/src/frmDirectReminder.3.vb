@@ -72,8 +72,7 @@ Partial Public Class frmDirectReminder
 
     Private Sub DirectReminder_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' End stops the whole process as soon as the form has closed, so no code after this point
-        ' runs; the single-instance flag is cleared before it.
-        chkInstance.endInstance()
+        ' runs.
         oCurConf = Nothing
         mTAPIEx = Nothing
         End

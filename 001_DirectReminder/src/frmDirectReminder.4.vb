@@ -91,10 +91,11 @@ Partial Public Class frmDirectReminder
     End Function
     Private Sub DirectReminder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            ' Both threads started below touch controls from outside the UI thread.
+            ' The thread started below touches controls from outside the UI thread. The view is
+            ' shown on the UI thread once Load is done: Mono ties a control's window to the thread
+            ' that first shows it, and a worker's window is never drawn.
             Control.CheckForIllegalCrossThreadCalls = False
-            interfaceViewThread = New Thread(AddressOf interfaceView)
-            interfaceViewThread.Start()
+            BeginInvoke(New MethodInvoker(AddressOf interfaceView))
             changeLanguageThread = New Threading.Thread(AddressOf changeLanguage)
             changeLanguageThread.Start()
 
