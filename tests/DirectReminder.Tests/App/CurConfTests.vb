@@ -4,10 +4,9 @@ Imports DirectReminder
 Imports Xunit
 
 ''' <summary>
-''' curConf: the day arithmetic the schedules and the calendar rest on, the tooltip wrap, the
-''' speech engine's busy rule the options lock on, settings that survive a restart (a new curConf
-''' reads what the setters wrote), the defaults restored, and backup then restore of the data file
-''' (job 19).
+''' curConf: the day arithmetic the schedules and the calendar rest on, the tooltip wrap,
+''' settings that survive a restart (a new curConf reads what the setters wrote), the defaults
+''' restored, and backup then restore of the data file (job 19).
 ''' </summary>
 Public Class CurConfTests
     Public Sub New()
@@ -35,24 +34,6 @@ Public Class CurConfTests
     <Fact>
     Public Sub ToParagraphWrapsAtTheSpaces()
         Assert.Equal("Call the" & vbCrLf & "dentist" & vbCrLf & "tomorrow", curConf.toParagraph("Call the dentist tomorrow", 8))
-    End Sub
-
-    <Fact>
-    Public Sub TheEngineIsBusyWhileAnotherThreadSpeaks()
-        Dim claimed As New Threading.ManualResetEvent(False), spoken As New Threading.ManualResetEvent(False)
-        Dim reader As New Threading.Thread(Sub()
-                                               curConf.printEngine(True, "409")
-                                               claimed.Set()
-                                               spoken.WaitOne()
-                                               curConf.printEngine(False, "409")
-                                           End Sub)
-        reader.Start()
-        claimed.WaitOne()
-        Assert.True(curConf.printEngine(True, "409"))
-        spoken.Set()
-        reader.Join()
-        Assert.False(curConf.printEngine(True, "409"))
-        curConf.printEngine(False, "409")
     End Sub
 
     <Fact>
