@@ -125,9 +125,9 @@ Partial Public Class frmDirectReminder
         Try
 
             Shell(oCurConf.curDirectory & "\licenseReader.exe", AppWinStyle.Hide, True)
-            ' These are the same steps as the other purchase item. The file name differs only in
-            ' case, which Windows paths ignore.
-            HelpProvider.HelpNamespace = oCurConf.curDirectory & "\purchase.chm"
+            ' These are the same steps as the other purchase item, with the name licenseReader
+            ' writes (the viewer is handed the path as it is, case and all).
+            HelpProvider.HelpNamespace = oCurConf.curDirectory & "\Purchase.chm"
             Help.ShowHelp(Me, HelpProvider.HelpNamespace)
         Catch Ex As Exception
             If False Then

@@ -156,7 +156,7 @@ Partial Public Class frmDirectReminder
     Public inSpeech As String
     Private startedThread As Boolean
     Private startedPhoneThread As Boolean
-    Private isLoadingPos As Boolean
+    Private isLoadingPos As Boolean = True
     Private holdString As String
     Private anouncingTime As Boolean
     Private updatedSelection As Boolean
