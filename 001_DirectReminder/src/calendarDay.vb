@@ -99,9 +99,10 @@ Public Class calendarDay
     Public Sub prepareDay(ByVal selDay As Integer, ByVal selectColor As String, Optional ByVal enable As Boolean = True)
         Try
             dayNumberBox.BackColor = Color.FromName(selectColor)
-            ' Disabling the control also makes the group box report itself disabled, so setFields
-            ' shows no reminders on cells prepared with enable set to False.
+            ' setFields shows no reminders on cells prepared with enable set to False. It reads the
+            ' cell's own flag: on Mono a modal dialog disables the main form, and every cell with it.
             Me.Enabled = enable
+            dayNumberBox.Tag = enable
             dayNumberBox.Text = selDay
         Catch ex As Exception
             If DRForm.oCurConf.dbg Then
@@ -119,7 +120,7 @@ Public Class calendarDay
     Public Sub setFields()
         Try
             hideFields()
-            If dayNumberBox.Enabled Then
+            If dayNumberBox.Tag Then
                 ' Builds the date from the calendar's year and month and this cell's day number;
                 ' the text must therefore hold a valid day for that month.
                 Me.curFecha = New Date(DRForm.oCurConf.calendarDate.Year, DRForm.oCurConf.calendarDate.Month, CInt(dayNumberBox.Text))

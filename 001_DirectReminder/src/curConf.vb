@@ -665,7 +665,8 @@ Partial Public Class curConf
         m_choosenEngine = readSetting("Settings\Reminders", "choosenEngine", Nothing)
         m_savedVolume = readSetting("Settings\Reminders", "savedVolume", 100)
         m_savedRate = readSetting("Settings\Reminders", "savedRate", 0)
-        m_enableTextMessage = readSetting("Settings\Reminders", "enableTextMessage", False)
+        ' The Options dialog shows and saves this and enablePhoneReminders with one check box.
+        m_enableTextMessage = readSetting("Settings\Reminders", "enableTextMessage", True)
         m_phoneReminderInterval = readSetting("Settings\Reminders", "phoneReminderInterval", 0)
         m_enableIncludeDate = readSetting("Settings\Reminders", "enableIncludeDate", False)
         m_language = CType(readSetting("Settings\Reminders", "language", languageVersion), language.Language)
@@ -692,6 +693,8 @@ Partial Public Class curConf
         DropCallManager = New dCallsManager
         popUpMonth = New frmCurMonth
         calendarDate = Now
+        ' The list starts on the type list's any-type entry: the active reminders of every type.
+        curSelectedReminderType = programLanguage.curLanguage.anyType
         If restoreDefaults Then
             selectedDevice = device
             choosenEngine = engine
