@@ -16,18 +16,7 @@ Public Class DatabaseTests
         TestEnv.Init()
         Dim folder As String = TestEnv.NewFolder()
         Directory.CreateDirectory(Path.Combine(folder, "data"))
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(root, "001_DirectReminder/data/DirectReminder.sql"))
-            root = Path.GetDirectoryName(root)
-        Loop
-        Dim info As New ProcessStartInfo("sqlite3", """" & Path.Combine(folder, "data/DirectReminder.mad") & """")
-        info.UseShellExecute = False
-        info.RedirectStandardInput = True
-        Using p As Process = Process.Start(info)
-            p.StandardInput.Write(File.ReadAllText(Path.Combine(root, "001_DirectReminder/data/DirectReminder.sql")))
-            p.StandardInput.Close()
-            p.WaitForExit()
-        End Using
+        AppHarness.MakeDataFile(Path.Combine(folder, "data/DirectReminder.mad"))
         m_connection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & folder & "\data\DirectReminder.mad"
     End Sub
 
