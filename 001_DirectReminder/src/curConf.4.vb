@@ -305,7 +305,10 @@ Partial Public Class curConf
     ''' this instance.
     ''' </summary>
     Public Function doClone() As curConf
-        Return CType(Me.MemberwiseClone(), curConf)
+        Dim clone As curConf = CType(Me.MemberwiseClone(), curConf)
+        ' The copy gets its own registration timer, joined to its own Tick handler.
+        clone.tmrParaEntrar = New System.Windows.Forms.Timer With {.Interval = tmrParaEntrar.Interval}
+        Return clone
     End Function
     ''' <summary>
     ''' The days of a backupInterval or updateInterval index: Daily 1, Weekly 7, Biweekly 14,
