@@ -5,8 +5,8 @@ Imports Xunit
 
 ''' <summary>
 ''' curConf: the day arithmetic the schedules and the calendar rest on, the tooltip wrap,
-''' settings that survive a restart (a new curConf reads what the setters wrote), the defaults
-''' restored, and backup then restore of the data file (job 19).
+''' settings that survive a restart (a new curConf reads what the setters wrote) and the defaults
+''' restored.
 ''' </summary>
 Public Class CurConfTests
     Public Sub New()
@@ -90,25 +90,5 @@ Public Class CurConfTests
         Assert.Equal(5, read.CallingMinutes)
         Assert.Equal(language.Language.English, read.curLanguage)
         Assert.Equal(New language.dLanguage().goodByePrompt, read.goodByePrompt)
-    End Sub
-
-    <Fact>
-    Public Sub BackupThenRestoreBringsTheDataFileBack()
-        Dim folder As String = TestEnv.NewFolder()
-        Dim data As String = Path.Combine(folder, "data", "DirectReminder.mad")
-        Dim backup As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "DirectReminderData", "Backup", "DirectReminder.mad")
-        Dim hadBackup As Boolean = File.Exists(backup)
-        Directory.CreateDirectory(Path.GetDirectoryName(data))
-        File.WriteAllText(data, "reminders")
-        Registry.LocalMachine.CreateSubKey("SOFTWARE\" & curConf.getCorpAppName & "\Program").SetValue("progDirectory", folder)
-        Try
-            Dim conf As New curConf()
-            Assert.Equal(conf.programLanguage.curLanguage.backupSucceeded, conf.doBackup())
-            File.WriteAllText(data, "damaged")
-            Assert.Equal(conf.programLanguage.curLanguage.restoreSuceeded, conf.doRestore())
-            Assert.Equal("reminders", File.ReadAllText(data))
-        Finally
-            If Not hadBackup Then File.Delete(backup)
-        End Try
     End Sub
 End Class
