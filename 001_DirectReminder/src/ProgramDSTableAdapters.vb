@@ -15,40 +15,10 @@ Namespace ProgramDSTableAdapters
      Global.System.ComponentModel.ToolboxItem(True), _
      Global.System.ComponentModel.DataObjectAttribute(True)> _
     Partial Public Class ReminderTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits TableAdapterBase
 
         Private Const selectReminder As String = "SELECT ReminderID, ReminderType, Participant, laFecha, Hora, Tries, TryInterval, OnCell, VoiceSMS, CellNumber, Active, Reminder, dateCreated, onDay, onMonth, onYear, TimeCreated FROM Reminder"
         Private Const whereDue As String = " FROM Reminder WHERE Active = ? AND laFecha = ? AND Hora = ?"
-
-        Private _connection As Global.DirectReminder.Jet.JetConnection
-
-        Private _clearBeforeFill As Boolean
-
-        Public Sub New()
-            MyBase.New()
-            Me.ClearBeforeFill = True
-        End Sub
-
-        '''<summary>
-        '''Created on first use without a connection string; callers set Connection.ConnectionString.
-        '''</summary>
-        Friend ReadOnly Property Connection() As Global.DirectReminder.Jet.JetConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me._connection = New Global.DirectReminder.Jet.JetConnection
-                End If
-                Return Me._connection
-            End Get
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
 
         Public Overloads Overridable Function Fill(ByVal dataTable As ProgramDS.ReminderDataTable) As Integer
             Return FillTable(Me.Connection, dataTable, Me.ClearBeforeFill, selectReminder)
@@ -189,34 +159,7 @@ Namespace ProgramDSTableAdapters
      Global.System.ComponentModel.ToolboxItem(True), _
      Global.System.ComponentModel.DataObjectAttribute(True)> _
     Partial Public Class ReminderTypeTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _connection As Global.DirectReminder.Jet.JetConnection
-
-        Private _clearBeforeFill As Boolean
-
-        Public Sub New()
-            MyBase.New()
-            Me.ClearBeforeFill = True
-        End Sub
-
-        Friend ReadOnly Property Connection() As Global.DirectReminder.Jet.JetConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me._connection = New Global.DirectReminder.Jet.JetConnection
-                End If
-                Return Me._connection
-            End Get
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
+        Inherits TableAdapterBase
 
         Public Overloads Overridable Function Fill(ByVal dataTable As ProgramDS.ReminderTypeDataTable) As Integer
             Return FillTable(Me.Connection, dataTable, Me.ClearBeforeFill, "SELECT ReminderTypeID, ReminderType FROM ReminderType")
@@ -239,6 +182,26 @@ Namespace ProgramDSTableAdapters
      Global.System.ComponentModel.ToolboxItem(True), _
      Global.System.ComponentModel.DataObjectAttribute(True)> _
     Partial Public Class TipoDeMensajeTableAdapter
+        Inherits TableAdapterBase
+
+        Public Overloads Overridable Function Fill(ByVal dataTable As ProgramDS.TipoDeMensajeDataTable) As Integer
+            Return FillTable(Me.Connection, dataTable, Me.ClearBeforeFill, "SELECT TipoDeMensajeID, TipoDeMensaje FROM TipoDeMensaje")
+        End Function
+
+        Public Overloads Overridable Function Insert(ByVal TipoDeMensaje As String) As Integer
+            Return ExecuteNonQuery(Me.Connection, "INSERT INTO TipoDeMensaje (TipoDeMensaje) VALUES (?)", TipoDeMensaje)
+        End Function
+
+        Public Overloads Overridable Function deleteTipoDeMensaje(ByVal Original_TipoDeMensaje As String) As Integer
+            Return ExecuteNonQuery(Me.Connection, "DELETE FROM TipoDeMensaje WHERE TipoDeMensaje = ?", Original_TipoDeMensaje)
+        End Function
+    End Class
+
+    '''<summary>
+    '''The connection and ClearBeforeFill that the three table adapters share: the connection is the
+    '''Jet stand-in, made when first asked for (callers set its ConnectionString).
+    '''</summary>
+    Public MustInherit Class TableAdapterBase
         Inherits Global.System.ComponentModel.Component
 
         Private _connection As Global.DirectReminder.Jet.JetConnection
@@ -267,18 +230,6 @@ Namespace ProgramDSTableAdapters
                 Me._clearBeforeFill = value
             End Set
         End Property
-
-        Public Overloads Overridable Function Fill(ByVal dataTable As ProgramDS.TipoDeMensajeDataTable) As Integer
-            Return FillTable(Me.Connection, dataTable, Me.ClearBeforeFill, "SELECT TipoDeMensajeID, TipoDeMensaje FROM TipoDeMensaje")
-        End Function
-
-        Public Overloads Overridable Function Insert(ByVal TipoDeMensaje As String) As Integer
-            Return ExecuteNonQuery(Me.Connection, "INSERT INTO TipoDeMensaje (TipoDeMensaje) VALUES (?)", TipoDeMensaje)
-        End Function
-
-        Public Overloads Overridable Function deleteTipoDeMensaje(ByVal Original_TipoDeMensaje As String) As Integer
-            Return ExecuteNonQuery(Me.Connection, "DELETE FROM TipoDeMensaje WHERE TipoDeMensaje = ?", Original_TipoDeMensaje)
-        End Function
     End Class
 
     '''<summary>
