@@ -1,0 +1,184 @@
+Imports System.IO
+Imports System.Linq
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DirectReminder
+Imports Xunit
+
+''' <summary>
+''' Jobs 13 to 16 on the running main form: play a reminder and stop it, call its phone, announce
+''' a due reminder and call its cell phone, announce the time. What is spoken and dialed is what
+''' the stand-ins write to standard output; the callee's keys are TAPIEX_KEYS, read at dialing.
+''' </summary>
+Public Class VoiceJobsTests
+    Implements IDisposable
+
+    Private Shared ReadOnly m_said As New Text.StringBuilder
+    Private Shared ReadOnly m_out As TextWriter = TextWriter.Synchronized(New StringWriter(m_said))
+    ''' <summary>The minute of the last reminder announced here: one is announced a minute.</summary>
+    Private Shared m_lastMinute As Integer = -1
+    Private ReadOnly m_console As TextWriter = Console.Out
+
+    Public Sub New()
+        TestEnv.Init()
+        Console.SetOut(m_out)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Console.SetOut(m_console)
+        Environment.SetEnvironmentVariable("TAPIEX_KEYS", Nothing)
+    End Sub
+
+    Private Shared Function Lines() As String()
+        SyncLock m_out
+            Return m_said.ToString().Split(ControlChars.Lf)
+        End SyncLock
+    End Function
+
+    Private Shared Function Said(ByVal text As String) As Boolean
+        Return Lines().Any(Function(l) l.Contains(text))
+    End Function
+
+    Private Shared Function Texts(ByVal f As frmDirectReminder) As language.dLanguage
+        Return f.oCurConf.programLanguage.curLanguage
+    End Function
+
+    Private Shared Sub Raise(ByVal ctl As Control, ByVal name As String)
+        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+    End Sub
+
+    ''' <summary>A reminder of a new participant at that time; returns the participant.</summary>
+    Private Shared Function NewRow(ByVal f As frmDirectReminder, ByVal job As String, ByVal d As Date, Optional ByVal onCell As Boolean = True) As String
+        Dim owner As String = job & "-" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        AppHarness.Ui(Sub() f.ReminderTA.Insert("Any Type", owner, d.ToShortDateString, d.ToShortTimeString, 3, 3, onCell, False, "555" & New Random().Next(1000, 9999), True, "text of " & owner, Now.ToShortDateString, Now.ToShortTimeString, d.Day, d.Month, d.Year))
+        Return owner
+    End Function
+
+    Private Shared Function Row(ByVal f As frmDirectReminder, ByVal owner As String) As ProgramDS.ReminderRow
+        Return AppHarness.Ui(Function() f.ReminderTA.GetAllReminderRows().Rows.Cast(Of ProgramDS.ReminderRow)().First(Function(r) r.Participant = owner))
+    End Function
+
+    ''' <summary>
+    ''' A reminder due now, in a minute no test here announced one, with time left to announce it.
+    ''' On the cell phone it is called at once (CallingMinutes 0) and the callee presses the keys.
+    ''' </summary>
+    Private Shared Function DueNow(ByVal f As frmDirectReminder, ByVal onCell As Boolean, Optional ByVal keys As String = Nothing) As String
+        Do While Now.Minute = m_lastMinute Or Now.Second > 50
+            Threading.Thread.Sleep(500)
+        Loop
+        m_lastMinute = Now.Minute
+        Environment.SetEnvironmentVariable("TAPIEX_KEYS", keys)
+        If onCell Then AppHarness.Ui(Sub() f.oCurConf.CallingMinutes = 0)
+        Return NewRow(f, "Due", Now, onCell)
+    End Function
+
+    ''' <summary>Shows the active reminders in the list and clicks the participant's row.</summary>
+    Private Shared Sub SelectRow(ByVal f As frmDirectReminder, ByVal owner As String)
+        AppHarness.Ui(Sub()
+                          If f.showCalendar Then f.displayCalendar.PerformClick()
+                          f.oCurConf.curSelectedReminderType = Texts(f).anyType
+                          f.refreshReminderTA()
+                          f.ReminderList.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = owner).Selected = True
+                          Raise(f.ReminderList, "OnMouseClick")
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PlayReadsTheSelectedReminderWithTheDefaultVoiceAndPlaysAgainAfterStop()
+        Dim f As frmDirectReminder = AppHarness.Main()
+        Dim owner As String = NewRow(f, "Play", Now.Date.AddDays(5).AddHours(9))
+        SelectRow(f, owner)
+        AppHarness.Ui(Sub() f.PlayReminder.PerformClick())
+        Assert.True(AppHarness.WaitUntil(Function() Said("text of " & owner)))
+        ' Load chose the first voice as the default, so the reading names it.
+        Assert.StartsWith("espeak-ng -v ", Lines().First(Function(l) l.Contains("text of " & owner)))
+        AppHarness.Ui(Sub() f.StopReminder.PerformClick())
+        AppHarness.Ui(Sub() f.txtReminder.Text = "again " & owner)
+        AppHarness.Ui(Sub() f.PlayReminderToolStripMenuItem.PerformClick())
+        Assert.True(AppHarness.WaitUntil(Function() Said("again " & owner)))
+    End Sub
+
+    <Fact>
+    Public Sub CallButtonDialsReadsTheReminderTakesTheKeysAndHangsUp()
+        Dim f As frmDirectReminder = AppHarness.Main()
+        Dim owner As String = NewRow(f, "Call", Now.Date.AddDays(5).AddHours(10))
+        Dim dialed As String = "MakeCall " & Row(f, owner).CellNumber
+        SelectRow(f, owner)
+        ' 1 reads the reminder, 1 acknowledges it (for a listed reminder, a test).
+        Environment.SetEnvironmentVariable("TAPIEX_KEYS", "11")
+        AppHarness.Ui(Sub() f.CallReminder.PerformClick())
+        Assert.True(AppHarness.WaitUntil(Function() Said(dialed)))
+        Assert.True(AppHarness.WaitUntil(Function() Said("text of " & owner & ".  " & Texts(f).acknowledgeMsg), 20))
+        Assert.True(AppHarness.WaitUntil(Function() f.StatusBar.Text = Texts(f).acknowledgeSucessful, 20))
+        AppHarness.Ui(Sub() f.hangUp.PerformClick())
+        ' The call is over, so the next one is dialed.
+        Environment.SetEnvironmentVariable("TAPIEX_KEYS", Nothing)
+        AppHarness.Ui(Sub() f.CallReminder.PerformClick())
+        Assert.True(AppHarness.WaitUntil(Function() Lines().Count(Function(l) l.Trim() = dialed) = 2))
+        Assert.True(AppHarness.WaitUntil(Function() f.StatusBar.Text.EndsWith(Texts(f).isBeingDialed)))
+        AppHarness.Ui(Sub() f.HangUpToolStripMenuItem.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub DueReminderIsAnnouncedByBalloonAndVoiceAndTheBalloonAcknowledgesIt()
+        Dim f As frmDirectReminder = AppHarness.Main()
+        Dim owner As String = DueNow(f, False)
+        Assert.True(AppHarness.WaitUntil(Function() f.MsgNotify.BalloonTipText = "text of " & owner & ".  "))
+        Assert.True(AppHarness.WaitUntil(Function() Said(Texts(f).forTodayMsg & Now.ToShortDateString & ", text of " & owner)))
+        ' A click on the balloon asks; Yes acknowledges, after a box with the reminder's time.
+        AppHarness.Post(Sub() Raise(Application.OpenForms.Cast(Of Form).First(Function(b) b.GetType().Name = "BalloonWindow"), "OnMouseDown"))
+        Assert.Equal(Texts(f).toAcknowledgeQuestion, AppHarness.CloseMessageBox(DialogResult.Yes))
+        AppHarness.CloseMessageBox()
+        Assert.True(AppHarness.WaitUntil(Function() Not Row(f, owner).Active))
+        ' endCall, set off to hang up, would end the next test's call.
+        Assert.True(AppHarness.WaitUntil(Function() Not f.endCall.Enabled))
+    End Sub
+
+    ''' <summary>The call to the cell phone moves the reminder: key 2 (retry) or nobody answering.</summary>
+    <Theory>
+    <InlineData("2", 10)>
+    <InlineData(Nothing, 5)>
+    Public Sub DueReminderCallsTheCellAndIsMovedOnRetryOrNoAnswer(ByVal keys As String, ByVal minutes As Integer)
+        Dim f As frmDirectReminder = AppHarness.Main()
+        Dim calling As Integer = f.oCurConf.CallingMinutes
+        Dim owner As String = DueNow(f, True, keys)
+        Dim due As ProgramDS.ReminderRow = Row(f, owner)
+        Try
+            Assert.True(AppHarness.WaitUntil(Function() Said("MakeCall " & due.CellNumber)))
+            Assert.True(AppHarness.WaitUntil(Function() Row(f, owner).Hora <> due.Hora, 25))
+            Assert.Equal(Date.Parse(due.Hora).AddMinutes(minutes).ToShortTimeString, Row(f, owner).Hora)
+            Assert.True(Row(f, owner).Active)
+            ' After a key endCall hangs up; a call nobody answers has ended.
+            If keys IsNot Nothing Then Assert.True(AppHarness.WaitUntil(Function() f.StatusBar.Text = Texts(f).callTerminated, 15))
+        Finally
+            ' Moved, it would come due again during later tests.
+            AppHarness.Ui(Sub()
+                              f.oCurConf.CallingMinutes = calling
+                              f.ReminderTA.deactivatebyID(False, due.ReminderID)
+                          End Sub)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TimeIsAnnouncedAtTheChosenInterval()
+        Dim f As frmDirectReminder = AppHarness.Main()
+        Dim interval As curConf.timeInterval = f.oCurConf.timeReminderInterval
+        AppHarness.Ui(Sub()
+                          f.oCurConf.timeReminderInterval = curConf.timeInterval.Five_Minutes
+                          f.oCurConf.enableTimeReminder = True
+                      End Sub)
+        Try
+            ' At the next minute that is a multiple of five: at most five minutes away.
+            Dim prompt As String = Texts(f).anounceTimePrompt
+            Assert.True(AppHarness.WaitUntil(Function() Said(prompt), 5 * 60 + 5))
+            Dim told As String = AppHarness.Ui(Function() f.StatusBar.Text)
+            Assert.StartsWith(prompt, told)
+            Assert.Equal(0, Date.Parse(told.Substring(prompt.Length)).Minute Mod 5)
+        Finally
+            AppHarness.Ui(Sub()
+                              f.oCurConf.enableTimeReminder = False
+                              f.oCurConf.timeReminderInterval = interval
+                          End Sub)
+        End Try
+    End Sub
+End Class
