@@ -134,9 +134,13 @@ Public Class VoiceJobsTests
         Assert.True(AppHarness.WaitUntil(Function() Not f.endCall.Enabled))
     End Sub
 
-    ''' <summary>The call to the cell phone moves the reminder: key 2 (retry) or nobody answering.</summary>
+    ''' <summary>
+    ''' The call to the cell phone moves the reminder: key 2 (retry), a time chosen from the
+    ''' rescheduling menu (1 reads, 3 opens the menu, 2 is two hours), or nobody answering.
+    ''' </summary>
     <Theory>
     <InlineData("2", 10)>
+    <InlineData("132", 120)>
     <InlineData(Nothing, 5)>
     Public Sub DueReminderCallsTheCellAndIsMovedOnRetryOrNoAnswer(ByVal keys As String, ByVal minutes As Integer)
         Dim f As frmDirectReminder = AppHarness.Main()
