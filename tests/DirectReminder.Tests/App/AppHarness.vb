@@ -35,6 +35,8 @@ Friend Module AppHarness
             Dim dialog As Enclosures = WaitFor(Of Enclosures)(30)
             Ui(Sub() dialog.cmdTrial.PerformClick())
         End If
+        ' The program's folder, which another test (the installer's, a second start) may have renamed.
+        Registry.LocalMachine.CreateSubKey("SOFTWARE\Lorsalin\DirectReminder\Program").SetValue("progDirectory", ProgramFolder)
         Return m_form
     End Function
 

@@ -79,16 +79,21 @@ Public Class CurConfTests
     <Fact>
     Public Sub RestoringDefaultsKeepsDeviceAndVoice()
         Dim conf As New curConf()
-        conf.CallingMinutes = 9
-        conf.goodByePrompt = "Bye"
-        conf.curLanguage = language.Language.Español
-        conf = New curConf(True, "Modem 1", "Voice A")
+        Try
+            conf.CallingMinutes = 9
+            conf.goodByePrompt = "Bye"
+            conf.curLanguage = language.Language.Español
+            conf = New curConf(True, "Modem 1", "Voice A")
 
-        Dim read As New curConf()
-        Assert.Equal("Modem 1", read.selectedDevice)
-        Assert.Equal("Voice A", read.choosenEngine)
-        Assert.Equal(5, read.CallingMinutes)
-        Assert.Equal(language.Language.English, read.curLanguage)
-        Assert.Equal(New language.dLanguage().goodByePrompt, read.goodByePrompt)
+            Dim read As New curConf()
+            Assert.Equal("Modem 1", read.selectedDevice)
+            Assert.Equal("Voice A", read.choosenEngine)
+            Assert.Equal(5, read.CallingMinutes)
+            Assert.Equal(language.Language.English, read.curLanguage)
+            Assert.Equal(New language.dLanguage().goodByePrompt, read.goodByePrompt)
+        Finally
+            ' No voice chosen: the program's next start chooses the first one.
+            conf = New curConf(True, Nothing, Nothing)
+        End Try
     End Sub
 End Class

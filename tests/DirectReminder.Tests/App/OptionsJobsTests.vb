@@ -103,8 +103,6 @@ Public Class OptionsJobsTests
     <Fact>
     Public Sub DefaultOptionsRestoresTheDefaultsKeepsDeviceAndVoiceAndTheTrialCheck()
         Dim f As frmDirectReminder = AppHarness.Main()
-        ' The program folder the installer named (another test may have pointed it elsewhere).
-        Registry.LocalMachine.CreateSubKey("SOFTWARE\" & curConf.getCorpAppName & "\Program").SetValue("progDirectory", AppHarness.ProgramFolder)
         Dim before As curConf = AppHarness.Ui(Function() f.oCurConf)
         AppHarness.Ui(Sub()
                           before.savedRate = 7

@@ -60,15 +60,20 @@ Public Class RegistrationTests
     <Fact>
     Public Sub TrialEndsAfterItsDaysAndOnAFutureDate()
         Credentials().DeleteValue("TrialStart", False)
-        Assert.False(curConf.trialOver())
-        Assert.Equal(Today.ToString("yyyy-MM-dd"), Credentials().GetValue("TrialStart"))
+        Try
+            Assert.False(curConf.trialOver())
+            Assert.Equal(Today.ToString("yyyy-MM-dd"), Credentials().GetValue("TrialStart"))
 
-        Credentials().SetValue("TrialStart", Today.AddDays(-29).ToString("yyyy-MM-dd"))
-        Assert.False(curConf.trialOver())
-        Credentials().SetValue("TrialStart", Today.AddDays(-30).ToString("yyyy-MM-dd"))
-        Assert.True(curConf.trialOver())
-        Credentials().SetValue("TrialStart", Today.AddDays(1).ToString("yyyy-MM-dd"))
-        Assert.True(curConf.trialOver())
+            Credentials().SetValue("TrialStart", Today.AddDays(-29).ToString("yyyy-MM-dd"))
+            Assert.False(curConf.trialOver())
+            Credentials().SetValue("TrialStart", Today.AddDays(-30).ToString("yyyy-MM-dd"))
+            Assert.True(curConf.trialOver())
+            Credentials().SetValue("TrialStart", Today.AddDays(1).ToString("yyyy-MM-dd"))
+            Assert.True(curConf.trialOver())
+        Finally
+            ' An ended trial would end the running program at its next check (tmrDuration).
+            Credentials().SetValue("TrialStart", Today.ToString("yyyy-MM-dd"))
+        End Try
     End Sub
 
     ' Opened anew each time: on Mono, closing any handle of a key makes the others unusable.
