@@ -112,6 +112,25 @@ Friend Module AppHarness
         Throw New TimeoutException("no message box")
     End Function
 
+    ''' <summary>Raises a control's protected On... event method, as the control does itself.</summary>
+    Friend Sub Raise(ByVal ctl As Control, ByVal name As String, ByVal e As EventArgs)
+        ctl.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {e.GetType()}, Nothing).Invoke(ctl, New Object() {e})
+    End Sub
+
+    ''' <summary>The data file's row of that participant, or Nothing.</summary>
+    Friend Function Row(ByVal f As frmDirectReminder, ByVal owner As String) As ProgramDS.ReminderRow
+        Return Ui(Function() f.ReminderTA.GetAllReminderRows().Rows.Cast(Of ProgramDS.ReminderRow).FirstOrDefault(Function(r) r.Participant = owner))
+    End Function
+
+    ''' <summary>Clicks the list's row of that participant.</summary>
+    Friend Sub SelectRow(ByVal f As frmDirectReminder, ByVal owner As String)
+        Ui(Sub()
+               Dim item As ListViewItem = f.ReminderList.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = owner)
+               item.Selected = True
+               Raise(f.ReminderList, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+           End Sub)
+    End Sub
+
     ''' <summary>Waits until a condition read on the UI thread holds.</summary>
     Friend Function WaitUntil(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
         Dim until As Date = Now.AddSeconds(seconds)

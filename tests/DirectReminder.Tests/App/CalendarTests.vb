@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports DirectReminder
 Imports Xunit
@@ -24,10 +23,6 @@ Public Class CalendarTests
     Private Shared Function Cell(ByVal view As calendarView, ByVal index As Integer) As calendarDay
         Return CType(view.Controls.Find("CalendarDay" & (index + 1), True)(0), calendarDay)
     End Function
-
-    Private Shared Sub Raise(ByVal ctl As Control, ByVal name As String)
-        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, New Object() {EventArgs.Empty})
-    End Sub
 
     ' 2023: January starts on a Sunday, May Monday, August Tuesday, February Wednesday, June
     ' Thursday, September Friday, April Saturday.
@@ -95,8 +90,8 @@ Public Class CalendarTests
                                 End Sub
         closer.Start()
         ' The 1st of October 2023, a Sunday, is in the second row: lblDay8.
-        Raise(pop.MonthDays1.lblDay8, "OnMouseHover")
-        Raise(pop.MonthDays1.lblDay8, "OnClick")
+        AppHarness.Raise(pop.MonthDays1.lblDay8, "OnMouseHover", EventArgs.Empty)
+        AppHarness.Raise(pop.MonthDays1.lblDay8, "OnClick", EventArgs.Empty)
         closer.Stop()
 
         Assert.Equal(New Date(2023, 10, 1).ToShortDateString, editorDate)

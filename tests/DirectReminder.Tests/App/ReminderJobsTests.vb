@@ -1,5 +1,4 @@
 Imports System.Linq
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports DirectReminder
 Imports Xunit
@@ -12,16 +11,6 @@ Public Class ReminderJobsTests
     Public Sub New()
         TestEnv.Init()
     End Sub
-
-    ''' <summary>Raises a control's event as the user's mouse or key would (OnClick, OnMouseClick...).</summary>
-    Private Shared Sub Raise(ByVal ctl As Control, ByVal name As String, ByVal args As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {args.GetType()}, Nothing).Invoke(ctl, New Object() {args})
-    End Sub
-
-    ''' <summary>The data file's row of that participant, or Nothing.</summary>
-    Private Shared Function Row(ByVal f As frmDirectReminder, ByVal owner As String) As ProgramDS.ReminderRow
-        Return AppHarness.Ui(Function() f.ReminderTA.GetAllReminderRows().Rows.Cast(Of ProgramDS.ReminderRow).FirstOrDefault(Function(r) r.Participant = owner))
-    End Function
 
     ''' <summary>Shows the active reminders of every type, as a click on the type list's "Any Type".</summary>
     Private Shared Sub ShowAnyType(ByVal f As frmDirectReminder)
@@ -40,15 +29,6 @@ Public Class ReminderJobsTests
         AppHarness.Ui(Sub() f.DBReloadToolStripMenuItem.PerformClick())
         Return Row(f, owner)
     End Function
-
-    ''' <summary>Clicks the list's row of that participant.</summary>
-    Private Shared Sub SelectRow(ByVal f As frmDirectReminder, ByVal owner As String)
-        AppHarness.Ui(Sub()
-                          Dim item As ListViewItem = f.ReminderList.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = owner)
-                          item.Selected = True
-                          Raise(f.ReminderList, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                      End Sub)
-    End Sub
 
     Private Shared Function Unique(ByVal job As String) As String
         Return job & "-" & Guid.NewGuid().ToString("N").Substring(0, 8)

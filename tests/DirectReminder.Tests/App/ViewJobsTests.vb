@@ -1,5 +1,4 @@
 Imports System.Linq
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports DirectReminder
 Imports Xunit
@@ -11,11 +10,6 @@ Imports Xunit
 Public Class ViewJobsTests
     Public Sub New()
         TestEnv.Init()
-    End Sub
-
-    ''' <summary>Raises a control's protected On... event method, as the control does itself.</summary>
-    Private Shared Sub Raise(ByVal ctl As Control, ByVal name As String, ByVal e As EventArgs)
-        ctl.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {e.GetType()}, Nothing).Invoke(ctl, New Object() {e})
     End Sub
 
     Private Shared Function Unique(ByVal prefix As String) As String

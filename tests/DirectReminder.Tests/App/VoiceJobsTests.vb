@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Linq
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports DirectReminder
 Imports Xunit
@@ -43,19 +42,11 @@ Public Class VoiceJobsTests
         Return f.oCurConf.programLanguage.curLanguage
     End Function
 
-    Private Shared Sub Raise(ByVal ctl As Control, ByVal name As String)
-        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-    End Sub
-
     ''' <summary>A reminder of a new participant at that time; returns the participant.</summary>
     Private Shared Function NewRow(ByVal f As frmDirectReminder, ByVal job As String, ByVal d As Date, Optional ByVal onCell As Boolean = True) As String
         Dim owner As String = job & "-" & Guid.NewGuid().ToString("N").Substring(0, 8)
         AppHarness.Ui(Sub() f.ReminderTA.Insert("Any Type", owner, d.ToShortDateString, d.ToShortTimeString, 3, 3, onCell, False, "555" & New Random().Next(1000, 9999), True, "text of " & owner, Now.ToShortDateString, Now.ToShortTimeString, d.Day, d.Month, d.Year))
         Return owner
-    End Function
-
-    Private Shared Function Row(ByVal f As frmDirectReminder, ByVal owner As String) As ProgramDS.ReminderRow
-        Return AppHarness.Ui(Function() f.ReminderTA.GetAllReminderRows().Rows.Cast(Of ProgramDS.ReminderRow)().First(Function(r) r.Participant = owner))
     End Function
 
     ''' <summary>
@@ -73,21 +64,20 @@ Public Class VoiceJobsTests
     End Function
 
     ''' <summary>Shows the active reminders in the list and clicks the participant's row.</summary>
-    Private Shared Sub SelectRow(ByVal f As frmDirectReminder, ByVal owner As String)
+    Private Shared Sub ShowAndSelectRow(ByVal f As frmDirectReminder, ByVal owner As String)
         AppHarness.Ui(Sub()
                           If f.showCalendar Then f.displayCalendar.PerformClick()
                           f.oCurConf.curSelectedReminderType = Texts(f).anyType
                           f.refreshReminderTA()
-                          f.ReminderList.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = owner).Selected = True
-                          Raise(f.ReminderList, "OnMouseClick")
                       End Sub)
+        AppHarness.SelectRow(f, owner)
     End Sub
 
     <Fact>
     Public Sub PlayReadsTheSelectedReminderWithTheDefaultVoiceAndPlaysAgainAfterStop()
         Dim f As frmDirectReminder = AppHarness.Main()
         Dim owner As String = NewRow(f, "Play", Now.Date.AddDays(5).AddHours(9))
-        SelectRow(f, owner)
+        ShowAndSelectRow(f, owner)
         AppHarness.Ui(Sub() f.PlayReminder.PerformClick())
         Assert.True(AppHarness.WaitUntil(Function() Said("text of " & owner)))
         ' Load chose the first voice as the default, so the reading names it.
@@ -102,8 +92,8 @@ Public Class VoiceJobsTests
     Public Sub CallButtonDialsReadsTheReminderTakesTheKeysAndHangsUp()
         Dim f As frmDirectReminder = AppHarness.Main()
         Dim owner As String = NewRow(f, "Call", Now.Date.AddDays(5).AddHours(10))
-        Dim dialed As String = "MakeCall " & Row(f, owner).CellNumber
-        SelectRow(f, owner)
+        Dim dialed As String = "MakeCall " & AppHarness.Row(f, owner).CellNumber
+        ShowAndSelectRow(f, owner)
         ' 1 reads the reminder, 1 acknowledges it (for a listed reminder, a test).
         Environment.SetEnvironmentVariable("TAPIEX_KEYS", "11")
         AppHarness.Ui(Sub() f.CallReminder.PerformClick())
@@ -126,10 +116,10 @@ Public Class VoiceJobsTests
         Assert.True(AppHarness.WaitUntil(Function() f.MsgNotify.BalloonTipText = "text of " & owner & ".  "))
         Assert.True(AppHarness.WaitUntil(Function() Said(Texts(f).forTodayMsg & Now.ToShortDateString & ", text of " & owner)))
         ' A click on the balloon asks; Yes acknowledges, after a box with the reminder's time.
-        AppHarness.Post(Sub() Raise(Application.OpenForms.Cast(Of Form).First(Function(b) b.GetType().Name = "BalloonWindow"), "OnMouseDown"))
+        AppHarness.Post(Sub() AppHarness.Raise(Application.OpenForms.Cast(Of Form).First(Function(b) b.GetType().Name = "BalloonWindow"), "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
         Assert.Equal(Texts(f).toAcknowledgeQuestion, AppHarness.CloseMessageBox(DialogResult.Yes))
         AppHarness.CloseMessageBox()
-        Assert.True(AppHarness.WaitUntil(Function() Not Row(f, owner).Active))
+        Assert.True(AppHarness.WaitUntil(Function() Not AppHarness.Row(f, owner).Active))
         ' endCall, set off to hang up, would end the next test's call.
         Assert.True(AppHarness.WaitUntil(Function() Not f.endCall.Enabled))
     End Sub
@@ -146,12 +136,12 @@ Public Class VoiceJobsTests
         Dim f As frmDirectReminder = AppHarness.Main()
         Dim calling As Integer = f.oCurConf.CallingMinutes
         Dim owner As String = DueNow(f, True, keys)
-        Dim due As ProgramDS.ReminderRow = Row(f, owner)
+        Dim due As ProgramDS.ReminderRow = AppHarness.Row(f, owner)
         Try
             Assert.True(AppHarness.WaitUntil(Function() Said("MakeCall " & due.CellNumber)))
-            Assert.True(AppHarness.WaitUntil(Function() Row(f, owner).Hora <> due.Hora, 25))
-            Assert.Equal(Date.Parse(due.Hora).AddMinutes(minutes).ToShortTimeString, Row(f, owner).Hora)
-            Assert.True(Row(f, owner).Active)
+            Assert.True(AppHarness.WaitUntil(Function() AppHarness.Row(f, owner).Hora <> due.Hora, 25))
+            Assert.Equal(Date.Parse(due.Hora).AddMinutes(minutes).ToShortTimeString, AppHarness.Row(f, owner).Hora)
+            Assert.True(AppHarness.Row(f, owner).Active)
             ' After a key endCall hangs up; a call nobody answers has ended.
             If keys IsNot Nothing Then Assert.True(AppHarness.WaitUntil(Function() f.StatusBar.Text = Texts(f).callTerminated, 15))
         Finally
