@@ -894,10 +894,10 @@ Public Class calendarDay
                 Dim tries As String = DRForm.listTable.FindByReminderID(curSelectedID).Item("tries").ToString
                 Dim iLoop As String = DRForm.listTable.FindByReminderID(curSelectedID).Item("tryInterval").ToString
 
-                ' tries is stored as an enum member name. This scans values 0 to 5 for the
-                ' matching name; if none matches, theTries keeps its default.
+                ' tries is stored as the enum's value. This scans values 0 to 5 for the
+                ' matching number; if none matches, theTries keeps its default.
                 While index <= 5
-                    If [Enum].GetName(GetType(curConf.Tries), index) = tries Then
+                    If CStr(index) = tries Then
                         .theTries = index
                         Exit While
                     End If
@@ -906,7 +906,7 @@ Public Class calendarDay
                 ' Reset before the second scan, which covers values 0 to 9 of tryInterval.
                 index = 0
                 While index <= 9
-                    If [Enum].GetName(GetType(curConf.tryInterval), index) = iLoop Then
+                    If CStr(index) = iLoop Then
                         .Intervals = index
                         Exit While
                     End If

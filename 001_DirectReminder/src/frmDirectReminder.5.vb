@@ -421,10 +421,7 @@ Partial Public Class frmDirectReminder
                     'Yes->Acknowledge
                     If yes Then
                         If countDown Then
-                            ' The number spoken is the interval index passed to
-                            ' rescheduleInterval, which is the key pressed minus one for keys 1 to
-                            ' 5.
-                            inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 0 & oCurConf.programLanguage.curLanguage.nextReminder2
+                            inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 1 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
                             rescheduleInterval(0, False)
                             countDown = False
@@ -451,7 +448,7 @@ Partial Public Class frmDirectReminder
                     If yes Then
                         'yes is true
                         If countDown Then
-                            inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 1 & oCurConf.programLanguage.curLanguage.nextReminder2
+                            inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 2 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
                             rescheduleInterval(1, False)
                             countDown = False
@@ -475,7 +472,7 @@ Partial Public Class frmDirectReminder
                     'Reschedule
                     If yes Then
                         If countDown Then
-                            inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 2 & oCurConf.programLanguage.curLanguage.nextReminder2
+                            inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 3 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
                             rescheduleInterval(2, False)
                             countDown = False
@@ -502,7 +499,7 @@ Partial Public Class frmDirectReminder
                     If yes Then
                         If countDown Then
                             ' This branch keeps yes True, unlike keys 1, 2, 3 and 5 in the menu.
-                            inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 3 & oCurConf.programLanguage.curLanguage.nextReminder2
+                            inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 4 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
                             rescheduleInterval(3, False)
                             countDown = False
@@ -526,7 +523,7 @@ Partial Public Class frmDirectReminder
                     'Root
                     If yes Then
                         If countDown Then
-                            inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 4 & oCurConf.programLanguage.curLanguage.nextReminder2
+                            inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 5 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
                             rescheduleInterval(4, False)
                             countDown = False

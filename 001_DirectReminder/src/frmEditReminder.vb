@@ -124,10 +124,8 @@ Public Class frmEditReminder
                     cmdDate.Text = .laFecha
                     cmdTime.Text = .theTime
                     cbxReminderType.Text = .type
-                    ' Stored counts are 1-based. theTries = 3 selects index 2, and saving adds 1
-                    ' back.
-                    cbxTries.SelectedIndex = .theTries - 1
-                    cbxInterval.SelectedIndex = .Intervals - 1
+                    cbxTries.SelectedIndex = .theTries
+                    cbxInterval.SelectedIndex = .Intervals
                     chkByCell.Checked = .onCell
                     ' If either Parse throws, editMode is never set, so Save inserts a new row
                     ' instead of updating this one.
@@ -263,7 +261,7 @@ Public Class frmEditReminder
                             With dbTa
                                 ' The two Now values record when the row was written. reminderID
                                 ' picks the row to update.
-                                .updateReminderByID(cbxReminderType.Text, txtOwner.Text, myFecha, miForma, cbxTries.SelectedIndex + 1, cbxInterval.SelectedIndex + 1, chkByCell.Checked, chkEnableSMS.Checked, txtCellNumber.Text, True, txtReminder.Text, Now.ToShortDateString, Now.ToShortTimeString, aCurconf.selDate.Year, aCurconf.selDate.Month, aCurconf.selDate.Day, m_editRecord.reminderID)
+                                .updateReminderByID(cbxReminderType.Text, txtOwner.Text, myFecha, miForma, cbxTries.SelectedIndex, cbxInterval.SelectedIndex, chkByCell.Checked, chkEnableSMS.Checked, txtCellNumber.Text, True, txtReminder.Text, Now.ToShortDateString, Now.ToShortTimeString, aCurconf.selDate.Year, aCurconf.selDate.Month, aCurconf.selDate.Day, m_editRecord.reminderID)
                                 ' Reset so that, after clearBoxes, the next Save inserts a new
                                 ' reminder.
                                 editMode = False
@@ -273,7 +271,7 @@ Public Class frmEditReminder
                         Else
                             'insert new record
                             With dbTa
-                                .Insert(cbxReminderType.Text, txtOwner.Text, myFecha, miForma, cbxTries.SelectedIndex + 1, cbxInterval.SelectedIndex + 1, chkByCell.Checked, chkEnableSMS.Checked, txtCellNumber.Text, True, txtReminder.Text, Now.ToShortDateString, Now.ToShortTimeString, aCurconf.selDate.Day, aCurconf.selDate.Month, aCurconf.selDate.Year)
+                                .Insert(cbxReminderType.Text, txtOwner.Text, myFecha, miForma, cbxTries.SelectedIndex, cbxInterval.SelectedIndex, chkByCell.Checked, chkEnableSMS.Checked, txtCellNumber.Text, True, txtReminder.Text, Now.ToShortDateString, Now.ToShortTimeString, aCurconf.selDate.Day, aCurconf.selDate.Month, aCurconf.selDate.Year)
                                 VRForm.generalMessage(aCurconf.programLanguage.curLanguage.reminderAdded, _
                                                   aCurconf.programLanguage.curLanguage.editReminder, 1500, False, True)
                             End With

@@ -61,6 +61,8 @@ Public Class ReminderJobsTests
                           dlg.chkByCell.Checked = True
                           dlg.txtCellNumber.Text = "5551234"
                           dlg.txtReminder.Text = "buy milk " & owner
+                          dlg.cbxTries.SelectedIndex = 1
+                          dlg.cbxInterval.SelectedIndex = 0
                       End Sub)
         Dim time As String = AppHarness.Ui(Function() dlg.cmdTime.Text)
         SaveAndConfirm(dlg)
@@ -71,7 +73,9 @@ Public Class ReminderJobsTests
         Assert.Equal(day.ToShortDateString, r.laFecha)
         Assert.Equal(time, r.Hora)
         Assert.Equal("5551234", r.CellNumber)
-        Assert.True(AppHarness.Ui(Function() f.ReminderList.Items.Cast(Of ListViewItem).Any(Function(i) i.SubItems(1).Text = owner)))
+        Assert.Equal({curConf.Tries.Two, curConf.tryInterval.OneHour}, {CType(r.Tries, curConf.Tries), CType(r.TryInterval, curConf.tryInterval)})
+        Dim listed As ListViewItem = AppHarness.Ui(Function() f.ReminderList.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = owner))
+        Assert.Equal({"Two", "OneHour"}, AppHarness.Ui(Function() {listed.SubItems(4).Text, listed.SubItems(5).Text}))
     End Sub
 
     <Fact>
@@ -83,12 +87,15 @@ Public Class ReminderJobsTests
         AppHarness.Post(Sub() f.EditReminderToolStripMenuItem.PerformClick())
         Dim dlg As frmEditReminder = AppHarness.WaitFor(Of frmEditReminder)()
         Assert.Equal(before.Reminder, AppHarness.Ui(Function() dlg.txtReminder.Text))
+        ' The row's tries and interval (3, 3) are shown and saved as they are.
+        Assert.Equal({"Four", "FourHours"}, AppHarness.Ui(Function() {dlg.cbxTries.Text, dlg.cbxInterval.Text}))
         AppHarness.Ui(Sub() dlg.txtReminder.Text = "edited " & owner)
         SaveAndConfirm(dlg)
 
         Dim after As ProgramDS.ReminderRow = Row(f, owner)
         Assert.Equal(before.ReminderID, after.ReminderID)
         Assert.Equal("edited " & owner, after.Reminder)
+        Assert.Equal({before.Tries, before.TryInterval}, {after.Tries, after.TryInterval})
     End Sub
 
     <Fact>

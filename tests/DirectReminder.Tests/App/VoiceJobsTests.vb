@@ -126,11 +126,11 @@ Public Class VoiceJobsTests
 
     ''' <summary>
     ''' The call to the cell phone moves the reminder: key 2 (retry), a time chosen from the
-    ''' rescheduling menu (1 reads, 3 opens the menu, 2 is two hours), or nobody answering.
+    ''' rescheduling menu (1 reads, 3 opens the menu, 1 is one hour), or nobody answering.
     ''' </summary>
     <Theory>
     <InlineData("2", 10)>
-    <InlineData("132", 120)>
+    <InlineData("131", 60)>
     <InlineData(Nothing, 5)>
     Public Sub DueReminderCallsTheCellAndIsMovedOnRetryOrNoAnswer(ByVal keys As String, ByVal minutes As Integer)
         Dim f As frmDirectReminder = AppHarness.Main()
@@ -142,6 +142,8 @@ Public Class VoiceJobsTests
             Assert.True(AppHarness.WaitUntil(Function() AppHarness.Row(f, owner).Hora <> due.Hora, 25))
             Assert.Equal(Date.Parse(due.Hora).AddMinutes(minutes).ToShortTimeString, AppHarness.Row(f, owner).Hora)
             Assert.True(AppHarness.Row(f, owner).Active)
+            ' The menu's choice is said in the hours it set.
+            If minutes = 60 Then Assert.True(AppHarness.WaitUntil(Function() Said(Texts(f).nextReminder1 & 1 & Texts(f).nextReminder2)))
             ' After a key endCall hangs up; a call nobody answers has ended.
             If keys IsNot Nothing Then Assert.True(AppHarness.WaitUntil(Function() f.StatusBar.Text = Texts(f).callTerminated, 15))
         Finally
