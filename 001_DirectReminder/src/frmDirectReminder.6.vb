@@ -275,8 +275,8 @@ Partial Public Class frmDirectReminder
     ByVal e As System.EventArgs) Handles VoiceReminderToolStripMenuItem.Click
         Try
             VRNotify.Visible = False
-            Me.Show()
             Me.WindowState = FormWindowState.Normal
+            Me.Show()
         Catch ex As Exception
                 Dim tmp As Boolean = False
                 If tmp Then
@@ -330,8 +330,8 @@ Partial Public Class frmDirectReminder
             ' reminder for editing.
             If oCurConf.onNotifyDClick Then
                 VRNotify.Visible = False
-                Me.Show()
                 Me.WindowState = FormWindowState.Normal
+                Me.Show()
             Else
                 toEditReminder(emptyRecord)
             End If
