@@ -242,6 +242,8 @@ Public Class calendarDay
     ''' </summary>
     Private Sub dayNumberBox_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dayNumberBox.DragDrop
         Try
+            ' A day of another month takes no drop (Mono, unlike Windows, drops on a disabled cell).
+            If Not dayNumberBox.Tag Then Exit Sub
             ' The month popup exists only if a drag has already left a label. If hiding it fails,
             ' the error is ignored so the date change still takes place.
             Try

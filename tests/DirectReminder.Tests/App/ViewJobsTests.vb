@@ -173,6 +173,10 @@ Public Class ViewJobsTests
             Assert.Equal(DragDropEffects.Copy, drag.Effect)
             Ui(Sub() Raise(box, "OnDragDrop", drag))
             Assert.Equal(first.AddDays(19).ToShortDateString, DateOf(f, id))
+            ' A day of another month (a grey cell) takes no drop.
+            Dim grey As GroupBox = Ui(Function() f.CalendarView.Controls.Find("dayNumberBox", True).Cast(Of GroupBox).First(Function(b) Not CBool(b.Tag)))
+            Ui(Sub() Raise(grey, "OnDragDrop", drag))
+            Assert.Equal(first.AddDays(19).ToShortDateString, DateOf(f, id))
         Finally
             Ui(Sub() f.SwitchModesToolStripMenuItem.PerformClick())
         End Try
