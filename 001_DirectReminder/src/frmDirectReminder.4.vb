@@ -95,6 +95,7 @@ Partial Public Class frmDirectReminder
             ' shown on the UI thread once Load is done: Mono ties a control's window to the thread
             ' that first shows it, and a worker's window is never drawn.
             Control.CheckForIllegalCrossThreadCalls = False
+            lblSelectedDate.Text = Now.ToLongDateString
             BeginInvoke(New MethodInvoker(AddressOf interfaceView))
             changeLanguageThread = New Threading.Thread(AddressOf changeLanguage)
             changeLanguageThread.Start()
