@@ -43,11 +43,13 @@ Public Class frmAboutBox
     End Sub
 
     ''' <summary>
-    ''' Shows the licence text (EULA.txt, which licenseReader writes into the program folder).
+    ''' Shows the licence text (EULA.txt), which licenseReader writes into the program folder in
+    ''' the program's language, run first and waited for as the Help items do.
     ''' </summary>
     Private Sub cmdLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLicense.Click
         Dim license As New frmLicense
         Try
+            Shell(System.IO.Directory.GetCurrentDirectory & "\licenseReader.exe", AppWinStyle.Hide, True)
             license.StartPosition = FormStartPosition.CenterParent
             license.ShowDialog(Me)
         Catch ex As Exception

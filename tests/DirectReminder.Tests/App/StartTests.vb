@@ -82,7 +82,10 @@ Public Class StartTests
     Public Sub HelpAboutSpeaksTheProgramsLanguageAndItsLicenseButtonShowsTheEula()
         Dim f As frmDirectReminder = AppHarness.Main()
         Dim folder As String = TestEnv.NewFolder(), startFolder As String = Directory.GetCurrentDirectory()
-        File.WriteAllText(Path.Combine(folder, "EULA.txt"), "The licence text.")
+        ' A fresh install: licenseReader and its libraries, no EULA.txt yet.
+        For Each file As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "System.*.dll").Concat({Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "licenseReader.exe")})
+            IO.File.Copy(file, Path.Combine(folder, Path.GetFileName(file)))
+        Next
         Try
             Directory.SetCurrentDirectory(folder)
             AppHarness.Ui(Sub() f.oCurConf.curLanguage = language.Language.Español)
@@ -91,7 +94,7 @@ Public Class StartTests
             Assert.Equal(Spanish().licenseBnt, AppHarness.Ui(Function() about.cmdLicense.Text))
             AppHarness.Post(Sub() about.cmdLicense.PerformClick())
             Dim license As frmLicense = AppHarness.WaitFor(Of frmLicense)()
-            Assert.Equal("The licence text.", AppHarness.Ui(Function() license.txtlicense.Text))
+            Assert.Contains("Contrato de licencia", AppHarness.Ui(Function() license.txtlicense.Text))
             AppHarness.Ui(Sub() license.Close())
             AppHarness.Ui(Sub() about.cmdClose.PerformClick())
         Finally
