@@ -397,9 +397,13 @@ Partial Public Class frmDirectReminder
                 ' Minimizing hides the form to the tray. Any other size change snapshots the
                 ' bounds for restoreState.
                 If (Me.WindowState = FormWindowState.Minimized) Then
-                    Me.Hide()
-                    VRNotify.Visible = True
-                    generalMessage(Application.ProductName & oCurConf.programLanguage.curLanguage.minimizePrompt, oCurConf.programLanguage.curLanguage.minmizeTitle, 300, False, False)
+                    ' A restore from the tray shows the window before it hides the icon: on Mono,
+                    ' Show raises SizeChanged while the window still reads Minimized.
+                    If VRNotify.Visible = False Then
+                        Me.Hide()
+                        VRNotify.Visible = True
+                        generalMessage(Application.ProductName & oCurConf.programLanguage.curLanguage.minimizePrompt, oCurConf.programLanguage.curLanguage.minmizeTitle, 300, False, False)
+                    End If
                 Else
                     restoreState = False
                 End If

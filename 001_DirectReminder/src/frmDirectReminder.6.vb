@@ -274,9 +274,9 @@ Partial Public Class frmDirectReminder
     Private Sub VoiceReminderToolStripMenuItem_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles VoiceReminderToolStripMenuItem.Click
         Try
-            VRNotify.Visible = False
             Me.WindowState = FormWindowState.Normal
             Me.Show()
+            VRNotify.Visible = False
         Catch ex As Exception
                 Dim tmp As Boolean = False
                 If tmp Then
@@ -329,9 +329,9 @@ Partial Public Class frmDirectReminder
             ' onNotifyDClick decides whether a double click restores the window or opens an empty
             ' reminder for editing.
             If oCurConf.onNotifyDClick Then
-                VRNotify.Visible = False
                 Me.WindowState = FormWindowState.Normal
                 Me.Show()
+                VRNotify.Visible = False
             Else
                 toEditReminder(emptyRecord)
             End If
