@@ -59,21 +59,25 @@ Public Class RegistrationTests
 
     <Fact>
     Public Sub TrialEndsAfterItsDaysAndOnAFutureDate()
-        Credentials().DeleteValue("TrialStart", False)
-        Try
-            Assert.False(curConf.trialOver())
-            Assert.Equal(Today.ToString("yyyy-MM-dd"), Credentials().GetValue("TrialStart"))
+        ' On the running program's UI thread, where its own licence check (tmrDuration) runs: that
+        ' check never reads the ended trials set here, which would end the program.
+        AppHarness.Main()
+        AppHarness.Ui(Sub()
+                          Credentials().DeleteValue("TrialStart", False)
+                          Try
+                              Assert.False(curConf.trialOver())
+                              Assert.Equal(Today.ToString("yyyy-MM-dd"), Credentials().GetValue("TrialStart"))
 
-            Credentials().SetValue("TrialStart", Today.AddDays(-29).ToString("yyyy-MM-dd"))
-            Assert.False(curConf.trialOver())
-            Credentials().SetValue("TrialStart", Today.AddDays(-30).ToString("yyyy-MM-dd"))
-            Assert.True(curConf.trialOver())
-            Credentials().SetValue("TrialStart", Today.AddDays(1).ToString("yyyy-MM-dd"))
-            Assert.True(curConf.trialOver())
-        Finally
-            ' An ended trial would end the running program at its next check (tmrDuration).
-            Credentials().SetValue("TrialStart", Today.ToString("yyyy-MM-dd"))
-        End Try
+                              Credentials().SetValue("TrialStart", Today.AddDays(-29).ToString("yyyy-MM-dd"))
+                              Assert.False(curConf.trialOver())
+                              Credentials().SetValue("TrialStart", Today.AddDays(-30).ToString("yyyy-MM-dd"))
+                              Assert.True(curConf.trialOver())
+                              Credentials().SetValue("TrialStart", Today.AddDays(1).ToString("yyyy-MM-dd"))
+                              Assert.True(curConf.trialOver())
+                          Finally
+                              Credentials().SetValue("TrialStart", Today.ToString("yyyy-MM-dd"))
+                          End Try
+                      End Sub)
     End Sub
 
     ' Opened anew each time: on Mono, closing any handle of a key makes the others unusable.
