@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Linq
 Imports Xunit
 
 ' The tests share Shared state of the programs (settings, registry, timers): one at a time.
@@ -27,4 +28,28 @@ Friend Module TestEnv
         Directory.CreateDirectory(dir)
         Return dir
     End Function
+
+    ''' <summary>The visible windows of this display whose name fits.</summary>
+    Friend Function Windows(ByVal name As String) As String()
+        Using p As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name """ & name & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim found As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return found.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+        End Using
+    End Function
+
+    ''' <summary>A window whose name fits that was not there before (waiting up to 40 s).</summary>
+    Friend Function NewWindow(ByVal name As String, ByVal before() As String) As String
+        Dim until As Date = Now.AddSeconds(40)
+        Do
+            Dim found As String = Windows(name).Except(before).FirstOrDefault()
+            If found IsNot Nothing Or Now > until Then Return found
+            Threading.Thread.Sleep(200)
+        Loop
+    End Function
+
+    ''' <summary>Presses Return in that window (a message box's OK).</summary>
+    Friend Sub PressReturn(ByVal window As String)
+        Process.Start("xdotool", "windowfocus --sync " & window & " key Return").WaitForExit()
+    End Sub
 End Module

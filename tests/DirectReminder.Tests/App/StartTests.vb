@@ -13,25 +13,6 @@ Public Class StartTests
         TestEnv.Init()
     End Sub
 
-    ''' <summary>The visible windows of this display whose name fits.</summary>
-    Private Shared Function Windows(ByVal name As String) As String()
-        Using p As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name """ & name & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim found As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return found.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-        End Using
-    End Function
-
-    ''' <summary>A window whose name fits that was not there before (waiting up to 40 s).</summary>
-    Private Shared Function NewWindow(ByVal name As String, ByVal before() As String) As String
-        Dim until As Date = Now.AddSeconds(40)
-        Do
-            Dim found As String = Windows(name).Except(before).FirstOrDefault()
-            If found IsNot Nothing Or Now > until Then Return found
-            Threading.Thread.Sleep(200)
-        Loop
-    End Function
-
     Private Shared Function StartProgram() As Process
         Dim info As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DirectReminder.exe") & """")
         info.UseShellExecute = False
@@ -40,30 +21,36 @@ Public Class StartTests
     End Function
 
     <Fact>
-    Public Sub StartShowsTheMainWindowAndMarksItsInstanceSoTheNextStartIsRefused()
+    Public Sub StartIsRefusedWhileAnInstanceRunsAndShowsTheMainWindowAfterOneWasKilled()
         ' Its own program folder, the harness's named again afterwards.
         Dim harnessFolder As Object = Registry.LocalMachine.CreateSubKey("SOFTWARE\" & curConf.getCorpAppName & "\Program").GetValue("progDirectory")
         AppHarness.NewProgramFolder()
-        chkInstance.endInstance()
         Dim mains() As String = Windows("Voice Edition$"), boxes() As String = Windows("^DirectReminder$")
-        Dim first As Process = StartProgram()
-        Try
-            Assert.NotNull(NewWindow("Voice Edition$", mains))
-        Finally
-            ' Killed, so its mark stays, as while a start is still running.
-            first.Kill()
-        End Try
-        Dim second As Process = StartProgram()
+        ' This process marks itself as the running instance, as a start does.
+        chkInstance.instancetiate()
+        Dim refused As Process = StartProgram(), first As Process = Nothing, second As Process = Nothing
         Try
             ' chkInstance's message box, captioned with the program's name, and no main window; OK
             ' ends that start.
             Dim box As String = NewWindow("^DirectReminder$", boxes)
             Assert.NotNull(box)
             Assert.Empty(Windows("Voice Edition$").Except(mains))
-            Process.Start("xdotool", "windowfocus --sync " & box & " key Return").WaitForExit()
-            Assert.True(second.WaitForExit(20000))
+            PressReturn(box)
+            Assert.True(refused.WaitForExit(20000))
+
+            ' A start killed (as in a crash) leaves its mark, naming a process that is gone: the
+            ' next start runs.
+            chkInstance.endInstance()
+            first = StartProgram()
+            Assert.NotNull(NewWindow("Voice Edition$", mains))
+            first.Kill()
+            first.WaitForExit()
+            second = StartProgram()
+            Assert.NotNull(NewWindow("Voice Edition$", Windows("Voice Edition$")))
         Finally
-            If Not second.HasExited Then second.Kill()
+            For Each p As Process In {refused, first, second}
+                If p IsNot Nothing AndAlso Not p.HasExited Then p.Kill()
+            Next
             chkInstance.endInstance()
             If harnessFolder IsNot Nothing Then Registry.LocalMachine.CreateSubKey("SOFTWARE\" & curConf.getCorpAppName & "\Program").SetValue("progDirectory", harnessFolder)
         End Try
