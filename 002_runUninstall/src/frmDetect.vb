@@ -27,13 +27,15 @@ Public Class frmDetect
         Dim dirKey As RegistryKey = Nothing
         Try
             dirKey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
-            dirKey.CreateSubKey("Lorsalin\DirectReminder\Program")
+            dirKey.CreateSubKey("Lorsalin\DirectReminder\Program").Close()
+            dirKey.Close()
             dirKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Lorsalin\DirectReminder\Program", True)
             curDir = CStr(dirKey.GetValue("progDirectory", curDir))
             dirKey.Close()
             Return True
 
         Catch ex As Exception
+            If dirKey IsNot Nothing Then dirKey.Close()
             ' Also True on failure, so the copy falls back to the working directory.
             Return True
         End Try
@@ -57,7 +59,10 @@ Public Class frmDetect
                 tmrUninstall.Enabled = True
             End If
         Catch ex As Exception
-
+            ' Nothing can be uninstalled (no uninstaller, or no access): the user is told, and
+            ' this hidden process ends.
+            MsgBox(ex.Message)
+            tmrEnd.Enabled = True
         End Try
 
     End Sub
@@ -77,7 +82,7 @@ Public Class frmDetect
             tmrEnd.Enabled = True
         Else
             ' The copy is still missing, so copying again re-arms the timer and this retries every
-            ' 1.5 s.
+            ' 1.5 s, or ends this process if the copy fails.
             copyFile()
         End If
 

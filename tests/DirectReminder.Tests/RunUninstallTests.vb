@@ -32,4 +32,24 @@ Public Class RunUninstallTests
         Assert.True(File.Exists(copy))
         Assert.False(File.Exists(original))
     End Sub
+
+    <Fact>
+    Public Sub WithoutAnUninstallerItSaysSoAndEnds()
+        Registry.LocalMachine.CreateSubKey("SOFTWARE\Lorsalin\DirectReminder\Program").SetValue("progDirectory", TestEnv.NewFolder())
+        Dim info As New ProcessStartInfo("mono", """" & GetType(runUninstall.frmDetect).Assembly.Location & """") With {.UseShellExecute = False}
+        ' A Temp of its own, with no copy from another run.
+        info.EnvironmentVariables("XDG_DATA_HOME") = Path.Combine(TestEnv.NewFolder(), "share")
+        info.EnvironmentVariables("MONO_IOMAP") = "all"
+        Dim boxes() As String = Windows("^runUninstall$")
+        Using run As Process = Process.Start(info)
+            Try
+                Dim box As String = NewWindow("^runUninstall$", boxes)
+                Assert.NotNull(box)
+                PressReturn(box)
+                Assert.True(run.WaitForExit(20000))
+            Finally
+                If Not run.HasExited Then run.Kill()
+            End Try
+        End Using
+    End Sub
 End Class
