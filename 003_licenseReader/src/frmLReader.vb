@@ -31,16 +31,17 @@ Public Class frmLReader
             key = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
             ' Creating the key first lets the read-only open below find it; this needs write
             ' access to HKLM.
-            key.CreateSubKey(getCorpAppName & "\Settings\Reminders")
+            key.CreateSubKey(getCorpAppName & "\Settings\Reminders").Close()
+            key.Close()
 
             key = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & getCorpAppName & "\Settings\Reminders", False)
             ' With no "language" value, English is kept; a stored number is cast straight to
-            ' Language.
+            ' Language. French and German have no texts of their own: they get the English ones.
             curLanguage = CType(key.GetValue("language", curLanguage), Language)
             key.Close()
 
             Select Case curLanguage
-                Case Language.English
+                Case Language.English, Language.French, Language.German
                     ' Files go to the current directory and replace existing copies.
                     System.IO.File.WriteAllText(Directory.GetCurrentDirectory & "\EULA.txt", My.Resources.EULA)
                     System.IO.File.WriteAllBytes(Directory.GetCurrentDirectory & "\DirectReminderHelp.chm", My.Resources.DirectReminderHelp)
@@ -56,6 +57,9 @@ Public Class frmLReader
             ' Closing the main form ends the application.
             Me.Close()
         Catch ex As Exception
+            ' On a failure (no rights to HKLM, a file that cannot be written) the program still
+            ' ends.
+            Me.Close()
         End Try
     End Sub
 End Class

@@ -11,8 +11,13 @@ Public Class LicenseReaderTests
     <Theory>
     <InlineData(0, "End User License Agreement", "DirectReminderHelp", "Purchase")>
     <InlineData(1, "Contrato de licencia", "DirectReminderHSpa", "purchaseSpa")>
+    <InlineData(2, "End User License Agreement", "DirectReminderHelp", "Purchase")>
     Public Sub WritesFilesOfTheLanguage(language As Integer, eula As String, help As String, purchase As String)
-        Registry.LocalMachine.CreateSubKey("SOFTWARE\LorsaLin\DirectReminder\Settings\Reminders").SetValue("language", language, RegistryValueKind.DWord)
+        ' The program's own setting, which the other tests' starts read: put back afterwards
+        ' (missing, it is English).
+        Const settings As String = "SOFTWARE\LorsaLin\DirectReminder\Settings\Reminders"
+        Dim before As Object = Registry.LocalMachine.CreateSubKey(settings).GetValue("language", 0)
+        Registry.LocalMachine.CreateSubKey(settings).SetValue("language", language, RegistryValueKind.DWord)
         Dim dir As String = TestEnv.NewFolder()
         Dim oldDir As String = Directory.GetCurrentDirectory()
         Directory.SetCurrentDirectory(dir)
@@ -22,6 +27,7 @@ Public Class LicenseReaderTests
             End Using
         Finally
             Directory.SetCurrentDirectory(oldDir)
+            Registry.LocalMachine.CreateSubKey(settings).SetValue("language", before)
         End Try
 
         Dim resources As New Resources.ResourceManager("licenseReader.Resources", GetType(licenseReader.frmLReader).Assembly)
