@@ -59,10 +59,6 @@ Partial Public Class MonthDays
             fieldArr(40) = lblDay41
             fieldArr(41) = lblDay42
 
-            ' Releases the thread reference once the array is filled.
-            fieldArrThread.Interrupt()
-            fieldArrThread = Nothing
-
 
         Catch ex As Exception
 
@@ -122,9 +118,6 @@ Partial Public Class MonthDays
                 fieldArr(initialWeekDayIndex).Enabled = False
                 initialWeekDayIndex += 1
             End While
-
-            prepareMonthThread.Interrupt()
-            prepareMonthThread = Nothing
 
         Catch ex As Exception
 

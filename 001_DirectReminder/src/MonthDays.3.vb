@@ -20,8 +20,7 @@ Partial Public Class MonthDays
 
 #Region "Display Functions"
     ''' <summary>
-    ''' Runs on proccessDaysThread, which displayMonth starts, so it finishes after displayMonth has
-    ''' already returned.
+    ''' Runs as part of displayMonth, on the UI thread that owns the labels it fills.
     ''' </summary>
     Private Sub proccessDays()
         Try
@@ -52,44 +51,37 @@ Partial Public Class MonthDays
                             indexforward = 0
                             indexBackward = 0
                             initialWeekDayIndex = 1
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 1
                             indexforward = 0
                             indexBackward = 6
                             initialWeekDayIndex = 7
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 2
                             indexforward = 0
                             indexBackward = 5
                             initialWeekDayIndex = 6
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 3
                             indexforward = 0
                             indexBackward = 4
                             initialWeekDayIndex = 5
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 4
                             indexforward = 0
                             indexBackward = 3
                             initialWeekDayIndex = 4
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 5
                             indexforward = 0
                             indexBackward = 2
                             initialWeekDayIndex = 3
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 6
                             indexforward = 0
                             indexBackward = 1
                             initialWeekDayIndex = 2
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                     End Select
                 End With
             Else
@@ -102,65 +94,53 @@ Partial Public Class MonthDays
                             indexforward = 0
                             indexBackward = 0
                             initialWeekDayIndex = 1
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 0
                             indexforward = 0
                             indexBackward = 6
                             initialWeekDayIndex = 7
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 6
                             indexforward = 0
                             indexBackward = 5
                             initialWeekDayIndex = 6
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 5
                             indexforward = 0
                             indexBackward = 4
                             initialWeekDayIndex = 5
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 4
                             indexforward = 0
                             indexBackward = 3
                             initialWeekDayIndex = 4
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 3
                             indexforward = 0
                             indexBackward = 2
                             initialWeekDayIndex = 3
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                         Case 2
                             indexforward = 0
                             indexBackward = 1
                             initialWeekDayIndex = 2
-                            prepareMonthThread = New Thread(AddressOf prepareMonth)
-                            prepareMonthThread.Start()
+                            prepareMonth()
                     End Select
                 End With
             End If
-            ' Reached only when nothing above throws. On an exception the Catch leaves
-            ' proccessDaysThread set.
-            proccessDaysThread.Interrupt()
-            proccessDaysThread = Nothing
         Catch ex As Exception
         End Try
     End Sub
 
     ''' <summary>
-    ''' Returns at once, and the grid is filled in later by the worker thread. A second call before
-    ''' that worker finishes replaces curFecha, which the earlier worker is still reading.
+    ''' Fills the grid before it returns, on the caller's thread (the UI thread that owns the
+    ''' labels), so a second call finds the first one done.
     ''' </summary>
     Public Sub displayMonth(ByVal sentDate As Date)
         Try
             curFecha = sentDate
 
-            proccessDaysThread = New Thread(AddressOf proccessDays)
-            proccessDaysThread.Start()
+            proccessDays()
 
         Catch ex As Exception
         End Try
@@ -173,11 +153,8 @@ Partial Public Class MonthDays
             ' This call is required by the Windows Form Designer.
             InitializeComponent()
 
-            'set controls on form
-            fieldArrThread = New Threading.Thread(AddressOf initializeFields)
-            ' initializeFields runs on its own thread, so the constructor can return before it
-            ' finishes. This Try only covers starting the thread, not exceptions thrown inside it.
-            fieldArrThread.Start()
+            'set controls on form, before any displayMonth needs them
+            initializeFields()
         Catch ex As Exception
         End Try
 
@@ -187,11 +164,11 @@ Partial Public Class MonthDays
 
     Private Sub lblDay1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay1.DragDrop
         Try
-            ' The string is built in month/day/year order, but Date.Parse reads it with the
-            ' current culture, and ToShortDateString formats the result the same way. The drag
-            ' text must convert with CInt to the reminder's number. If the label text or the
-            ' payload does not parse, the Catch ends the drop with nothing changed.
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay1.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            ' The date is made from curFecha's year and month and the label's day, and
+            ' ToShortDateString writes it in the current culture. The drag text must convert with
+            ' CInt to the reminder's number. If the label text or the payload does not convert,
+            ' the Catch ends the drop with nothing changed.
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay1.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             ' The refresh comes after changeDate so the list shows the moved reminder.
             Me.DRForm.refreshReminderTA()
             ' Hide comes last, so if wrapper is Nothing the date change and the refresh have still
@@ -218,7 +195,7 @@ Partial Public Class MonthDays
     Private Sub lblDay2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay2.DragDrop
         Try
             ' Same as lblDay1_DragDrop except for the label whose Text supplies the day.
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay2.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay2.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception
@@ -238,7 +215,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay3_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay3.DragDrop
         Try
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay3.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay3.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception
@@ -257,7 +234,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay4_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay4.DragDrop
         Try
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay4.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay4.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception
@@ -276,7 +253,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay5_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay5.DragDrop
         Try
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay5.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay5.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception
@@ -295,7 +272,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay6_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay6.DragDrop
         Try
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay6.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay6.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception
@@ -314,7 +291,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay7_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay7.DragDrop
         Try
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay7.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay7.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception
@@ -333,7 +310,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay8_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay8.DragDrop
         Try
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay8.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay8.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception
@@ -352,7 +329,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay9_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay9.DragDrop
         Try
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay9.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay9.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception
@@ -371,7 +348,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay10_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay10.DragDrop
         Try
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay10.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay10.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception
@@ -390,7 +367,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay11_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay11.DragDrop
         Try
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay11.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay11.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception
@@ -409,7 +386,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay12_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay12.DragDrop
         Try
-            Me.DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay12.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            Me.DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay12.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             Me.DRForm.refreshReminderTA()
             Me.wrapper.Hide()
         Catch ex As Exception

@@ -5,15 +5,14 @@ Partial Public Class MonthDays
 
     Private Sub lblDay13_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay13.DragDrop
         ' Every exception from the three steps is caught here and no message appears. Dragged text
-        ' that CInt cannot convert, a DRForm or wrapper left as Nothing, or a date that will not
-        ' parse all end in this Catch. If the failure comes before Hide, the reminder list is not
+        ' that CInt cannot convert, a DRForm or wrapper left as Nothing, or a label with no day
+        ' of the month all end in this Catch. If the failure comes before Hide, the reminder list is not
         ' reloaded and the popup stays open.
         Try
-            ' The date text is built month first, so Date.Parse under the current culture must
-            ' read month before day. For example, month 3 and a label showing 15 give "3/15/"
-            ' followed by the year. Only Month and Year of curFecha are used. The day comes from
-            ' the label's Text, not from its name.
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay13.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            ' The date is made from curFecha's year and month and the label's day, whatever the
+            ' culture's date order: month 3 and a label showing 15 give March 15. Only Month and
+            ' Year of curFecha are used. The day comes from the label's Text, not from its name.
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay13.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             ' The list is reloaded only after changeDate, so it shows the new day. Hide comes last
             ' so that a failure in either earlier step leaves the calendar visible.
             DRForm.refreshReminderTA()
@@ -54,7 +53,7 @@ Partial Public Class MonthDays
     ''' </summary>
     Private Sub lblDay14_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay14.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay14.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay14.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -85,7 +84,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay15_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay15.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay15.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay15.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -113,7 +112,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay16_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay16.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay16.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay16.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -141,12 +140,12 @@ Partial Public Class MonthDays
     End Sub
 
     ''' <summary>
-    ''' The day comes from lblDay17.Text. If that text holds no valid day for the month, Date.Parse
+    ''' The day comes from lblDay17.Text. If that text holds no valid day for the month, New Date
     ''' throws and the reminder is left unchanged.
     ''' </summary>
     Private Sub lblDay17_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay17.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay17.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay17.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -175,7 +174,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay18_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay18.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay18.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay18.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -203,7 +202,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay19_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay19.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay19.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay19.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -231,7 +230,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay20_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay20.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay20.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay20.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -259,7 +258,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay21_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay21.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay21.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay21.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -287,7 +286,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay22_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay22.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay22.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay22.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -315,7 +314,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay23_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay23.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay23.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay23.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -343,7 +342,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay24_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay24.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay24.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay24.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -371,7 +370,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay25_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay25.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay25.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay25.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -399,7 +398,7 @@ Partial Public Class MonthDays
 
     Private Sub lblDay26_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay26.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay26.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay26.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception
@@ -431,7 +430,7 @@ Partial Public Class MonthDays
     ''' </summary>
     Private Sub lblDay27_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay27.DragDrop
         Try
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month & "/" & lblDay27.Text & "/" & curFecha.Year).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay27.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
         Catch ex As Exception

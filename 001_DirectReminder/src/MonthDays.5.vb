@@ -6,15 +6,15 @@ Partial Public Class MonthDays
     'frmDirectReminder as the main that launches the MonthDays component is always referred to as DRForm.
 
     ''' <summary>
-    ''' The drop date is built as month/day/year from curFecha and the label text. For example,
-    ''' month 3, label "28" and year 2024 give "3/28/2024", and Date.Parse reads it in the current
-    ''' culture's date order. The dropped text must convert with CInt. Any exception in this handler
-    ''' is swallowed, so nothing is saved, refreshed or hidden.
+    ''' The drop date is made from curFecha's year and month and the label's day: month 3, label
+    ''' "28" and year 2024 give March 28, 2024, written in the current culture's short form. The
+    ''' dropped text must convert with CInt. Any exception in this handler is swallowed, so nothing
+    ''' is saved, refreshed or hidden.
     ''' </summary>
     Private Sub lblDay28_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay28.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay28.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay28.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             ' This runs only after changeDate returns, so the refresh happens after the new date
             ' is saved.
             DRForm.refreshReminderTA()
@@ -48,7 +48,7 @@ Partial Public Class MonthDays
     Private Sub lblDay29_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay29.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay29.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay29.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -70,7 +70,7 @@ Partial Public Class MonthDays
     Private Sub lblDay30_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay30.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay30.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay30.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -92,7 +92,7 @@ Partial Public Class MonthDays
     Private Sub lblDay31_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay31.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay31.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay31.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -114,7 +114,7 @@ Partial Public Class MonthDays
     Private Sub lblDay32_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay32.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay32.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay32.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -136,7 +136,7 @@ Partial Public Class MonthDays
     Private Sub lblDay33_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay33.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay33.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay33.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -158,7 +158,7 @@ Partial Public Class MonthDays
     Private Sub lblDay34_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay34.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay34.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay34.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -180,7 +180,7 @@ Partial Public Class MonthDays
     Private Sub lblDay35_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay35.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay35.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay35.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -202,7 +202,7 @@ Partial Public Class MonthDays
     Private Sub lblDay36_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay36.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay36.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay36.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -224,7 +224,7 @@ Partial Public Class MonthDays
     Private Sub lblDay37_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay37.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay37.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay37.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -246,7 +246,7 @@ Partial Public Class MonthDays
     Private Sub lblDay38_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay38.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay38.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay38.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -268,7 +268,7 @@ Partial Public Class MonthDays
     Private Sub lblDay39_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay39.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay39.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay39.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -290,7 +290,7 @@ Partial Public Class MonthDays
     Private Sub lblDay40_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay40.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay40.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay40.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -312,7 +312,7 @@ Partial Public Class MonthDays
     Private Sub lblDay41_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay41.DragDrop
         Try
             'save the change in DB
-            DRForm.ReminderTA.changeDate(Date.Parse(curFecha.Month.ToString & "/" & lblDay41.Text & "/" & curFecha.Year.ToString).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
+            DRForm.ReminderTA.changeDate(New Date(curFecha.Year, curFecha.Month, CInt(lblDay41.Text)).ToShortDateString, CInt(e.Data.GetData(DataFormats.Text).ToString))
             DRForm.refreshReminderTA()
             wrapper.Hide()
 
@@ -346,7 +346,7 @@ Partial Public Class MonthDays
             fieldArr(selectedIndex).ForeColor = lblForeColor
             fieldArr(selectedIndex).BackColor = lblBackColor
             ' This is set before the new label is coloured. If colouring fails, selectedIndex
-            ' still holds newIndex, and the click handlers read it.
+            ' still holds newIndex, and the next highlight restores that label.
             selectedIndex = newIndex
             fieldArr(selectedIndex).ForeColor = Color.AliceBlue
             fieldArr(selectedIndex).BackColor = Color.DarkOrange
@@ -360,8 +360,8 @@ Partial Public Class MonthDays
     End Function
 
     ''' <summary>
-    ''' inday is a label's day-of-month text. It is joined with curFecha's month and year in the
-    ''' same month/day/year form as a drop.
+    ''' inday is a label's day-of-month text. It makes a date with curFecha's month and year, as a
+    ''' drop does.
     ''' </summary>
     Private Sub addRec(ByVal inday As String)
         Try
@@ -371,11 +371,12 @@ Partial Public Class MonthDays
             Dim rForm As New frmEditReminder(DRForm, newRec)
             ' selDate and fromCalendar are set after the editor form is constructed but before it
             ' is shown.
-            DRForm.oCurConf.selDate = Date.Parse(curFecha.Month.ToString() & "/" & inday & "/" & curFecha.Year.ToString)
+            DRForm.oCurConf.selDate = New Date(curFecha.Year, curFecha.Month, CInt(inday))
             DRForm.oCurConf.fromCalendar = True
 
             ' ShowDialog is modal, so the lines below run only after the editor closes.
             rForm.ShowDialog()
+            rForm.Dispose()
             newRec = Nothing
             ' The month view hides only after the editor closes. If anything above throws, it
             ' stays open.
@@ -385,20 +386,19 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay1.Click
-        ' The day comes from the label last highlighted through selectedIndex, not from sender. A
-        ' click therefore opens the date of whichever label resetColor most recently selected.
-        addRec(fieldArr(selectedIndex).Text)
+        ' The day comes from the label clicked, whichever label the pointer last rested on.
+        addRec(lblDay1.Text)
     End Sub
 
     ''' <summary>
-    ''' Hover sets selectedIndex, which the matching Click handler uses; lblDay1 is index 0.
+    ''' Hover highlights the label through selectedIndex; lblDay1 is index 0.
     ''' </summary>
     Private Sub lblDay1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay1.MouseHover
         resetColor(0)
     End Sub
 
     Private Sub lblDay2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay2.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay2.Text)
     End Sub
 
     Private Sub lblDay2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay2.MouseHover
@@ -406,7 +406,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay3.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay3.Text)
     End Sub
 
     Private Sub lblDay3_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay3.MouseHover
@@ -414,7 +414,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay4.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay4.Text)
     End Sub
 
     Private Sub lblDay4_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay4.MouseHover
@@ -422,7 +422,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay5.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay5.Text)
     End Sub
 
     Private Sub lblDay5_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay5.MouseHover
@@ -430,7 +430,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay6.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay6.Text)
     End Sub
 
     Private Sub lblDay6_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay6.MouseHover
@@ -438,7 +438,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay7.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay7.Text)
     End Sub
 
     Private Sub lblDay7_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay7.MouseHover
@@ -446,7 +446,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay8.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay8.Text)
     End Sub
 
     Private Sub lblDay8_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay8.MouseHover
@@ -454,7 +454,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay9.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay9.Text)
     End Sub
 
     Private Sub lblDay9_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay9.MouseHover
@@ -462,7 +462,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay10.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay10.Text)
     End Sub
 
     Private Sub lblDay10_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay10.MouseHover
@@ -470,7 +470,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay11.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay11.Text)
     End Sub
 
     Private Sub lblDay11_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay11.MouseHover
@@ -478,7 +478,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay12.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay12.Text)
     End Sub
 
     Private Sub lblDay12_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay12.MouseHover
@@ -486,7 +486,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay13.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay13.Text)
     End Sub
 
     Private Sub lblDay13_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay13.MouseHover
@@ -494,7 +494,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay14.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay14.Text)
     End Sub
 
     Private Sub lblDay14_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay14.MouseHover
@@ -502,7 +502,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay15.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay15.Text)
     End Sub
 
     Private Sub lblDay15_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay15.MouseHover
@@ -510,7 +510,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay16_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay16.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay16.Text)
     End Sub
 
     Private Sub lblDay16_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay16.MouseHover
@@ -518,7 +518,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay17_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay17.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay17.Text)
     End Sub
 
     Private Sub lblDay17_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay17.MouseHover
@@ -526,7 +526,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay18_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay18.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay18.Text)
     End Sub
 
     Private Sub lblDay18_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay18.MouseHover
@@ -534,7 +534,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay19_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay19.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay19.Text)
     End Sub
 
     Private Sub lblDay19_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay19.MouseHover
@@ -542,7 +542,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay20_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay20.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay20.Text)
     End Sub
 
     Private Sub lblDay20_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay20.MouseHover
@@ -550,7 +550,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay21.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay21.Text)
     End Sub
 
     Private Sub lblDay21_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay21.MouseHover
@@ -558,7 +558,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay22_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay22.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay22.Text)
     End Sub
 
     Private Sub lblDay22_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay22.MouseHover
@@ -566,7 +566,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay23_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay23.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay23.Text)
     End Sub
 
     Private Sub lblDay23_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay23.MouseHover
@@ -574,7 +574,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay24_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay24.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay24.Text)
     End Sub
 
     Private Sub lblDay24_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay24.MouseHover
@@ -582,7 +582,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay25_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay25.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay25.Text)
     End Sub
 
     Private Sub lblDay25_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay25.MouseHover
@@ -590,7 +590,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay26_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay26.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay26.Text)
     End Sub
 
     Private Sub lblDay26_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay26.MouseHover
@@ -598,7 +598,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay27_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay27.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay27.Text)
     End Sub
 
     Private Sub lblDay27_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay27.MouseHover
@@ -606,7 +606,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay28_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay28.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay28.Text)
     End Sub
 
     Private Sub lblDay28_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay28.MouseHover
@@ -614,7 +614,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay29_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay29.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay29.Text)
     End Sub
 
     Private Sub lblDay29_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay29.MouseHover
@@ -622,7 +622,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay30_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay30.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay30.Text)
     End Sub
 
     Private Sub lblDay30_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay30.MouseHover
@@ -630,7 +630,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay31_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay31.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay31.Text)
     End Sub
 
     Private Sub lblDay31_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay31.MouseHover
@@ -638,7 +638,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay32_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay32.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay32.Text)
     End Sub
 
     Private Sub lblDay32_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay32.MouseHover
@@ -646,7 +646,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay33_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay33.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay33.Text)
     End Sub
 
     Private Sub lblDay33_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay33.MouseHover
@@ -654,7 +654,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay34_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay34.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay34.Text)
     End Sub
 
     Private Sub lblDay34_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay34.MouseHover
@@ -662,7 +662,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay35_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay35.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay35.Text)
     End Sub
 
     Private Sub lblDay35_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay35.MouseHover
@@ -670,7 +670,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay36_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay36.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay36.Text)
     End Sub
 
     Private Sub lblDay36_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay36.MouseHover
@@ -678,7 +678,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay37_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay37.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay37.Text)
     End Sub
 
     Private Sub lblDay37_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay37.MouseHover
@@ -686,7 +686,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay38_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay38.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay38.Text)
     End Sub
 
     Private Sub lblDay38_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay38.MouseHover
@@ -694,7 +694,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay39_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay39.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay39.Text)
     End Sub
 
     Private Sub lblDay39_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay39.MouseHover
@@ -702,7 +702,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay40_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay40.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay40.Text)
     End Sub
 
     Private Sub lblDay40_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay40.MouseHover
@@ -710,7 +710,7 @@ Partial Public Class MonthDays
     End Sub
 
     Private Sub lblDay41_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay41.Click
-        addRec(fieldArr(selectedIndex).Text)
+        addRec(lblDay41.Text)
     End Sub
 
     Private Sub lblDay41_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay41.MouseHover

@@ -57,9 +57,6 @@ Partial Public Class MonthDays
     ''' </summary>
     Public curFecha As DateTime
     Public wrapper As frmCurMonth
-    Dim proccessDaysThread As Thread
-    Dim fieldArrThread As Thread
-    Dim prepareMonthThread As Thread
     ''' <summary>
     ''' Stores a label's back and fore colors so they can be put back after highlighting or
     ''' selection changes them.

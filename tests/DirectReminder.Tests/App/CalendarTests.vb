@@ -69,11 +69,8 @@ Public Class CalendarTests
         Dim pop As New frmCurMonth()
         pop.setDRForm(f)
         pop.MonthDays1.displayMonth(New Date(2023, 10, 15))
-        ' The month is filled on worker threads; the last cell (index 41) shows the 4th of November.
-        Dim deadline As DateTime = Now.AddSeconds(10)
-        While pop.MonthDays1.lblDay42.Text <> "4" And Now < deadline
-            Threading.Thread.Sleep(50)
-        End While
+        ' The last cell (index 41) shows the 4th of November.
+        Assert.Equal("4", pop.MonthDays1.lblDay42.Text)
 
         Dim editorDate As String = Nothing
         Dim closer As New Timer()
@@ -89,8 +86,9 @@ Public Class CalendarTests
                                     Next
                                 End Sub
         closer.Start()
-        ' The 1st of October 2023, a Sunday, is in the second row: lblDay8.
-        AppHarness.Raise(pop.MonthDays1.lblDay8, "OnMouseHover", EventArgs.Empty)
+        ' The 1st of October 2023, a Sunday, is in the second row: lblDay8. The pointer rested
+        ' on the 2nd (lblDay9) before.
+        AppHarness.Raise(pop.MonthDays1.lblDay9, "OnMouseHover", EventArgs.Empty)
         AppHarness.Raise(pop.MonthDays1.lblDay8, "OnClick", EventArgs.Empty)
         closer.Stop()
 

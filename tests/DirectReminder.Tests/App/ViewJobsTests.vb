@@ -181,19 +181,34 @@ Public Class ViewJobsTests
             Ui(Sub() f.SwitchModesToolStripMenuItem.PerformClick())
         End Try
 
-        ' Onto a day of the pop-up month, which shows the next month.
+        ' Onto a day of the pop-up month, which shows the next month, where dates are written day
+        ' first.
         Dim pop As frmCurMonth = Ui(Function() New frmCurMonth())
         Ui(Sub()
                pop.setDRForm(f)
                pop.MonthDays1.displayMonth(first.AddMonths(1))
            End Sub)
-        ' Its cells are filled on worker threads; the 1st sits in its weekday's cell (Sunday in the
-        ' second row), so label 20 holds the day 20 less that cell.
+        ' The 1st sits in its weekday's cell (Sunday in the second row), so label 20 holds the day
+        ' 20 less that cell (13 to 19).
         Dim cellOfFirst As Integer = If(first.AddMonths(1).DayOfWeek = DayOfWeek.Sunday, 7, CInt(first.AddMonths(1).DayOfWeek))
         Dim label As Label = pop.MonthDays1.lblDay20
-        Assert.True(WaitUntil(Function() label.Text = CStr(20 - cellOfFirst)))
-        Ui(Sub() Raise(label, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.Text, id.ToString), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)))
-        Ui(Sub() pop.Dispose())
-        Assert.Equal(first.AddMonths(1).AddDays(19 - cellOfFirst).ToShortDateString, DateOf(f, id))
+        Assert.Equal(CStr(20 - cellOfFirst), Ui(Function() label.Text))
+        Dim dayFirst As New Globalization.CultureInfo("en-GB")
+        Ui(Sub()
+               Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+               Threading.Thread.CurrentThread.CurrentCulture = dayFirst
+               Try
+                   Raise(label, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.Text, id.ToString), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+               Finally
+                   Threading.Thread.CurrentThread.CurrentCulture = culture
+                   pop.Dispose()
+               End Try
+           End Sub)
+        Try
+            Assert.Equal(first.AddMonths(1).AddDays(19 - cellOfFirst).ToString("d", dayFirst), DateOf(f, id))
+        Finally
+            ' Its date, written day first, is no date to the other tests.
+            Ui(Sub() f.ReminderTA.deletePermanently(id))
+        End Try
     End Sub
 End Class
