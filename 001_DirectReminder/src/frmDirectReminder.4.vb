@@ -428,7 +428,7 @@ Partial Public Class frmDirectReminder
         Try
             If txtReminder.Text <> Nothing Then
                 prepareReminder()
-                ' The text is appended, so anything already in inSpeech is read before the
+                ' The text is appended, so the opening prepareReminder built is read before the
                 ' reminder text.
                 inSpeech = inSpeech & txtReminder.Text
                 startReadThread()

@@ -108,14 +108,16 @@ Partial Public Class frmDirectReminder
             '**************************************************************************************
             'FINISHED
             '************************************************************************************'
-            startedPhoneThread = False
             ' This clears only the local reference; Me.oVoice still holds the voice.
-            ' startedPhoneThread has already been cleared, which lets the timer start the next
-            ' repeat.
             oVoice = Nothing
             phoneThread.Interrupt()
             phoneThread = Nothing
+            ' Cleared last: the timer may start the next repeat only once this reader is done
+            ' with phoneThread.
+            startedPhoneThread = False
         Catch e As Exception
+            ' A failed reading must not keep every later one out.
+            startedPhoneThread = False
             If False Then
                 mDebug.WriteTest(e.ToString, Application.ProductName, True)
                 MsgBox(e.ToString)
@@ -199,11 +201,14 @@ Partial Public Class frmDirectReminder
             ' Only this local reader clears inSpeech. readToPhone leaves it set, which lets the
             ' prompt timer read the same text again on each repeat.
             inSpeech = Nothing
-            startedThread = False
             oVoice = Nothing
             playthread.Interrupt()
             playthread = Nothing
+            ' Cleared last, so a reader started now is not the one interrupted above.
+            startedThread = False
         Catch e As Exception
+            ' A failed reading must not keep every later one out.
+            startedThread = False
             If False Then
                 mDebug.WriteTest(e.ToString, Application.ProductName, True)
                 MsgBox(e.ToString)
@@ -303,12 +308,13 @@ Partial Public Class frmDirectReminder
     End Sub
 
     ''' <summary>
-    ''' Builds the opening text of a call in inSpeech. Only the greeting assigns it; the date and
-    ''' originator parts are appended to whatever inSpeech already holds.
+    ''' Builds the opening text of a call in inSpeech, from nothing: the greeting, the date and
+    ''' the originator, as they are enabled.
     ''' </summary>
     Private Sub prepareReminder()
         Try
             fromMessage = oCurConf.programLanguage.curLanguage.from & oCurConf.curReminder.curOwner
+            inSpeech = Nothing
             If oCurConf.enableGreetingPrompt Then
                 inSpeech = oCurConf.greetingPrompt
             End If
@@ -334,6 +340,9 @@ Partial Public Class frmDirectReminder
         Try
             aCallIsInProgress = False
             endCall.Enabled = False
+            ' The call is gone, so the prompt is no longer repeated to it.
+            TimerAutomatedAnsweringDevice.Enabled = False
+            cloop = False
             If oCurConf.curReminder.activeReminder Then
                 ' Only these disconnect modes count as a dropped call that is retried. Any other
                 ' mode leaves the reminder as it stands.
@@ -382,10 +391,9 @@ Partial Public Class frmDirectReminder
             ' The current reading is stopped first, and startedPhoneThread is reset. Without this,
             ' the startPhoneThread calls in selectMessage would be ignored while a reading runs.
             stopPrompt()
-            ' The key code is turned into a character and then parsed. A * or # fails
-            ' Integer.Parse, and that exception is swallowed after the prompt has already been
-            ' silenced.
-            selectMessage(Integer.Parse(CStr(Chr(e.keyCode))))
+            ' The key code is turned into a character and then parsed. A * or # is no digit, so
+            ' it goes to the menu's unexpected-key branch.
+            selectMessage(If(Char.IsDigit(Chr(e.keyCode)), Integer.Parse(CStr(Chr(e.keyCode))), -1))
         Catch ex As Exception
             If False Then
                 mDebug.WriteTest(ex.ToString, Application.ProductName, True)
@@ -398,12 +406,19 @@ Partial Public Class frmDirectReminder
     Private Sub selectMessage(ByVal digitReceived As Integer)
         'Declare variables
         Static yes As Boolean = False
-        ' These statics outlive a single call and are reset only by the branches that finish a
-        ' choice. yes means the reminder has been read out, and countDown means the reschedule
-        ' menu is active.
+        ' These statics hold the menu's state of the call in progress: yes means the reminder has
+        ' been read out, and countDown means the reschedule menu is active. A new call starts
+        ' them afresh.
         Static countDown As Boolean = False
         Static lastPromptMessage As String = Nothing
+        Static menuCall As ITAPICall = Nothing
         Try
+            If menuCall IsNot curCall Then
+                yes = False
+                countDown = False
+                lastPromptMessage = Nothing
+                menuCall = curCall
+            End If
             ' With yes False, key 1 reads the reminder and keys 2, 3 and 4 reschedule at once.
             ' With yes True, key 1 acknowledges, key 3 opens the reschedule menu and key 4 reads
             ' the reminder again. Within the menu, keys 1 to 9 pick the interval.
@@ -498,11 +513,11 @@ Partial Public Class frmDirectReminder
                     'Remind me later
                     If yes Then
                         If countDown Then
-                            ' This branch keeps yes True, unlike keys 1, 2, 3 and 5 in the menu.
                             inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 4 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
                             rescheduleInterval(3, False)
                             countDown = False
+                            yes = False
                         Else
                             ' The reminder is read again without changing state, so the caller can
                             ' still acknowledge it or reschedule it.

@@ -93,20 +93,46 @@ Public Class VoiceJobsTests
         Dim f As frmDirectReminder = AppHarness.Main()
         Dim owner As String = NewRow(f, "Call", Now.Date.AddDays(5).AddHours(10))
         Dim dialed As String = "MakeCall " & AppHarness.Row(f, owner).CellNumber
+        Dim read As String = "text of " & owner & ".  " & Texts(f).acknowledgeMsg
         ShowAndSelectRow(f, owner)
-        ' 1 reads the reminder, 1 acknowledges it (for a listed reminder, a test).
-        Environment.SetEnvironmentVariable("TAPIEX_KEYS", "11")
+        ' 1 reads the reminder; the call is hung up there.
+        Environment.SetEnvironmentVariable("TAPIEX_KEYS", "1")
         AppHarness.Ui(Sub() f.CallReminder.PerformClick())
         Assert.True(AppHarness.WaitUntil(Function() Said(dialed)))
-        Assert.True(AppHarness.WaitUntil(Function() Said("text of " & owner & ".  " & Texts(f).acknowledgeMsg), 20))
+        Assert.True(AppHarness.WaitUntil(Function() Said(read), 20))
+        AppHarness.Ui(Sub() f.hangUp.PerformClick())
+        ' Lines said from here on (the last line is the one being written).
+        Dim mark As Integer = Lines().Length - 1, greeting As Boolean = f.oCurConf.enableGreetingPrompt
+        Try
+            ' With the greeting off, Play reads the reminder, and nothing the call left.
+            AppHarness.Ui(Sub()
+                              f.oCurConf.enableGreetingPrompt = False
+                              f.PlayReminder.PerformClick()
+                          End Sub)
+            Assert.True(AppHarness.WaitUntil(Function() Lines().Skip(mark).Any(Function(l) l.EndsWith("text of " & owner))))
+            Assert.DoesNotContain(Texts(f).acknowledgeMsg, Lines().Skip(mark).First(Function(l) l.EndsWith("text of " & owner)))
+        Finally
+            AppHarness.Ui(Sub() f.oCurConf.enableGreetingPrompt = greeting)
+        End Try
+        ' The next call starts afresh: 1 reads the reminder, then 1 acknowledges it (for a listed
+        ' reminder, a test).
+        Environment.SetEnvironmentVariable("TAPIEX_KEYS", "11")
+        mark = Lines().Length - 1
+        AppHarness.Ui(Sub() f.CallReminder.PerformClick())
+        Assert.True(AppHarness.WaitUntil(Function() Lines().Skip(mark).Any(Function(l) l.Contains(f.oCurConf.goodByePrompt)), 20))
+        Dim secondCall() As String = Lines().Skip(mark).ToArray()
+        Assert.InRange(Array.FindIndex(secondCall, Function(l) l.Contains(read)), 0, Array.FindIndex(secondCall, Function(l) l.Contains(f.oCurConf.goodByePrompt)))
         Assert.True(AppHarness.WaitUntil(Function() f.StatusBar.Text = Texts(f).acknowledgeSucessful, 20))
         AppHarness.Ui(Sub() f.hangUp.PerformClick())
-        ' The call is over, so the next one is dialed.
-        Environment.SetEnvironmentVariable("TAPIEX_KEYS", Nothing)
+        ' The call is over, so the next one is dialed; answered and hung up before any key, its
+        ' prompt is no longer repeated.
+        Environment.SetEnvironmentVariable("TAPIEX_KEYS", "1")
         AppHarness.Ui(Sub() f.CallReminder.PerformClick())
-        Assert.True(AppHarness.WaitUntil(Function() Lines().Count(Function(l) l.Trim() = dialed) = 2))
+        Assert.True(AppHarness.WaitUntil(Function() Lines().Count(Function(l) l.Trim() = dialed) = 3))
         Assert.True(AppHarness.WaitUntil(Function() f.StatusBar.Text.EndsWith(Texts(f).isBeingDialed)))
+        Assert.True(AppHarness.WaitUntil(Function() f.StatusBar.Text.EndsWith(Texts(f).done)))
         AppHarness.Ui(Sub() f.HangUpToolStripMenuItem.PerformClick())
+        Assert.True(AppHarness.WaitUntil(Function() Not f.TimerAutomatedAnsweringDevice.Enabled))
     End Sub
 
     <Fact>
@@ -126,11 +152,13 @@ Public Class VoiceJobsTests
 
     ''' <summary>
     ''' The call to the cell phone moves the reminder: key 2 (retry), a time chosen from the
-    ''' rescheduling menu (1 reads, 3 opens the menu, 1 is one hour), or nobody answering.
+    ''' rescheduling menu (1 reads, 3 opens the menu, 1 is one hour, 4 four hours; a 1 after that
+    ''' reads it again), or nobody answering.
     ''' </summary>
     <Theory>
     <InlineData("2", 10)>
     <InlineData("131", 60)>
+    <InlineData("1341", 240)>
     <InlineData(Nothing, 5)>
     Public Sub DueReminderCallsTheCellAndIsMovedOnRetryOrNoAnswer(ByVal keys As String, ByVal minutes As Integer)
         Dim f As frmDirectReminder = AppHarness.Main()
@@ -144,6 +172,7 @@ Public Class VoiceJobsTests
             Assert.True(AppHarness.Row(f, owner).Active)
             ' The menu's choice is said in the hours it set.
             If minutes = 60 Then Assert.True(AppHarness.WaitUntil(Function() Said(Texts(f).nextReminder1 & 1 & Texts(f).nextReminder2)))
+            If minutes = 240 Then Assert.True(AppHarness.WaitUntil(Function() Lines().SkipWhile(Function(l) Not l.Contains(Texts(f).nextReminder1 & 4 & Texts(f).nextReminder2)).Any(Function(l) l.Contains(Texts(f).acknowledgeMsg))))
             ' After a key endCall hangs up; a call nobody answers has ended.
             If keys IsNot Nothing Then Assert.True(AppHarness.WaitUntil(Function() f.StatusBar.Text = Texts(f).callTerminated, 15))
         Finally
