@@ -419,17 +419,17 @@ Partial Public Class curConf
     End Property
 
     ''' <summary>
-    ''' Adds or removes the "DirectReminder" value under the machine-wide RunServices key. It keeps
+    ''' Adds or removes the "DirectReminder" value under the machine-wide Run key. It keeps
     ''' no state of its own, so it has no getter, and it does not change startWithWindows.
     ''' </summary>
     Public WriteOnly Property addToRun() As Boolean
         Set(ByVal value As Boolean)
             Dim regKey As RegistryKey = Nothing
             Try
-                ' If the RunServices key is absent, OpenSubKey returns Nothing and the next call
-                ' throws. The catch swallows that, so nothing is registered and no error reaches
-                ' the caller.
-                regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\RunServices", True)
+                ' If the Run key is absent, OpenSubKey returns Nothing and the next call throws.
+                ' The catch swallows that, so nothing is registered and no error reaches the
+                ' caller.
+                regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
                 Dim addRegister As Boolean = value
                 If addRegister Then
                     ' curDirectory must be set before this and must have no trailing backslash,

@@ -114,7 +114,7 @@ Partial Public Class frmConfig
             lblVoiceRate.text = inConf.programLanguage.curLanguage.rate & inConf.savedRate
             TrackBarVolume.Value = inConf.savedVolume
             lblVoiceVolume.text = inConf.programLanguage.curLanguage.volume & inConf.savedVolume
-            chkenablePhoneReminders.Checked = inConf.enableTextMessage
+            chkenablePhoneReminders.Checked = inConf.enablePhoneReminders
             chkIncludeDate.Checked = inConf.enableIncludeDate
             cbxLanguage.DataSource = [Enum].GetNames(GetType(language.Language))
             cbxLanguage.Text = inConf.curLanguage.ToString()
@@ -199,11 +199,14 @@ Partial Public Class frmConfig
         AddHandler cbxLanguage.SelectedIndexChanged, AddressOf cbxLanguage_SelectedIndexChanged
     End Sub
 
-    'undo all changes
+    'undo all changes: the settings before Apply are shown and saved again, in the main form's
+    'settings too
     Private Sub undoSettings()
         Try
             inConf = undoConf.doClone
             readSettings()
+            inConf = VRForm.oCurConf
+            writeSettings()
         Catch ex As Exception
         End Try
     End Sub
@@ -224,9 +227,7 @@ Partial Public Class frmConfig
     'save and exit
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
-            If Me.cmdCancel.Text = Me.inConf.programLanguage.curLanguage.cancelBtn Then
-                Me.writeSettings()
-            End If
+            Me.writeSettings()
             loadedLanguage = False
             Me.Close()
         Catch ex As Exception
@@ -360,7 +361,7 @@ Partial Public Class frmConfig
     Public Sub doCheck()
         Dim curVersion As String = Nothing
         Dim iVer As Integer = 0
-        Dim dVer As Integer = Integer.Parse(My.Application.Info.Version.Major & My.Application.Info.Version.Revision & My.Application.Info.Version.Build)
+        Dim dVer As Integer = Integer.Parse(My.Application.Info.Version.Major & My.Application.Info.Version.Minor & My.Application.Info.Version.Build)
         Dim regKey As RegistryKey = Nothing
         Try
             VRForm.generalMessage(inConf.programLanguage.curLanguage.checkingVersion, Nothing, 2000, False, True)
@@ -372,21 +373,24 @@ Partial Public Class frmConfig
                 If MsgBox(inConf.programLanguage.curLanguage.thereIsHigherVersion & curVersion(0) & "." & curVersion(1) & "." & curVersion(2) & inConf.programLanguage.curLanguage.wouldUpdate, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     Dim ls As New frmProgress()
                     ls.Show()
-                    regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
-                    regKey.CreateSubKey(curConf.getCorpAppName() + "\Credentials")
-                    regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" + curConf.getCorpAppName() + "\Credentials", True)
-                    regKey.SetValue("Version", curVersion(0) & "." & curVersion(1) & "." & curVersion(2))
-                    regKey.Close()
                     Try
                         VRForm.StatusBar.Text = "Downloading update for Voice Edition"
                         If True Then
-                            My.Computer.Network.DownloadFile("http://www.updates.example/versionupdate/drvoice.msi", System.IO.Directory.GetCurrentDirectory() + "\drupdate.dru", "USERNAME_PLACEHOLDER", "PASSWORD_PLACEHOLDER")
+                            My.Computer.Network.DownloadFile("http://www.updates.example/versionupdate/drvoice.msi", inConf.curDirectory + "\drupdate.dru", "USERNAME_PLACEHOLDER", "PASSWORD_PLACEHOLDER")
                         End If
+                        ' The new version is recorded once it is downloaded.
+                        regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
+                        regKey.CreateSubKey(curConf.getCorpAppName() + "\Credentials").Close()
+                        regKey.Close()
+                        regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" + curConf.getCorpAppName() + "\Credentials", True)
+                        regKey.SetValue("Version", curVersion(0) & "." & curVersion(1) & "." & curVersion(2))
+                        regKey.Close()
                         VRForm.StatusBar.Text = Me.inConf.programLanguage.curLanguage.downloadDone
                         doUpdate()
                         ls.Close()
                     Catch ex As Exception
                         ls.Close()
+                        VRForm.generalMessage(ex.Message, Nothing, 2000, False, True)
                     End Try
                 End If
             Else
@@ -406,7 +410,7 @@ Partial Public Class frmConfig
     Private Sub tmrUpdate_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrUpdate.Tick
         Try
             tmrUpdate.Enabled = False
-            If System.IO.File.Exists(System.IO.Directory.GetCurrentDirectory() + "\drupdate.exe") Then
+            If System.IO.File.Exists(inConf.curDirectory + "\drupdate.exe") Then
                 VRForm.StatusBar.Text = "Preparing to restart Direct Reminder..."
                 runUpdate()
             Else
@@ -418,7 +422,8 @@ Partial Public Class frmConfig
 
     Private Sub runUpdate()
         Try
-            Shell(System.IO.Directory.GetCurrentDirectory() + "\drupdate.exe", AppWinStyle.NormalFocus)
+            ' The updater of the program's own folder, where the update was downloaded.
+            Shell(inConf.curDirectory + "\drupdate.exe", AppWinStyle.NormalFocus)
             tmrTerminate.Enabled = True
         Catch ex As Exception
         End Try
@@ -436,10 +441,9 @@ Partial Public Class frmConfig
             If loadedLanguage Then
                 inConf.curLanguage = [Enum].Parse(GetType(language.Language), cbxLanguage.SelectedItem.ToString)
                 inConf.programLanguage.selLanguage(inConf.curLanguage)
-                changeLanguageThread = New Threading.Thread(AddressOf changeLanguage)
-                changeLanguageThread.Start()
-                VRForm.changeLanguageThread = New Threading.Thread(AddressOf VRForm.changeLanguage)
-                VRForm.changeLanguageThread.Start()
+                ' On this, the UI thread, as the controls they change need.
+                changeLanguage()
+                VRForm.changeLanguage()
             End If
         Catch ex As Exception
         End Try

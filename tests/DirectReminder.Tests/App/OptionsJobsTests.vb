@@ -59,12 +59,16 @@ Public Class OptionsJobsTests
         Dim f As frmDirectReminder = AppHarness.Main()
         Dim before As curConf = AppHarness.Ui(Function() f.oCurConf.doClone())
         Dim greeting As String = "Hello " & Guid.NewGuid().ToString("N").Substring(0, 8), voice As String = Nothing
-        Const run As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\RunServices"
+        Const run As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
         Registry.LocalMachine.CreateSubKey(run).Close()
         Dim spoken As New StringWriter, out As TextWriter = Console.Out
         Try
+            ' The text-message setting, saved with the same box, differs: the box shows the phone
+            ' reminders' own.
+            AppHarness.Ui(Sub() f.oCurConf.enableTextMessage = Not before.enablePhoneReminders)
             AppHarness.Post(Sub() f.Options.PerformClick())
             Dim dlg As frmConfig = AppHarness.WaitFor(Of frmConfig)()
+            Assert.Equal(before.enablePhoneReminders, AppHarness.Ui(Function() dlg.chkenablePhoneReminders.Checked))
             AppHarness.Ui(Sub()
                               dlg.cbxChooseVoice.SelectedIndex = dlg.cbxChooseVoice.Items.Count - 1
                               voice = dlg.cbxChooseVoice.Text
@@ -95,7 +99,40 @@ Public Class OptionsJobsTests
                               f.oCurConf.savedVolume = before.savedVolume
                               f.oCurConf.greetingPrompt = before.greetingPrompt
                               f.oCurConf.startWithWindows = before.startWithWindows
+                              f.oCurConf.enableTextMessage = before.enableTextMessage
                               f.oCurConf.addToRun = False
+                          End Sub)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UndoPutsBackWhatApplySavedAndOkSavesWhatChangedAfterApply()
+        Dim f As frmDirectReminder = AppHarness.Main()
+        Dim rate As Integer = f.oCurConf.savedRate, volume As Integer = f.oCurConf.savedVolume
+        Try
+            AppHarness.Post(Sub() f.Options.PerformClick())
+            Dim dlg As frmConfig = AppHarness.WaitFor(Of frmConfig)()
+            ' Apply turns Cancel into Undo, which takes back what Apply saved.
+            AppHarness.Ui(Sub()
+                              dlg.TrackBarRate.Value = rate + 2
+                              dlg.cmdApply.PerformClick()
+                              dlg.cmdCancel.PerformClick()
+                          End Sub)
+            Assert.Equal(rate, AppHarness.Ui(Function() f.oCurConf.savedRate))
+            Assert.Equal(rate, New curConf().savedRate)
+            ' A change after Apply is saved by OK.
+            AppHarness.Ui(Sub()
+                              dlg.TrackBarVolume.Value = 40
+                              dlg.cmdApply.PerformClick()
+                              dlg.TrackBarRate.Value = rate + 3
+                              dlg.cmdOK.PerformClick()
+                          End Sub)
+            Dim read As New curConf()
+            Assert.Equal({rate + 3, 40}, {read.savedRate, read.savedVolume})
+        Finally
+            AppHarness.Ui(Sub()
+                              f.oCurConf.savedRate = rate
+                              f.oCurConf.savedVolume = volume
                           End Sub)
         End Try
     End Sub
