@@ -38,7 +38,8 @@ Public Class CurConfTests
 
     <Fact>
     Public Sub SettingsAreReadBackByANewCurConf()
-        Dim conf As New curConf()
+        ' From the defaults: the Options tests store every setting, the prompts' texts among them.
+        Dim conf As New curConf(True, Nothing, Nothing)
         Try
             conf.positionX = 120
             conf.maximized = True
