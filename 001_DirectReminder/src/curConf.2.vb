@@ -64,7 +64,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("VMPrompt", m_VMPrompt)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -83,7 +83,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("CallingMinutes", m_CallingMinutes)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -105,7 +105,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("MinBetweenCalls", m_MinBetweenCalls)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -123,7 +123,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("MaxMinperCall", m_MaxMinperCall)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -151,7 +151,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("enableGoodByePrompt", m_enableGoodByePrompt)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -172,7 +172,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("goodByePrompt", m_goodByePrompt)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -190,7 +190,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("enableGreetingPrompt", m_enableGreetingPrompt)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -210,7 +210,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("greetingPrompt", m_greetingPrompt)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -228,7 +228,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("includeMsgOriginator", m_includeMsgOriginator)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -246,7 +246,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("enableMissKeyPrompt", m_enableMissKeyPrompt)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -266,7 +266,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("missKeyPrompt", m_missKeyPrompt)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -291,7 +291,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("choosenEngine", m_choosenEngine)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -312,7 +312,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("savedVolume", m_savedVolume)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -330,7 +330,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("savedRate", m_savedRate)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -348,7 +348,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("enableTextMessage", m_enableTextMessage)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
 
             End Try
         End Set
@@ -367,7 +367,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("phoneReminderInterval", m_phoneReminderInterval)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -385,7 +385,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("enableIncludeDate", m_enableIncludeDate)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -407,7 +407,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("language", Integer.Parse(CStr(m_language)))
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -426,7 +426,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("minuteSlider", m_minuteSlider)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -444,7 +444,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("reminderRetry", m_reminderRetry)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -468,7 +468,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("automaticDataCompact", m_automaticDataCompact)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -488,7 +488,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("automaticDataBackup", m_automaticDataBackup)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -509,7 +509,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("backupInterval", Integer.Parse(CStr(m_backupInterval)))
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -536,7 +536,7 @@ Partial Public Class curConf
             Catch ex As System.IO.IOException
                 MsgBox(ex.Message)
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -560,7 +560,7 @@ Partial Public Class curConf
             Catch ex As System.IO.IOException
                 MsgBox(ex.Message)
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property
@@ -579,7 +579,7 @@ Partial Public Class curConf
                 objRegkey.SetValue("nextBackupDate", m_nextBackupDate)
                 objRegkey.Close()
             Catch ex As Exception
-                objRegkey.Close()
+                If objRegkey IsNot Nothing Then objRegkey.Close()
             End Try
         End Set
     End Property

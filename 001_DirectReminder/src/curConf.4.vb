@@ -110,12 +110,15 @@ Partial Public Class curConf
         Dim ky As RegistryKey = Nothing
         Try
             ky = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
-            ky.CreateSubKey(getCorpAppName & "\Program")
+            ky.CreateSubKey(getCorpAppName & "\Program").Close()
+            ky.Close()
             ky = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & getCorpAppName & "\Program", False)
             curDirectory = ky.GetValue("progDirectory", "")
             ky.Close()
 
         Catch ex As Exception
+            ' Without the rights to write the key, the folder the installer named is still read.
+            curDirectory = Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\" & getCorpAppName & "\Program", "progDirectory", "")
             If False Then
                 mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)
@@ -208,8 +211,10 @@ Partial Public Class curConf
 
                 Try
                     Do While accessPath = Nothing And index < 13
+                        If ky IsNot Nothing Then ky.Close()
                         ky = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft", True)
-                        ky.CreateSubKey("Office\" & index & ".0\Access\InstallRoot")
+                        ky.CreateSubKey("Office\" & index & ".0\Access\InstallRoot").Close()
+                        ky.Close()
                         ky = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Office\" & index & ".0\Access\InstallRoot", False)
                         accessPath = ky.GetValue("Path", "")
                         If accessPath <> Nothing Then
@@ -296,6 +301,7 @@ Partial Public Class curConf
             Return programLanguage.curLanguage.compactFailed
         Catch ex As Exception
             MsgBox(ex.Message)
+            prgShow.Close()
             Return programLanguage.curLanguage.compactFailed
         End Try
 
@@ -484,6 +490,8 @@ Partial Public Class curConf
         End Property
         Public Property hora() As Int32
             Get
+                ' Midnight (hour 0) is 12 AM, the last of the twelve hours.
+                If m_hora = 0 Then Return 11
                 If m_hora < 13 Then
                     Return m_hora - 1
                 Else
