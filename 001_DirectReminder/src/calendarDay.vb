@@ -557,7 +557,7 @@ Public Class calendarDay
                 If Boolean.Parse(DRForm.listTable.FindByReminderID(reminderIDs(index)).Item("onCell")) Then
                     reminderToShow &= vbCrLf & vbCrLf & curConf.toParagraph(Application.ProductName & DRForm.oCurConf.programLanguage.curLanguage.mayCallAt & DRForm.listTable.FindByReminderID(reminderIDs(index)).Item("cellNumber"), 35)
                 Else
-                    reminderToShow = DRForm.oCurConf.programLanguage.curLanguage.reminderFor
+                    reminderToShow &= vbCrLf & vbCrLf & DRForm.oCurConf.programLanguage.curLanguage.reminderFor
                 End If
                 reminderToShow &= " " & theDate & " " & DRForm.oCurConf.programLanguage.curLanguage.atMsg & theTime
                 DRForm.reminderTip.Show(reminderToShow, DRForm, Control.MousePosition)

@@ -26,6 +26,7 @@ Partial Public Class frmDirectReminder
             generalMessage(rCount.ToString & oCurConf.programLanguage.curLanguage.deleteRecords, , 2000, False, True)
             fillReminderType()
         Catch bdE As Exception
+            MsgBox(bdE.Message)
             If False Then
                 curConf.mDebug.WriteTest(bdE.ToString, Application.ProductName, True)
                 MsgBox(bdE.ToString)
@@ -86,25 +87,30 @@ Partial Public Class frmDirectReminder
                 curConf.mDebug.WriteTest(sqlE.ToString, Application.ProductName, True)
                 MsgBox(sqlE.ToString)
             End If
-            Return True
+            Return False
         End Try
     End Function
     Private Sub DirectReminder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            ' The thread started below touches controls from outside the UI thread. The view is
-            ' shown on the UI thread once Load is done: Mono ties a control's window to the thread
-            ' that first shows it, and a worker's window is never drawn.
+            ' The language's texts are set here and the view once Load is done, both on the UI
+            ' thread, not on workers that would change the controls Load is filling: Mono also
+            ' ties a control's window to the thread that first shows it, and a worker's is never
+            ' drawn.
             Control.CheckForIllegalCrossThreadCalls = False
             lblSelectedDate.Text = Now.ToLongDateString
             BeginInvoke(New MethodInvoker(AddressOf interfaceView))
-            changeLanguageThread = New Threading.Thread(AddressOf changeLanguage)
-            changeLanguageThread.Start()
+            changeLanguage()
 
             Dim gDBREE As Boolean = initializeCons()
             If gDBREE = False Then
                 MsgBox(oCurConf.programLanguage.curLanguage.dataConnection)
             End If
-            mTAPIEx.initialize()
+            ' Without telephony the rest of the program still starts.
+            Try
+                mTAPIEx.initialize()
+            Catch tE As Exception
+                MsgBox(tE.Message)
+            End Try
             initializeLines(Me.ComboDevice)
             initializeTimers()
             setVoices()
@@ -272,9 +278,10 @@ Partial Public Class frmDirectReminder
                 If Me.WindowState = FormWindowState.Maximized Then
                     oCurConf.maximized = True
                 Else
-                    ' Leaving maximized restores the saved normal size and clears the flag, so the
-                    ' maximized bounds never reach nwSize.
-                    If oCurConf.maximized = True Then
+                    ' Leaving maximized for the normal state restores the saved normal size and
+                    ' clears the flag, so the maximized bounds never reach nwSize; minimizing keeps
+                    ' the flag for the restore.
+                    If oCurConf.maximized = True And Me.WindowState = FormWindowState.Normal Then
                         Me.Size = oCurConf.nwSize
                         oCurConf.maximized = False
                     Else
@@ -314,9 +321,10 @@ Partial Public Class frmDirectReminder
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Try
             ' Clearing programLoaded first stops winPos, winSize and wState from saving geometry
-            ' while the form closes. The config then gets the snapshot that restoreState holds.
+            ' while the form closes. The config then gets the snapshot that restoreState holds,
+            ' taken now when the window is in its normal state.
             programLoaded = False
-
+            If Me.WindowState = FormWindowState.Normal Then restoreState = False
             restoreState = True
             Me.Close()
         Catch pE As Exception

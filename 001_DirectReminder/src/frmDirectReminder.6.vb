@@ -52,7 +52,7 @@ Partial Public Class frmDirectReminder
                 'condition for time out reminder message.
                 If oCurConf.curReminder.reminderMSeconds >= 300000 Then
                     ' 300000 ms is 5 minutes. After that the unanswered reminder is moved by
-                    ' reminderRetry - 5, and the message shows reminderRetry - 4.
+                    ' reminderRetry - 5, as the message tells.
                     tmpReminder = New curConf.aReminder
                     tmpDateExist = Nothing
                     tmpDate = oCurConf.curReminder.curReminderDate
@@ -68,7 +68,7 @@ Partial Public Class frmDirectReminder
                     oCurConf.curReminder = tmpReminder
                     MsgNotify.Visible = False
                     generalMessage(oCurConf.programLanguage.curLanguage.reschedReminder & _
-                    oCurConf.reminderRetry - 4 & _
+                    oCurConf.reminderRetry - 5 & _
                     oCurConf.programLanguage.curLanguage.reschedMins)
 
                 End If
@@ -198,10 +198,10 @@ Partial Public Class frmDirectReminder
                         End If
                 End Select
             End If
-            ' speak is re-armed one minute after an announcement. This check runs even when time
-            ' reminders are off, but not while a reminder is active, because of the early exit
-            ' above.
-            If timer + 1 = Now.Minute Then
+            ' speak is re-armed on the first call after the minute of an announcement, however
+            ' late it comes. This check runs even when time reminders are off, but not while a
+            ' reminder is active, because of the early exit above.
+            If timer <> Now.Minute Then
                 speak = True
             End If
         Catch ex As Exception
@@ -415,6 +415,7 @@ Partial Public Class frmDirectReminder
                 tmp.Owner = Me
             End If
             tmp.ShowDialog()
+            tmp.Dispose()
             tmp = Nothing
         Catch ex As Exception
             tmp = Nothing
@@ -431,14 +432,16 @@ Partial Public Class frmDirectReminder
     Private Sub TypeList_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles TypeList.AfterLabelEdit
         Try
             ' Only English and Spanish have a type table. For any other language nothing is
-            ' inserted, but the list is still refilled.
-            Select Case oCurConf.curLanguage
-                Case language.Language.English
-                    ' LabelEditEventArgs.Label is Nothing when the edit ends with no change.
-                    ReminderTypeTableAdapter.Insert(e.Label)
-                Case language.Language.Español
-                    TipoDeMensajeTableAdapter.Insert(e.Label)
-            End Select
+            ' inserted, but the list is still refilled. LabelEditEventArgs.Label is Nothing when
+            ' the edit ends with no change or is cancelled: no name, nothing to insert.
+            If e.Label <> Nothing Then
+                Select Case oCurConf.curLanguage
+                    Case language.Language.English
+                        ReminderTypeTableAdapter.Insert(e.Label)
+                    Case language.Language.Español
+                        TipoDeMensajeTableAdapter.Insert(e.Label)
+                End Select
+            End If
             fillReminderType()
         Catch ex As Exception
                 Dim tmp As Boolean = False
@@ -539,10 +542,10 @@ Partial Public Class frmDirectReminder
                     maxRowIndex += 1
                     DateBar.Visible = False
                     ProgressBar.Visible = True
-                    ' The ratio is rounded to a whole number with Decimal.Round's default
-                    ' round-half-to-even, so the bar only ever takes 0 or 1. For example, with 4
-                    ' rows the values are 0.25→0, 0.5→0, 0.75→1 and 1→1.
-                    ProgressBar.Value = Integer.Parse(CStr(Decimal.Round(Decimal.Parse(CStr(maxRowIndex / listTable.Count)), 0)))
+                    ' The share of the rows listed, on the bar's scale, rounded to a whole number
+                    ' with Decimal.Round's default round-half-to-even. For example, with 4 rows
+                    ' and a Maximum of 100 the values are 25, 50, 75 and 100.
+                    ProgressBar.Value = Integer.Parse(CStr(Decimal.Round(Decimal.Parse(CStr(maxRowIndex / listTable.Count * ProgressBar.Maximum)), 0)))
                 Next
                 ProgressBar.Visible = False
                 DateBar.Visible = True

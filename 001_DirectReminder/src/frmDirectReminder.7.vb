@@ -317,9 +317,9 @@ Partial Public Class frmDirectReminder
             Loop
 
             ' The time was parsed without a date, so inHour starts on the current day. The date is
-            ' moved forward by how many days of the month the stepping crossed.
-            If secureDay < inHour.Day Then
-                inDate = secureDate.AddDays(inHour.Day - secureDay).ToShortDateString
+            ' moved forward by the days the stepping crossed, over a month's end too.
+            If secureDay <> inHour.Day Then
+                inDate = secureDate.AddDays(inHour.Date.Subtract(Date.Parse(inTime).Date).Days).ToShortDateString
             End If
             Return newTime
 

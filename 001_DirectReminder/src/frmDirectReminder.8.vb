@@ -21,6 +21,7 @@ Partial Public Class frmDirectReminder
             generalMessage(result.ToString & oCurConf.programLanguage.curLanguage.recDeleted, Nothing, 2000, False, True)
             refreshReminderList()
         Catch ex As Exception
+            MsgBox(ex.Message)
             If False Then
                 oCurConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)
@@ -191,6 +192,7 @@ Partial Public Class frmDirectReminder
                 stopRead()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
             If False Then
                 oCurConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)
@@ -223,6 +225,7 @@ Partial Public Class frmDirectReminder
                 stopRead()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
             If False Then
                 oCurConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)

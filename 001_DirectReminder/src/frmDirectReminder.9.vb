@@ -290,6 +290,8 @@ Partial Public Class frmDirectReminder
             End If
 
         Catch ex As Exception
+            ' The text was not saved: the user is told so.
+            MsgBox(ex.Message)
             If False Then
                 curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)

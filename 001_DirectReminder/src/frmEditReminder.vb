@@ -303,6 +303,8 @@ Public Class frmEditReminder
         Catch ex As Exception
             cmdSave.Enabled = True
             dbTa = Nothing
+            ' The reminder was not saved: the user is told so.
+            MsgBox(ex.Message)
             If mDevMode Then
                 mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)

@@ -40,7 +40,7 @@ Friend Class frmSplash
             lblTitle.Text = My.Application.Info.CompanyName & " " & My.Application.Info.Title &
                 " Version " _
                & My.Application.Info.Version.Major & "." _
-               & My.Application.Info.Version.MajorRevision & "." _
+               & My.Application.Info.Version.Minor & "." _
                & My.Application.Info.Version.Build & _
                 " " & My.Application.Info.Copyright & _
             vbLf & "Registration: " & regKey & vbLf & "Authentication: " & autKey
@@ -69,6 +69,8 @@ Friend Class frmSplash
     End Sub
  
     Private Sub tmrClose_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles tmrClose.Elapsed
+        ' Once: the splash is closed for good.
+        tmrClose.Enabled = False
         Me.Close()
     End Sub
 

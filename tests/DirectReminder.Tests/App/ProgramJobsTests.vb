@@ -93,6 +93,32 @@ Public Class ProgramJobsTests
     End Sub
 
     <Fact>
+    Public Sub ExitSavesWhereTheWindowWasMovedTo()
+        Dim f As frmDirectReminder = Main()
+        ' A main form loaded as at a start, moved but not resized, then Program > Exit; the close
+        ' is kept from ending the process (FormClosed's End).
+        Dim moved As Point = Ui(Function()
+                                    Dim exiting As New frmDirectReminder()
+                                    Try
+                                        Dim window As IntPtr = exiting.Handle
+                                        GetType(Form).GetMethod("OnLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(exiting, {EventArgs.Empty})
+                                        exiting.Location = exiting.Location + New Size(30, 20)
+                                        AddHandler exiting.FormClosing, Sub(s, e) e.Cancel = True
+                                        exiting.ExitToolStripMenuItem.PerformClick()
+                                        Return exiting.Location
+                                    Finally
+                                        For Each t As Timer In {exiting.Operations, exiting.VRTimer, exiting.tmrBackup, exiting.AnounceReminder, exiting.tmrRunRForm, exiting.tmrActivate}
+                                            t.Enabled = False
+                                        Next
+                                        exiting.Dispose()
+                                    End Try
+                                End Function)
+        ' Top is kept as positionX, Left as positionY.
+        Dim saved As New curConf()
+        Assert.Equal(moved, New Point(saved.positionY, saved.positionX))
+    End Sub
+
+    <Fact>
     Public Sub ExitCompactsTheDataFileWhenSet()
         Dim f As frmDirectReminder = Main()
         Dim data As String = Ui(Function() f.oCurConf.getDatapath())

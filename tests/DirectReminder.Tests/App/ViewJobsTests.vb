@@ -85,6 +85,10 @@ Public Class ViewJobsTests
         Ui(Sub() f.TypeList.Items.Cast(Of ListViewItem).First(Function(i) i.Text = english).Selected = True)
         Ui(Sub() f.DeleteToolStripMenuItem1.PerformClick())
         Assert.DoesNotContain(english, Types(f))
+        ' A label edit that ends with no change stores no type.
+        Ui(Sub() f.AddTypeToolStripMenuItem.PerformClick())
+        Ui(Sub() Raise(f.TypeList, "OnAfterLabelEdit", New LabelEditEventArgs(f.TypeList.Items.Count - 1)))
+        Assert.False(Ui(Function() f.ReminderDS.ReminderType.Cast(Of ProgramDS.ReminderTypeRow).Any(Function(r) r.IsReminderTypeNull())))
 
         ' Spanish: Enter in the edit dialog's type box stores the typed type in TipoDeMensaje.
         Ui(Sub() f.oCurConf.curLanguage = language.Language.Español)

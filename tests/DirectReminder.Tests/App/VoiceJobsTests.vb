@@ -199,6 +199,18 @@ Public Class VoiceJobsTests
             Dim told As String = AppHarness.Ui(Function() f.StatusBar.Text)
             Assert.StartsWith(prompt, told)
             Assert.Equal(0, Date.Parse(told.Substring(prompt.Length)).Minute Mod 5)
+            ' A reminder waiting through the next minute holds the announcements back only while
+            ' it waits: the next comes five minutes on.
+            Dim first As Date = Date.Parse(told.Substring(prompt.Length))
+            AppHarness.Ui(Sub() f.oCurConf.curReminder.activeReminder = True)
+            Try
+                Do While Now < first.AddMinutes(2)
+                    Threading.Thread.Sleep(500)
+                Loop
+            Finally
+                AppHarness.Ui(Sub() f.oCurConf.curReminder.activeReminder = False)
+            End Try
+            Assert.True(AppHarness.WaitUntil(Function() Said(prompt & first.AddMinutes(5).ToShortTimeString), 4 * 60))
         Finally
             AppHarness.Ui(Sub()
                               f.oCurConf.enableTimeReminder = False
