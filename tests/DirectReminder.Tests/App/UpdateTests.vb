@@ -26,6 +26,8 @@ Public Class UpdateTests
         Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
         WebRequest.DefaultWebProxy = New WebProxy("http://localhost:" & port & "/")
         ' The update goes into the program's folder, wherever the current folder is.
+        Dim startFolder As String = Directory.GetCurrentDirectory()
+        Directory.SetCurrentDirectory(TestEnv.NewFolder())
         Dim question As String
         Try
             AppHarness.Post(Sub() form.UpdateToolStripMenuItem.PerformClick())
@@ -34,6 +36,7 @@ Public Class UpdateTests
         Finally
             ' No drupdate.exe here: stop the wait for it, which would run it and end the program.
             AppHarness.Ui(Sub() CType(GetType(frmDirectReminder).GetField("setOptions", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), frmConfig).tmrUpdate.Enabled = False)
+            Directory.SetCurrentDirectory(startFolder)
             WebRequest.DefaultWebProxy = proxy
             server.Stop()
         End Try
