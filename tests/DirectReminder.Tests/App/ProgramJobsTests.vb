@@ -14,6 +14,26 @@ Public Class ProgramJobsTests
         TestEnv.Init()
     End Sub
 
+    ''' <summary>
+    ''' A second main form, started as at the program's next start (its window made but hidden, and
+    ''' its Load run), handed to the action on the UI thread, then stopped and disposed.
+    ''' </summary>
+    Private Shared Function NextStart(Of TResult)(ByVal action As Func(Of frmDirectReminder, TResult)) As TResult
+        Return Ui(Function()
+                      Dim started As New frmDirectReminder()
+                      Try
+                          Dim window As IntPtr = started.Handle
+                          GetType(Form).GetMethod("OnLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(started, {EventArgs.Empty})
+                          Return action(started)
+                      Finally
+                          For Each t As Timer In {started.Operations, started.VRTimer, started.tmrBackup, started.AnounceReminder, started.tmrRunRForm, started.tmrActivate}
+                              t.Enabled = False
+                          Next
+                          started.Dispose()
+                      End Try
+                  End Function)
+    End Function
+
     <Fact>
     Public Sub HelpAndPurchaseAreWrittenAndHandedToTheViewer()
         Dim f As frmDirectReminder = Main()
@@ -71,20 +91,7 @@ Public Class ProgramJobsTests
 
             ' Moved and resized, the window opens there at the next start (its Load).
             Ui(Sub() f.Bounds = New Rectangle(140, 90, 860, 640))
-            Dim opened As Rectangle = Ui(Function()
-                                             Dim nextStart As New frmDirectReminder()
-                                             Try
-                                                 ' Its window exists before Load, as when shown, but stays hidden.
-                                                 Dim window As IntPtr = nextStart.Handle
-                                                 GetType(Form).GetMethod("OnLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(nextStart, {EventArgs.Empty})
-                                                 Return nextStart.Bounds
-                                             Finally
-                                                 For Each t As Timer In {nextStart.Operations, nextStart.VRTimer, nextStart.tmrBackup, nextStart.AnounceReminder, nextStart.tmrRunRForm, nextStart.tmrActivate}
-                                                     t.Enabled = False
-                                                 Next
-                                                 nextStart.Dispose()
-                                             End Try
-                                         End Function)
+            Dim opened As Rectangle = NextStart(Function(nextForm) nextForm.Bounds)
             ' The place is the saved one; the size Mono's font scaling may still change.
             Assert.Equal(New Point(140, 90), opened.Location)
         Finally
@@ -95,24 +102,14 @@ Public Class ProgramJobsTests
     <Fact>
     Public Sub ExitSavesWhereTheWindowWasMovedTo()
         Dim f As frmDirectReminder = Main()
-        ' A main form loaded as at a start, moved but not resized, then Program > Exit; the close
-        ' is kept from ending the process (FormClosed's End).
-        Dim moved As Point = Ui(Function()
-                                    Dim exiting As New frmDirectReminder()
-                                    Try
-                                        Dim window As IntPtr = exiting.Handle
-                                        GetType(Form).GetMethod("OnLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(exiting, {EventArgs.Empty})
-                                        exiting.Location = exiting.Location + New Size(30, 20)
-                                        AddHandler exiting.FormClosing, Sub(s, e) e.Cancel = True
-                                        exiting.ExitToolStripMenuItem.PerformClick()
-                                        Return exiting.Location
-                                    Finally
-                                        For Each t As Timer In {exiting.Operations, exiting.VRTimer, exiting.tmrBackup, exiting.AnounceReminder, exiting.tmrRunRForm, exiting.tmrActivate}
-                                            t.Enabled = False
-                                        Next
-                                        exiting.Dispose()
-                                    End Try
-                                End Function)
+        ' A main form started, moved but not resized, then Program > Exit; the close is kept from
+        ' ending the process (FormClosed's End).
+        Dim moved As Point = NextStart(Function(exiting)
+                                           exiting.Location = exiting.Location + New Size(30, 20)
+                                           AddHandler exiting.FormClosing, Sub(s, e) e.Cancel = True
+                                           exiting.ExitToolStripMenuItem.PerformClick()
+                                           Return exiting.Location
+                                       End Function)
         ' Top is kept as positionX, Left as positionY.
         Dim saved As New curConf()
         Assert.Equal(moved, New Point(saved.positionY, saved.positionX))
