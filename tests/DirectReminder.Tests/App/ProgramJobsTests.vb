@@ -103,16 +103,17 @@ Public Class ProgramJobsTests
     Public Sub ExitSavesWhereTheWindowWasMovedTo()
         Dim f As frmDirectReminder = Main()
         ' A main form started, moved but not resized, then Program > Exit; the close is kept from
-        ' ending the process (FormClosed's End).
-        Dim moved As Point = NextStart(Function(exiting)
-                                           exiting.Location = exiting.Location + New Size(30, 20)
-                                           AddHandler exiting.FormClosing, Sub(s, e) e.Cancel = True
-                                           exiting.ExitToolStripMenuItem.PerformClick()
-                                           Return exiting.Location
-                                       End Function)
-        ' Top is kept as positionX, Left as positionY.
-        Dim saved As New curConf()
-        Assert.Equal(moved, New Point(saved.positionY, saved.positionX))
+        ' ending the process (FormClosed's End). The place saved is read at once, before the
+        ' running main form can save its own.
+        Dim places() As Point = NextStart(Function(exiting)
+                                              exiting.Location = exiting.Location + New Size(30, 20)
+                                              AddHandler exiting.FormClosing, Sub(s, e) e.Cancel = True
+                                              exiting.ExitToolStripMenuItem.PerformClick()
+                                              ' Top is kept as positionX, Left as positionY.
+                                              Dim saved As New curConf()
+                                              Return {exiting.Location, New Point(saved.positionY, saved.positionX)}
+                                          End Function)
+        Assert.Equal(places(0), places(1))
     End Sub
 
     <Fact>
