@@ -24,7 +24,7 @@ Public Class chkInstance
             regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & curConf.getCorpAppName & "\Program", False)
             'logic to check if app is running 
             aRunningInstance = Boolean.Parse(regKey.GetValue("aRunningInstance", False).ToString)
-            If aRunningInstance = True And isRunning(CInt(regKey.GetValue("instanceID", -1))) Then
+            If aRunningInstance = True AndAlso isRunning(CInt(regKey.GetValue("instanceID", -1))) Then
                 ' End stops the process here, so Close and any shutdown code never run.
                 MsgBox("There is another instance of Direct Reminder running.  Check next to your taskbar clock to find icon.")
                 End

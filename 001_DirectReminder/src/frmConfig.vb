@@ -433,8 +433,6 @@ Partial Public Class frmConfig
         End
     End Sub
 
-    Private changeLanguageThread As Threading.Thread = Nothing
-
     'switch the program's language, once readSettings has filled the list
     Private Sub cbxLanguage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
@@ -518,8 +516,6 @@ Partial Public Class frmConfig
             lblVoiceVolume.text = inConf.programLanguage.curLanguage.volume & TrackBarVolume.Value
             lblVoiceRate.text = inConf.programLanguage.curLanguage.rate & TrackBarRate.Value
             lblPromptSecs.text = inConf.programLanguage.curLanguage.promptIn & TrackBarPromptSecs.Value & inConf.programLanguage.curLanguage.promptSeconds
-            changeLanguageThread.Interrupt()
-            changeLanguageThread = Nothing
         Catch ex As Exception
         End Try
     End Sub

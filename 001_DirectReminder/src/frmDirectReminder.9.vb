@@ -260,12 +260,6 @@ Partial Public Class frmDirectReminder
             OptionsToolStripMenuItem.Text = oCurConf.programLanguage.curLanguage.mnuOptions
             AddTypeToolStripMenuItem.Text = oCurConf.programLanguage.curLanguage.mnuAddType
             DBReloadToolStripMenuItem.Text = oCurConf.programLanguage.curLanguage.mnuDBReload
-            ' This runs only after every caption is set, so a failure here leaves no text
-            ' untranslated. Interrupt only takes effect when that thread next waits, sleeps or
-            ' joins. If the field is already Nothing, for example on a call made after it was
-            ' cleared below, this line throws and the catch absorbs it.
-            changeLanguageThread.Interrupt()
-            changeLanguageThread = Nothing
         Catch ex As Exception
             If False Then
                 curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)

@@ -173,7 +173,6 @@ Partial Public Class frmDirectReminder
     ''' <summary>
     ''' These are Public, so code outside this form can start, test or join these threads.
     ''' </summary>
-    Public changeLanguageThread As Thread
     Public isGoodThread As Thread
 
     Private editingReminder As Boolean
