@@ -40,6 +40,8 @@ Public Class CurConfTests
     Public Sub SettingsAreReadBackByANewCurConf()
         ' From the defaults: the Options tests store every setting, the prompts' texts among them.
         Dim conf As New curConf(True, Nothing, Nothing)
+        ' The window's place and state, which the defaults keep and the next start opens with.
+        Dim positionX As Integer = conf.positionX, maximized As Boolean = conf.maximized
         Try
             conf.positionX = 120
             conf.maximized = True
@@ -74,6 +76,8 @@ Public Class CurConfTests
             Assert.Equal(read.programLanguage.curLanguage.missKeyPrompt, read.missKeyPrompt)
         Finally
             conf = New curConf(True, Nothing, Nothing)
+            conf.positionX = positionX
+            conf.maximized = maximized
         End Try
     End Sub
 
