@@ -27,7 +27,10 @@ Public Class LicenseReaderTests
             End Using
         Finally
             Directory.SetCurrentDirectory(oldDir)
-            Registry.LocalMachine.CreateSubKey(settings).SetValue("language", before)
+            ' Closed, so the file other programs read holds it too.
+            Using key As RegistryKey = Registry.LocalMachine.CreateSubKey(settings)
+                key.SetValue("language", before)
+            End Using
         End Try
 
         Dim resources As New Resources.ResourceManager("licenseReader.Resources", GetType(licenseReader.frmLReader).Assembly)
