@@ -266,8 +266,7 @@ Public Class calendarDay
         Try
             ' Only text data is accepted. Copy matches the effect allowed by DoDragDrop; for any
             ' other data the effect stays None and no drop follows.
-            Dim goodToGo As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If goodToGo Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
         Catch ex As Exception
@@ -282,8 +281,8 @@ Public Class calendarDay
         Try
             ' The flag is True when the pointer is still exactly where the mouse button went down,
             ' and in that case the edit form opens.
-            Dim moved As Boolean = (curPosition.X = Control.MousePosition.X And curPosition.Y = Control.MousePosition.Y)
-            If moved Then
+            Dim stillInPlace As Boolean = (curPosition.X = Control.MousePosition.X And curPosition.Y = Control.MousePosition.Y)
+            If stillInPlace Then
                 editRecords()
             Else
                 ' Otherwise the month popup opens only once per drag; each label MouseDown resets
@@ -543,7 +542,6 @@ Public Class calendarDay
             ' Any tip still showing from another label is hidden before the new one is built.
             DRForm.reminderTip.Hide(DRForm)
             Dim reminderToShow As String = Nothing
-            Dim stableReminder As String = Nothing
             Dim theDate As String = Date.Parse(DRForm.listTable.FindByReminderID(reminderIDs(index)).Item("laFecha")).ToLongDateString
             Dim theTime As String = DRForm.listTable.FindByReminderID(reminderIDs(index)).Item("hora").ToString
             DRForm.reminderTip.ToolTipTitle = theDate & " " & DRForm.oCurConf.programLanguage.curLanguage.atMsg & theTime
@@ -552,8 +550,7 @@ Public Class calendarDay
             DRForm.txtReminder.Text = DRForm.listTable.FindByReminderID(reminderIDs(index)).Item("reminder")
             If Boolean.Parse(DRForm.listTable.FindByReminderID(reminderIDs(index)).Item("Active")) Then
                 ' The reminder text is wrapped at width 35 so the tooltip stays narrow.
-                stableReminder = curConf.toParagraph(DRForm.txtReminder.Text, 35)
-                reminderToShow = DRForm.oCurConf.programLanguage.curLanguage.reminder & ":" & vbCrLf & stableReminder
+                reminderToShow = DRForm.oCurConf.programLanguage.curLanguage.reminder & ":" & vbCrLf & curConf.toParagraph(DRForm.txtReminder.Text, 35)
                 If Boolean.Parse(DRForm.listTable.FindByReminderID(reminderIDs(index)).Item("onCell")) Then
                     reminderToShow &= vbCrLf & vbCrLf & curConf.toParagraph(Application.ProductName & DRForm.oCurConf.programLanguage.curLanguage.mayCallAt & DRForm.listTable.FindByReminderID(reminderIDs(index)).Item("cellNumber"), 35)
                 Else
@@ -894,11 +891,11 @@ Public Class calendarDay
                 .theTime = DRForm.listTable.FindByReminderID(curSelectedID).Item("Hora").ToString
                 DRForm.oCurConf.selDate = Date.Parse(.laFecha)
                 Dim tries As String = DRForm.listTable.FindByReminderID(curSelectedID).Item("tries").ToString
-                Dim iLoop As String = DRForm.listTable.FindByReminderID(curSelectedID).Item("tryInterval").ToString
+                Dim interval As String = DRForm.listTable.FindByReminderID(curSelectedID).Item("tryInterval").ToString
 
                 ' tries is stored as the enum's value. This scans values 0 to 5 for the
                 ' matching number; if none matches, theTries keeps its default.
-                While index <= 5
+                While index <= curConf.Tries.Permanent
                     If CStr(index) = tries Then
                         .theTries = index
                         Exit While
@@ -907,8 +904,8 @@ Public Class calendarDay
                 End While
                 ' Reset before the second scan, which covers values 0 to 9 of tryInterval.
                 index = 0
-                While index <= 9
-                    If CStr(index) = iLoop Then
+                While index <= curConf.tryInterval.Yearly
+                    If CStr(index) = interval Then
                         .Intervals = index
                         Exit While
                     End If

@@ -6,7 +6,7 @@ Public Class calendarView
     ''' <summary>
     ''' The main form; runCalendar sets it before the first setMonth.
     ''' </summary>
-    Public inConf As frmDirectReminder = Nothing
+    Public DRForm As frmDirectReminder = Nothing
     Dim daysArr(41) As calendarDay
     Dim curMonth As Date
     ''' <summary>
@@ -83,15 +83,15 @@ Public Class calendarView
     Public WriteOnly Property setMonth() As Date
         Set(ByVal value As Date)
             Try
-                inConf.oCurConf.calendarDate = value
+                DRForm.oCurConf.calendarDate = value
                 curMonth = New Date(value.Year, value.Month, 1)
-                lblMonth.Text = inConf.oCurConf.programLanguage.selectMonth(curMonth.Month) & " " & curMonth.Year
-                If inConf.calendarIsLoading Then
-                    inConf.ReminderList.Visible = False
+                lblMonth.Text = DRForm.oCurConf.programLanguage.selectMonth(curMonth.Month) & " " & curMonth.Year
+                If DRForm.calendarIsLoading Then
+                    DRForm.ReminderList.Visible = False
                     Me.Visible = True
                 End If
                 fillDays()
-                inConf.calendarIsLoading = False
+                DRForm.calendarIsLoading = False
             Catch ex As Exception
                 If False Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
@@ -107,29 +107,29 @@ Public Class calendarView
     ''' </summary>
     Private Function firstIndex() As Integer
         Dim index As Integer = CInt(curMonth.DayOfWeek)
-        If index = 0 Then index = 7
+        If index = DayOfWeek.Sunday Then index = 7
         Return index
     End Function
 
     Private Sub fillDays()
         Dim first As Integer = firstIndex()
-        Dim monthDays As Integer = Date.DaysInMonth(curMonth.Year, curMonth.Month)
+        Dim daysInMonth As Integer = Date.DaysInMonth(curMonth.Year, curMonth.Month)
         Dim prevMonth As Date = curMonth.AddMonths(-1)
         Dim prevDays As Integer = Date.DaysInMonth(prevMonth.Year, prevMonth.Month)
         Dim index As Integer
         For index = 0 To 41
             ' The cells reach the main form only through the DRForm that passMain sets.
-            daysArr(index).passMain(inConf)
+            daysArr(index).passMain(DRForm)
             If index < first Then
                 daysArr(index).prepareDay(prevDays - first + index + 1, otherMonthColor, False)
-            ElseIf index < first + monthDays Then
+            ElseIf index < first + daysInMonth Then
                 If curMonth.AddDays(index - first) = Now.Date Then
                     daysArr(index).prepareDay(index - first + 1, todayColor)
                 Else
                     daysArr(index).prepareDay(index - first + 1, dayColor)
                 End If
             Else
-                daysArr(index).prepareDay(index - first - monthDays + 1, otherMonthColor, False)
+                daysArr(index).prepareDay(index - first - daysInMonth + 1, otherMonthColor, False)
             End If
             daysArr(index).setFields()
         Next
@@ -177,7 +177,7 @@ Public Class calendarView
 
     Private Sub moveMonth(ByVal months As Integer)
         Try
-            setMonth = inConf.oCurConf.calendarDate.AddMonths(months)
+            setMonth = DRForm.oCurConf.calendarDate.AddMonths(months)
         Catch ex As Exception
             If False Then
                 curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
@@ -204,7 +204,7 @@ Public Class calendarView
 
     ''' <summary>
     ''' Retitles the day names and the navigation, and passes the texts to every cell. It runs at
-    ''' Load, on a worker thread, before inConf is set.
+    ''' Load, on a worker thread, before DRForm is set.
     ''' </summary>
     Public Sub changeLanguage(ByVal curLanguage As language.dLanguage)
         Try

@@ -360,7 +360,7 @@ Partial Public Class frmDirectReminder
                 ' No list row stays selected in calendar mode, so commands that act on a selected
                 ' reminder are turned off.
                 editMenues(False)
-                CalendarView.inConf = Me
+                CalendarView.DRForm = Me
                 oCurConf.calendarDate = Now()
                 CalendarView.setMonth = oCurConf.calendarDate
                 displayCalendar.Image = My.Resources.List

@@ -39,7 +39,7 @@ Public Class CalendarTests
         Dim view As calendarView = f.CalendarView
         Dim prevDays As Integer = New Date(2023, month, 1).AddDays(-1).Day
         f.calendarIsLoading = True
-        view.inConf = f
+        view.DRForm = f
         view.setMonth = New Date(2023, month, 15)
 
         Assert.Equal("1", Cell(view, cellOfFirst).dayNumberBox.Text)
@@ -56,7 +56,7 @@ Public Class CalendarTests
         Dim onDay As New Date(2023, 10, 12)
         f.listTable.Clear()
         f.listTable.AddReminderRow("Work", "me", onDay.ToShortDateString, "7:15 AM", 3, 3, False, False, "", True, "call back", onDay.ToShortDateString, 12, 10, 2023, "7:00 AM")
-        f.CalendarView.inConf = f
+        f.CalendarView.DRForm = f
         f.CalendarView.setMonth = onDay
 
         ' October 2023 starts on a Sunday: the 1st is cell 7, the 12th cell 18.
