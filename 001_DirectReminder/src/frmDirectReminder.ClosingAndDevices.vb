@@ -148,7 +148,7 @@ Partial Public Class frmDirectReminder
 
     Public Sub initializeLines(ByRef inCombo As ComboBox)
         Dim Line As TAPIEXLib.ITAPILine
-        Dim m_Devices As curConf.DeviceLine
+        Dim device As curConf.DeviceLine
         Dim c As Integer = 0
         Dim curName As String = Nothing
 
@@ -157,12 +157,12 @@ Partial Public Class frmDirectReminder
                 ' Only lines whose capability flags include placing calls are listed; the others
                 ' are skipped.
                 If (Line.Caps.Line_Features And TAPIEXLib.TAPILineFeature.lfMakeCall) > 0 Then
-                    m_Devices = New curConf.DeviceLine
-                    m_Devices.m_Name = Line.DeviceName
-                    m_Devices.m_ID = Line.DeviceID
+                    device = New curConf.DeviceLine
+                    device.m_Name = Line.DeviceName
+                    device.m_ID = Line.DeviceID
                     ' The whole DeviceLine object is added, and selectDevice later matches it by
                     ' its ToString text.
-                    Call inCombo.Items.Add(m_Devices)
+                    Call inCombo.Items.Add(device)
                     curName = Line.DeviceName
                     c = c + 1
                 End If

@@ -8,7 +8,7 @@ Partial Public Class frmDirectReminder
     Private Sub Operations_Tick(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles Operations.Tick
         Dim tmpReminder, newReminder1 As curConf.aReminder
-        Dim tmpDate, tmpDateExist As String
+        Dim tmpDate, newTime As String
         Try
             ' lastLoads runs once, on the first tick.
             If Not lastLoadsDone Then
@@ -54,13 +54,13 @@ Partial Public Class frmDirectReminder
                     ' 300000 ms is 5 minutes. After that the unanswered reminder is moved by
                     ' reminderRetry - 5, as the message tells.
                     tmpReminder = New curConf.aReminder
-                    tmpDateExist = Nothing
+                    newTime = Nothing
                     tmpDate = oCurConf.curReminder.curReminderDate
-                    tmpDateExist = validateReminderDate(tmpDate, calculateHour(tmpDate, oCurConf.curReminder.curReminderTime, oCurConf.reminderRetry - 5))
+                    newTime = validateReminderDate(tmpDate, calculateHour(tmpDate, oCurConf.curReminder.curReminderTime, oCurConf.reminderRetry - 5))
                     ' The reminder is rescheduled only when validateReminderDate returns a date.
                     ' Otherwise it is dropped without being moved.
-                    If tmpDateExist <> Nothing Then
-                        ReminderTA.rescheduleReminderDate(tmpDate, tmpDateExist, oCurConf.curReminder.curReminderDate, True, oCurConf.curReminder.curReminderTime)
+                    If newTime <> Nothing Then
+                        ReminderTA.rescheduleReminderDate(tmpDate, newTime, oCurConf.curReminder.curReminderDate, True, oCurConf.curReminder.curReminderTime)
                         refreshReminderTA()
                     End If
                     ' A fresh aReminder resets every counter and flag, so this timeout cannot fire
@@ -84,13 +84,13 @@ Partial Public Class frmDirectReminder
                 ' ticks.
                 oCurConf.DropCallManager.addCall(oCurConf.curReminder.reminderID)
                 newReminder1 = New curConf.aReminder
-                tmpDateExist = Nothing
+                newTime = Nothing
                 tmpDate = oCurConf.curReminder.curReminderDate
                 ' The new time is offset by reminderRetry + MaxMinperCall. The message below
                 ' reports only reminderRetry.
-                tmpDateExist = validateReminderDate(tmpDate, calculateHour(tmpDate, oCurConf.curReminder.curReminderTime, oCurConf.reminderRetry + oCurConf.MaxMinperCall + 0))
-                If tmpDateExist <> Nothing Then
-                    ReminderTA.rescheduleReminderDate(tmpDate, tmpDateExist, oCurConf.curReminder.curReminderDate, True, oCurConf.curReminder.curReminderTime)
+                newTime = validateReminderDate(tmpDate, calculateHour(tmpDate, oCurConf.curReminder.curReminderTime, oCurConf.reminderRetry + oCurConf.MaxMinperCall + 0))
+                If newTime <> Nothing Then
+                    ReminderTA.rescheduleReminderDate(tmpDate, newTime, oCurConf.curReminder.curReminderDate, True, oCurConf.curReminder.curReminderTime)
                     refreshReminderTA()
                 End If
                 oCurConf.curReminder = newReminder1
@@ -112,10 +112,10 @@ Partial Public Class frmDirectReminder
         End Try
     End Sub
     Private Sub anounceTime()
-        ' Static locals keep their values between calls. timer holds the minute of the last
-        ' announcement, and speak gates each window so the time is said once, not on every call in
-        ' that minute.
-        Static timer As Integer
+        ' Static locals keep their values between calls. lastAnnouncedMinute holds the minute of the
+        ' last announcement, and speak gates each window so the time is said once, not on every call
+        ' in that minute.
+        Static lastAnnouncedMinute As Integer
         Static speak As Boolean = True
         ' The initializer runs only once. The line below re-reads the prompt on each call, so a
         ' change of language is picked up.
@@ -132,7 +132,7 @@ Partial Public Class frmDirectReminder
                         If Now.Minute Mod 5 = 0 Then
                             If speak Then
                                 speak = False
-                                timer = Now.Minute
+                                lastAnnouncedMinute = Now.Minute
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
@@ -140,7 +140,7 @@ Partial Public Class frmDirectReminder
                         If Now.Minute Mod 10 = 0 Then
                             If speak Then
                                 speak = False
-                                timer = Now.Minute
+                                lastAnnouncedMinute = Now.Minute
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
@@ -150,7 +150,7 @@ Partial Public Class frmDirectReminder
                         If Now.Minute = 15 Then
                             If speak Then
                                 speak = False
-                                timer = Now.Minute
+                                lastAnnouncedMinute = Now.Minute
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
@@ -158,7 +158,7 @@ Partial Public Class frmDirectReminder
                         If Now.Minute Mod 15 = 0 Then
                             If speak Then
                                 speak = False
-                                timer = Now.Minute
+                                lastAnnouncedMinute = Now.Minute
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
@@ -166,7 +166,7 @@ Partial Public Class frmDirectReminder
                         If Now.Minute = 30 Then
                             If speak Then
                                 speak = False
-                                timer = Now.Minute
+                                lastAnnouncedMinute = Now.Minute
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
@@ -174,7 +174,7 @@ Partial Public Class frmDirectReminder
                         If Now.Minute Mod 30 = 0 Then
                             If speak Then
                                 speak = False
-                                timer = Now.Minute
+                                lastAnnouncedMinute = Now.Minute
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
@@ -184,7 +184,7 @@ Partial Public Class frmDirectReminder
                         If Now.Minute = 45 Then
                             If speak Then
                                 speak = False
-                                timer = Now.Minute
+                                lastAnnouncedMinute = Now.Minute
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
@@ -192,7 +192,7 @@ Partial Public Class frmDirectReminder
                         If Now.Minute = 0 Then
                             If speak Then
                                 speak = False
-                                timer = Now.Minute
+                                lastAnnouncedMinute = Now.Minute
                                 generalMessage(oCurConf.programLanguage.curLanguage.anounceTimePrompt & Now.ToShortTimeString, prompt, 1500, True)
                             End If
                         End If
@@ -201,7 +201,7 @@ Partial Public Class frmDirectReminder
             ' speak is re-armed on the first call after the minute of an announcement, however
             ' late it comes. This check runs even when time reminders are off, but not while a
             ' reminder is active, because of the early exit above.
-            If timer <> Now.Minute Then
+            If lastAnnouncedMinute <> Now.Minute Then
                 speak = True
             End If
         Catch ex As Exception

@@ -182,8 +182,8 @@ Partial Public Class frmDirectReminder
         Try
             generalMessage(oCurConf.programLanguage.curLanguage.sureDelete, Nothing, 2000, False, True)
             ' stopRead runs on both answers, after the user has responded.
-            Dim overwrite As Boolean = (MsgBox(oCurConf.programLanguage.curLanguage.sureDelete, MsgBoxStyle.YesNo, Me.Text) = MsgBoxResult.Yes)
-            If overwrite = True Then
+            Dim confirmed As Boolean = (MsgBox(oCurConf.programLanguage.curLanguage.sureDelete, MsgBoxStyle.YesNo, Me.Text) = MsgBoxResult.Yes)
+            If confirmed = True Then
                 stopRead()
                 ReminderTA.deletePermanently(Integer.Parse(ReminderList.SelectedItems.Item(0).SubItems(12).Text))
                 editMenues(False)

@@ -170,7 +170,7 @@ Partial Public Class frmDirectReminder
         Dim dtInt As curConf.autoInterval
         Dim tInt As curConf.tryInterval
         Dim dummyRecord As New curConf.aReminder
-        Dim newInterval As String = Nothing
+        Dim newTime As String = Nothing
         Dim newDate As String = oCurConf.curReminder.curReminderDate
         Dim aEx As Exception    'Standard exception type
         Try
@@ -184,63 +184,63 @@ Partial Public Class frmDirectReminder
                     Case curConf.autoInterval.Five_Minutes
                         ' Each automatic interval adds CallingMinutes on top. Example: Five_Minutes
                         ' with CallingMinutes 2 moves the reminder 7 minutes later.
-                        newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 5 + oCurConf.CallingMinutes)
+                        newTime = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 5 + oCurConf.CallingMinutes)
 
-                        newInterval = validateReminderDate(newDate, newInterval)
+                        newTime = validateReminderDate(newDate, newTime)
                     Case curConf.autoInterval.Ten_Minutes
-                        newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 10 + oCurConf.CallingMinutes)
-                        newInterval = validateReminderDate(newDate, newInterval)
+                        newTime = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 10 + oCurConf.CallingMinutes)
+                        newTime = validateReminderDate(newDate, newTime)
                     Case curConf.autoInterval.Fifteen_Minutes
-                        newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 15 + oCurConf.CallingMinutes)
-                        newInterval = validateReminderDate(newDate, newInterval)
+                        newTime = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 15 + oCurConf.CallingMinutes)
+                        newTime = validateReminderDate(newDate, newTime)
                     Case curConf.autoInterval.Half_Hour
-                        newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 30 + oCurConf.CallingMinutes)
-                        newInterval = validateReminderDate(newDate, newInterval)
+                        newTime = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 30 + oCurConf.CallingMinutes)
+                        newTime = validateReminderDate(newDate, newTime)
                 End Select
             Else
                 tInt = interval
                 Select Case tInt
                     Case curConf.tryInterval.oneHour
-                        newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 60)
-                        newInterval = validateReminderDate(newDate, newInterval)
+                        newTime = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 60)
+                        newTime = validateReminderDate(newDate, newTime)
                     Case curConf.tryInterval.twoHours
                         StatusBar.Text = newDate & 1
-                        newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 120)
-                        newInterval = validateReminderDate(newDate, newInterval)
+                        newTime = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 120)
+                        newTime = validateReminderDate(newDate, newTime)
                     Case curConf.tryInterval.threeHours
-                        newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 180)
-                        newInterval = validateReminderDate(newDate, newInterval)
+                        newTime = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 180)
+                        newTime = validateReminderDate(newDate, newTime)
                     Case curConf.tryInterval.fourHours
-                        newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 240)
-                        newInterval = validateReminderDate(newDate, newInterval)
+                        newTime = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 240)
+                        newTime = validateReminderDate(newDate, newTime)
                     Case curConf.tryInterval.fiveHours
-                        newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 300)
-                        newInterval = validateReminderDate(newDate, newInterval)
+                        newTime = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 300)
+                        newTime = validateReminderDate(newDate, newTime)
                     Case curConf.tryInterval.sixHours
-                        newInterval = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 360)
-                        newInterval = validateReminderDate(newDate, newInterval)
+                        newTime = calculateHour(newDate, oCurConf.curReminder.curReminderTime, 360)
+                        newTime = validateReminderDate(newDate, newTime)
                     ' Day, week, month and year intervals advance the date and keep the time. The
                     ' hour intervals above let calculateHour roll the date instead.
                     Case curConf.tryInterval.NextDay
                         newDate = Date.Parse(oCurConf.curReminder.curReminderDate).AddDays(1).ToShortDateString
-                        newInterval = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
+                        newTime = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
                     Case curConf.tryInterval.Weekly
                         newDate = Date.Parse(oCurConf.curReminder.curReminderDate).AddDays(7).ToShortDateString
-                        newInterval = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
+                        newTime = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
                     Case curConf.tryInterval.Monthly
                         newDate = Date.Parse(oCurConf.curReminder.curReminderDate).AddMonths(1).ToShortDateString
-                        newInterval = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
+                        newTime = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
                     Case curConf.tryInterval.Yearly
                         newDate = Date.Parse(oCurConf.curReminder.curReminderDate).AddYears(1).ToShortDateString
-                        newInterval = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
+                        newTime = validateReminderDate(newDate, oCurConf.curReminder.curReminderTime)
                 End Select
             End If
 
-            If newInterval <> Nothing Then
+            If newTime <> Nothing Then
                 ' The old date and time in curReminder are the row key, so this must run before
-                ' curReminder is replaced below. If the interval matched no case, newInterval
+                ' curReminder is replaced below. If the interval matched no case, newTime
                 ' stays Nothing and the row is left as it was.
-                ReminderTA.rescheduleReminderDate(newDate, newInterval, oCurConf.curReminder.curReminderDate, True, oCurConf.curReminder.curReminderTime)
+                ReminderTA.rescheduleReminderDate(newDate, newTime, oCurConf.curReminder.curReminderDate, True, oCurConf.curReminder.curReminderTime)
                 refreshReminderTA()
             End If
             ' Reset even when nothing was written, so the pending announcement ends either way.
@@ -285,8 +285,8 @@ Partial Public Class frmDirectReminder
         End Try
     End Function
     Function validateReminderDate(ByRef inDate As String, ByVal inTime As String) As String
-        Dim mDay As Integer
-        Dim validTimeNotFound As Boolean
+        Dim attempts As Integer
+        Dim freeTimeFound As Boolean
         Dim aEx As Exception    'Standard exception type
         Dim newTime = inTime
         ' As in calculateHour, these parses are outside the Try, so a bad value raises into the
@@ -294,26 +294,26 @@ Partial Public Class frmDirectReminder
         Dim inHour As Date = Date.Parse(newTime)
         Dim secureDate As Date = Date.Parse(inDate)
         Dim secureDay As Integer = inHour.Day
-        validTimeNotFound = False
+        freeTimeFound = False
 
         Try
             ' validateReminderTime returns Nothing when no reminder already occupies this date and
             ' time.
             If ReminderTA.validateReminderTime(inDate, newTime, True) = Nothing Then
-                validTimeNotFound = True
+                freeTimeFound = True
             End If
             ' Steps forward by MinBetweenCalls until a free slot is found, at most countReminders
             ' + 1 times. If every step collides, the last time tried is returned anyway. Example:
             ' with MinBetweenCalls 5, a taken 10:00 and a free 10:05, the result is 10:05.
-            Do While Not validTimeNotFound And mDay <= ReminderTA.countReminders(True).Value
+            Do While Not freeTimeFound And attempts <= ReminderTA.countReminders(True).Value
                 newTime = inHour.AddMinutes(oCurConf.MinBetweenCalls).ToShortTimeString
                 inHour = inHour.AddMinutes(oCurConf.MinBetweenCalls)
                 If ReminderTA.validateReminderTime(inDate, newTime, True) = Nothing Then
-                    validTimeNotFound = True
+                    freeTimeFound = True
                 Else
-                    validTimeNotFound = False
+                    freeTimeFound = False
                 End If
-                mDay += 1
+                attempts += 1
             Loop
 
             ' The time was parsed without a date, so inHour starts on the current day. The date is

@@ -449,7 +449,7 @@ Partial Public Class frmDirectReminder
         End Try
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultOptions.Click
+    Private Sub DefaultOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultOptions.Click
         setDefault()
     End Sub
     Sub New()

@@ -38,7 +38,7 @@ Partial Public Class frmDirectReminder
         startedPhoneThread = True
         ' Speech is written to the call's wave-out device and not to the speakers, so curCall must
         ' hold a live call when this runs.
-        Dim SpoolFile As ISpeechMMSysAudio
+        Dim audioOut As ISpeechMMSysAudio
         '**************************************************************************************
         'Create new objects
         '************************************************************************************'
@@ -54,19 +54,19 @@ Partial Public Class frmDirectReminder
             '**************************************************************************************
             'Create the audio output
             '************************************************************************************'
-            SpoolFile = New SpMMAudioOut
-            SpoolFile.DeviceId = curCall.WaveOutDeviceID        'Get wave out device that api found while using call object   
+            audioOut = New SpMMAudioOut
+            audioOut.DeviceId = curCall.WaveOutDeviceID        'Get wave out device that api found while using call object   
             '**************************************************************************************
             'Set the output format of the stream
             '************************************************************************************'
-            SpoolFile.Format.Type = SpeechAudioFormatType.SAFT8kHz16BitMono
+            audioOut.Format.Type = SpeechAudioFormatType.SAFT8kHz16BitMono
             '**************************************************************************************
             'Set the output stream for the voice
             '************************************************************************************'
             oVoice.AllowAudioOutputFormatChangesOnNextSet = False
             ' Format changes are blocked before the stream is assigned, so SAPI keeps the 8 kHz
             ' 16-bit mono format that suits a phone line.
-            oVoice.AudioOutputStream = SpoolFile
+            oVoice.AudioOutputStream = audioOut
             '**************************************************************************************
             'Change voice to choosen one
             '************************************************************************************'
@@ -351,18 +351,18 @@ Partial Public Class frmDirectReminder
                     ' date can be calculated.
                     oCurConf.DropCallManager.addCall(oCurConf.curReminder.reminderID)
                     Dim newReminder As New curConf.aReminder
-                    Dim newDate As String
+                    Dim newTime As String
                     Dim reminderDate As String
-                    newDate = Nothing
+                    newTime = Nothing
                     reminderDate = oCurConf.curReminder.curReminderDate
                     ' The retry time is the reminder's time plus CallingMinutes + 5 minutes. For
                     ' example, a CallingMinutes of 2 moves it 7 minutes later.
                     ' validateReminderDate may return Nothing.
-                    newDate = validateReminderDate(reminderDate, calculateHour(reminderDate, oCurConf.curReminder.curReminderTime, oCurConf.CallingMinutes + 5))
+                    newTime = validateReminderDate(reminderDate, calculateHour(reminderDate, oCurConf.curReminder.curReminderTime, oCurConf.CallingMinutes + 5))
                     ' With no valid new date the table row is left unchanged, but the current
                     ' reminder is still cleared and the notice is still shown.
-                    If newDate <> Nothing Then
-                        ReminderTA.rescheduleReminderDate(reminderDate, newDate, oCurConf.curReminder.curReminderDate, True, oCurConf.curReminder.curReminderTime)
+                    If newTime <> Nothing Then
+                        ReminderTA.rescheduleReminderDate(reminderDate, newTime, oCurConf.curReminder.curReminderDate, True, oCurConf.curReminder.curReminderTime)
                         refreshReminderTA()
                     End If
                     MsgNotify.Visible = False
