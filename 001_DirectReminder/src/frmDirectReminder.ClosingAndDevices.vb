@@ -95,8 +95,7 @@ Partial Public Class frmDirectReminder
                 destroyObjects()
             End If
         Catch ex As Exception
-            Dim mForce As Boolean = False
-            If mForce Then
+            If DR_DEBUG Then
                 curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)
             End If
@@ -134,8 +133,7 @@ Partial Public Class frmDirectReminder
             System.GC.Collect()
 
         Catch ex As Exception
-            Dim mForce As Boolean = False
-            If mForce Then
+            If DR_DEBUG Then
                 curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)
             End If

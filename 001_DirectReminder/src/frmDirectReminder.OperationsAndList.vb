@@ -102,8 +102,7 @@ Partial Public Class frmDirectReminder
             End If
 
         Catch ex As Exception
-            Dim tmp As Boolean = False
-            If tmp Then
+            If DR_DEBUG Then
 #If DEBUG = True Then
                 curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)
@@ -205,8 +204,7 @@ Partial Public Class frmDirectReminder
                 speak = True
             End If
         Catch ex As Exception
-            Dim tmp As Boolean = False
-            If tmp Then
+            If DR_DEBUG Then
 #If DEBUG = True Then
                 curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)
@@ -260,8 +258,7 @@ Partial Public Class frmDirectReminder
             End If
             Return True
         Catch ex As Exception
-            Dim tmp As Boolean = False
-            If tmp Then
+            If DR_DEBUG Then
 #If DEBUG = True Then
                 curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                 MsgBox(ex.ToString)
@@ -278,8 +275,7 @@ Partial Public Class frmDirectReminder
             Me.Show()
             VRNotify.Visible = False
         Catch ex As Exception
-                Dim tmp As Boolean = False
-                If tmp Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)
@@ -299,8 +295,7 @@ Partial Public Class frmDirectReminder
             programLoaded = False
             Me.Close()
         Catch ex As Exception
-                Dim tmp As Boolean = False
-                If tmp Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)
@@ -336,8 +331,7 @@ Partial Public Class frmDirectReminder
                 toEditReminder(emptyRecord)
             End If
         Catch ex As Exception
-                Dim tmp As Boolean = False
-                If tmp Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)
@@ -380,8 +374,7 @@ Partial Public Class frmDirectReminder
             End If
 
         Catch ex As Exception
-                Dim tmp2 As Boolean = False
-                If tmp2 Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)
@@ -419,8 +412,7 @@ Partial Public Class frmDirectReminder
             tmp = Nothing
         Catch ex As Exception
             tmp = Nothing
-                Dim tmp2 As Boolean = False
-                If tmp2 Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)
@@ -444,8 +436,7 @@ Partial Public Class frmDirectReminder
             End If
             fillReminderType()
         Catch ex As Exception
-                Dim tmp As Boolean = False
-                If tmp Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)
@@ -471,8 +462,7 @@ Partial Public Class frmDirectReminder
                 End If
             Next
         Catch ex As Exception
-                Dim tmp As Boolean = False
-                If tmp Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)
@@ -497,8 +487,7 @@ Partial Public Class frmDirectReminder
 
             Return True
         Catch ex As Exception
-                Dim tmp As Boolean = False
-                If tmp Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)
@@ -551,8 +540,7 @@ Partial Public Class frmDirectReminder
                 DateBar.Visible = True
             End If
         Catch ex As Exception
-                Dim tmp As Boolean = False
-                If tmp Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)
@@ -598,8 +586,7 @@ Partial Public Class frmDirectReminder
             oCurConf.curReminder.listPhoneNumber = ReminderTA.retrieveCellNumber(Integer.Parse(ReminderList.SelectedItems(0).SubItems(12).Text))
             editMenues(True)
         Catch ex As Exception
-                Dim tmp As Boolean = False
-                If tmp Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)
@@ -614,8 +601,7 @@ Partial Public Class frmDirectReminder
                 editRecord()
             End If
         Catch ex As Exception
-                Dim tmp As Boolean = False
-                If tmp Then
+                If DR_DEBUG Then
 #If DEBUG = True Then
                     curConf.mDebug.WriteTest(ex.ToString, Application.ProductName, True)
                     MsgBox(ex.ToString)

@@ -293,17 +293,17 @@ Partial Public Class frmDirectReminder
                 If curDate.ToShortDateString <> oCurConf.nextBackupDate Then
                     ' When the count reaches the interval, the backup runs and the count restarts
                     ' at 1.
-                    If oCurConf.backupDays >= curConf.calcDays(CInt(oCurConf.backupIntervalProperty)) Then
+                    If oCurConf.backupDays >= curConf.calcDays(oCurConf.backupIntervalProperty) Then
                         oCurConf.doBackup()
                         oCurConf.backupDays = 1
-                        oCurConf.nextBackupDate = Now.AddDays(curConf.calcDays(CInt(oCurConf.backupIntervalProperty))).ToShortDateString
+                        oCurConf.nextBackupDate = Now.AddDays(curConf.calcDays(oCurConf.backupIntervalProperty)).ToShortDateString
                     Else
                         oCurConf.backupDays = oCurConf.backupDays + 1
                     End If
                 Else
                     ' On the expected date the target is recomputed from the days still remaining;
                     ' with an interval of 7 and backupDays at 3, it moves to today plus 4.
-                    oCurConf.nextBackupDate = Now.AddDays(curConf.calcDays(CInt(oCurConf.backupIntervalProperty)) - oCurConf.backupDays).ToShortDateString
+                    oCurConf.nextBackupDate = Now.AddDays(curConf.calcDays(oCurConf.backupIntervalProperty) - oCurConf.backupDays).ToShortDateString
                 End If
             End If
             If Not oCurConf.updateManually Then

@@ -126,7 +126,7 @@ Partial Public Class frmDirectReminder
                 If reschedule Then
                     ' Only counts from 1 to 4 are decremented; 0 and any value of 5 or more are
                     ' written back unchanged. Example: 3 tries left is stored as 2.
-                    If oCurConf.curReminder.curTries > 0 And oCurConf.curReminder.curTries < 5 Then
+                    If oCurConf.curReminder.curTries > 0 And oCurConf.curReminder.curTries < curConf.Tries.Permanent Then
                         ReminderTA.updateReminder(oCurConf.curReminder.curTries - 1, oCurConf.curReminder.tryInterval, True, Date.Parse(oCurConf.curReminder.curReminderDate), True, Date.Parse(oCurConf.curReminder.curReminderTime))
                         rescheduleInterval(oCurConf.curReminder.tryInterval, False)
                     Else
@@ -149,7 +149,7 @@ Partial Public Class frmDirectReminder
                     Else
                         ' Same rule as the rescheduling branch: subtract one only below 5.
                         addValue = 0
-                        If oCurConf.curReminder.curTries < 5 Then
+                        If oCurConf.curReminder.curTries < curConf.Tries.Permanent Then
                             addValue = 1
                         End If
                         ReminderTA.updateReminder(oCurConf.curReminder.curTries - addValue, oCurConf.curReminder.tryInterval, True, Date.Parse(oCurConf.curReminder.curReminderDate), True, Date.Parse(oCurConf.curReminder.curReminderTime))
@@ -527,7 +527,7 @@ Partial Public Class frmDirectReminder
                 .laFecha = ReminderList.SelectedItems(0).SubItems(2).Text
                 .theTime = ReminderList.SelectedItems(0).SubItems(3).Text
                 oCurConf.selDate = Date.Parse(.laFecha)
-                Do While i <= 5
+                Do While i <= curConf.Tries.Permanent
                     ' Matches the shown enum name back to its value from 0 to 5. With no match,
                     ' theTries keeps its default.
                     If [Enum].GetName(GetType(curConf.Tries), i) = ReminderList.SelectedItems(0).SubItems(4).Text Then
@@ -538,7 +538,7 @@ Partial Public Class frmDirectReminder
                     End If
                 Loop
                 i = 0
-                Do While i <= 9
+                Do While i <= curConf.tryInterval.Yearly
                     ' Same lookup for tryInterval values 0 to 9.
                     If [Enum].GetName(GetType(curConf.tryInterval), i) = ReminderList.SelectedItems(0).SubItems(5).Text Then
                         .Intervals = i

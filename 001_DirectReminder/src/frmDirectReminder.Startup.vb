@@ -101,8 +101,7 @@ Partial Public Class frmDirectReminder
             BeginInvoke(New MethodInvoker(AddressOf interfaceView))
             changeLanguage()
 
-            Dim gDBREE As Boolean = initializeCons()
-            If gDBREE = False Then
+            If initializeCons() = False Then
                 MsgBox(oCurConf.programLanguage.curLanguage.dataConnection)
             End If
             ' Without telephony the rest of the program still starts.

@@ -369,7 +369,7 @@ Partial Public Class frmDirectReminder
                     ' Replaces the current reminder with a fresh one, so later events no longer
                     ' act on the rescheduled one.
                     oCurConf.curReminder = newReminder
-                    generalMessage(oCurConf.programLanguage.curLanguage.reschedReminder & CStr(5) & oCurConf.programLanguage.curLanguage.reschedMins, Nothing, 2000, False, True)
+                    generalMessage(oCurConf.programLanguage.curLanguage.reschedReminder & "5" & oCurConf.programLanguage.curLanguage.reschedMins, Nothing, 2000, False, True)
                 End If
             End If
         Catch ex As Exception
@@ -393,7 +393,7 @@ Partial Public Class frmDirectReminder
             stopPrompt()
             ' The key code is turned into a character and then parsed. A * or # is no digit, so
             ' it goes to the menu's unexpected-key branch.
-            selectMessage(If(Char.IsDigit(Chr(e.keyCode)), Integer.Parse(CStr(Chr(e.keyCode))), -1))
+            selectMessage(If(Char.IsDigit(Chr(e.keyCode)), Integer.Parse(Chr(e.keyCode)), -1))
         Catch ex As Exception
             If False Then
                 mDebug.WriteTest(ex.ToString, Application.ProductName, True)
@@ -438,7 +438,7 @@ Partial Public Class frmDirectReminder
                         If countDown Then
                             inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 1 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
-                            rescheduleInterval(0, False)
+                            rescheduleInterval(curConf.tryInterval.OneHour, False)
                             countDown = False
                             yes = False
                         Else
@@ -465,7 +465,7 @@ Partial Public Class frmDirectReminder
                         If countDown Then
                             inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 2 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
-                            rescheduleInterval(1, False)
+                            rescheduleInterval(curConf.tryInterval.TwoHours, False)
                             countDown = False
                             yes = False
                         Else
@@ -474,10 +474,10 @@ Partial Public Class frmDirectReminder
                         End If
                     Else
                         'yes is false
-                        rescheduleInterval(1, True)
+                        rescheduleInterval(curConf.autoInterval.Ten_Minutes, True)
                         ' The minutes announced here are fixed text and are not taken from
                         ' rescheduleInterval.
-                        generalMessage(oCurConf.programLanguage.curLanguage.reschedReminder & CStr(10) & oCurConf.programLanguage.curLanguage.reschedMins, Nothing, 2000, False, True)
+                        generalMessage(oCurConf.programLanguage.curLanguage.reschedReminder & "10" & oCurConf.programLanguage.curLanguage.reschedMins, Nothing, 2000, False, True)
                         inSpeech = oCurConf.programLanguage.curLanguage.goodBey
                         startPhoneThread()
                         countDown = False
@@ -489,7 +489,7 @@ Partial Public Class frmDirectReminder
                         If countDown Then
                             inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 3 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
-                            rescheduleInterval(2, False)
+                            rescheduleInterval(curConf.tryInterval.ThreeHours, False)
                             countDown = False
                             yes = False
                         Else
@@ -502,8 +502,8 @@ Partial Public Class frmDirectReminder
                         End If
                     Else
                         'yes is false
-                        rescheduleInterval(2, True)
-                        generalMessage(oCurConf.programLanguage.curLanguage.reschedReminder & CStr(15) & oCurConf.programLanguage.curLanguage.reschedMins, Nothing, 2000, False, True)
+                        rescheduleInterval(curConf.autoInterval.Fifteen_Minutes, True)
+                        generalMessage(oCurConf.programLanguage.curLanguage.reschedReminder & "15" & oCurConf.programLanguage.curLanguage.reschedMins, Nothing, 2000, False, True)
                         inSpeech = oCurConf.programLanguage.curLanguage.goodBey
                         startPhoneThread()
                         countDown = False
@@ -515,7 +515,7 @@ Partial Public Class frmDirectReminder
                         If countDown Then
                             inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 4 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
-                            rescheduleInterval(3, False)
+                            rescheduleInterval(curConf.tryInterval.FourHours, False)
                             countDown = False
                             yes = False
                         Else
@@ -527,8 +527,8 @@ Partial Public Class frmDirectReminder
                         End If
                     Else
                         'if yes is false
-                        rescheduleInterval(3, True)
-                        generalMessage(oCurConf.programLanguage.curLanguage.reschedReminder & CStr(30) & oCurConf.programLanguage.curLanguage.reschedMins, Nothing, 2000, False, True)
+                        rescheduleInterval(curConf.autoInterval.Half_Hour, True)
+                        generalMessage(oCurConf.programLanguage.curLanguage.reschedReminder & "30" & oCurConf.programLanguage.curLanguage.reschedMins, Nothing, 2000, False, True)
                         inSpeech = oCurConf.programLanguage.curLanguage.goodBey
                         startPhoneThread()
                         countDown = False
@@ -540,7 +540,7 @@ Partial Public Class frmDirectReminder
                         If countDown Then
                             inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & 5 & oCurConf.programLanguage.curLanguage.nextReminder2
                             startPhoneThread()
-                            rescheduleInterval(4, False)
+                            rescheduleInterval(curConf.tryInterval.FiveHours, False)
                             countDown = False
                             yes = False
                         Else
@@ -556,7 +556,7 @@ Partial Public Class frmDirectReminder
                         ' The spoken time is the current clock time.
                         inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & oCurConf.programLanguage.curLanguage.tomorrow & Now.ToShortTimeString
                         startPhoneThread()
-                        rescheduleInterval(6, False)
+                        rescheduleInterval(curConf.tryInterval.NextDay, False)
                         countDown = False
                         yes = False
                     End If
@@ -564,7 +564,7 @@ Partial Public Class frmDirectReminder
                     If countDown Then
                         inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & oCurConf.programLanguage.curLanguage.oneMoreWeek
                         startPhoneThread()
-                        rescheduleInterval(7, False)
+                        rescheduleInterval(curConf.tryInterval.Weekly, False)
                         countDown = False
                         yes = False
                     End If
@@ -572,7 +572,7 @@ Partial Public Class frmDirectReminder
                     If countDown Then
                         inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & oCurConf.programLanguage.curLanguage.oneMoreMonth
                         startPhoneThread()
-                        rescheduleInterval(8, False)
+                        rescheduleInterval(curConf.tryInterval.Monthly, False)
                         countDown = False
                         yes = False
                     End If
@@ -581,7 +581,7 @@ Partial Public Class frmDirectReminder
                         If countDown Then
                             inSpeech = oCurConf.programLanguage.curLanguage.nextReminder1 & oCurConf.programLanguage.curLanguage.oneMoreYear
                             startPhoneThread()
-                            rescheduleInterval(9, False)
+                            rescheduleInterval(curConf.tryInterval.Yearly, False)
                             countDown = False
                             yes = False
                         End If
