@@ -36,8 +36,7 @@ Partial Public Class MonthDays
             resetColor(27)
             ' Only drags carrying text get the Copy effect. Effect is not set here for anything
             ' else.
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -58,8 +57,7 @@ Partial Public Class MonthDays
     Private Sub lblDay29_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay29.DragEnter
         Try
             resetColor(28)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -80,8 +78,7 @@ Partial Public Class MonthDays
     Private Sub lblDay30_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay30.DragEnter
         Try
             resetColor(29)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -102,8 +99,7 @@ Partial Public Class MonthDays
     Private Sub lblDay31_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay31.DragEnter
         Try
             resetColor(30)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -124,8 +120,7 @@ Partial Public Class MonthDays
     Private Sub lblDay32_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay32.DragEnter
         Try
             resetColor(31)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -146,8 +141,7 @@ Partial Public Class MonthDays
     Private Sub lblDay33_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay33.DragEnter
         Try
             resetColor(32)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -168,8 +162,7 @@ Partial Public Class MonthDays
     Private Sub lblDay34_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay34.DragEnter
         Try
             resetColor(33)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -190,8 +183,7 @@ Partial Public Class MonthDays
     Private Sub lblDay35_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay35.DragEnter
         Try
             resetColor(34)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -212,8 +204,7 @@ Partial Public Class MonthDays
     Private Sub lblDay36_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay36.DragEnter
         Try
             resetColor(35)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -234,8 +225,7 @@ Partial Public Class MonthDays
     Private Sub lblDay37_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay37.DragEnter
         Try
             resetColor(36)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -256,8 +246,7 @@ Partial Public Class MonthDays
     Private Sub lblDay38_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay38.DragEnter
         Try
             resetColor(37)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -278,8 +267,7 @@ Partial Public Class MonthDays
     Private Sub lblDay39_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay39.DragEnter
         Try
             resetColor(38)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -300,8 +288,7 @@ Partial Public Class MonthDays
     Private Sub lblDay40_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay40.DragEnter
         Try
             resetColor(39)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -322,8 +309,7 @@ Partial Public Class MonthDays
     Private Sub lblDay41_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblDay41.DragEnter
         Try
             resetColor(40)
-            Dim bFlag As Boolean = e.Data.GetDataPresent(DataFormats.Text)
-            If bFlag Then
+            If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             End If
 
