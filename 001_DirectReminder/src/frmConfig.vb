@@ -371,8 +371,8 @@ Partial Public Class frmConfig
             If iVer > dVer Then
                 VRForm.generalMessage(inConf.programLanguage.curLanguage.foundVersion, Nothing, 2000, False, True)
                 If MsgBox(inConf.programLanguage.curLanguage.thereIsHigherVersion & curVersion(0) & "." & curVersion(1) & "." & curVersion(2) & inConf.programLanguage.curLanguage.wouldUpdate, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                    Dim ls As New frmProgress()
-                    ls.Show()
+                    Dim progressForm As New frmProgress()
+                    progressForm.Show()
                     Try
                         VRForm.StatusBar.Text = "Downloading update for Voice Edition"
                         If True Then
@@ -387,9 +387,9 @@ Partial Public Class frmConfig
                         regKey.Close()
                         VRForm.StatusBar.Text = Me.inConf.programLanguage.curLanguage.downloadDone
                         doUpdate()
-                        ls.Close()
+                        progressForm.Close()
                     Catch ex As Exception
-                        ls.Close()
+                        progressForm.Close()
                         VRForm.generalMessage(ex.Message, Nothing, 2000, False, True)
                     End Try
                 End If
@@ -526,18 +526,18 @@ Partial Public Class frmConfig
             Select Case inConf.curLanguage
                 Case language.Language.English
                     cbxUpdateInterval.DataSource = [Enum].GetNames(GetType(curConf.updateInterval))
-                    cbxUpdateInterval.SelectedIndex = Integer.Parse(CStr(inConf.selectedUpdate))
+                    cbxUpdateInterval.SelectedIndex = CInt(inConf.selectedUpdate)
                     cbxTimeInterval.DataSource = [Enum].GetNames(GetType(curConf.timeInterval))
-                    cbxTimeInterval.SelectedIndex = Integer.Parse(CStr(inConf.timeReminderInterval))
+                    cbxTimeInterval.SelectedIndex = CInt(inConf.timeReminderInterval)
                     cbxBackupInterval.DataSource = [Enum].GetNames(GetType(curConf.backupInterval))
-                    cbxBackupInterval.SelectedIndex = Integer.Parse(CStr(inConf.backupIntervalProperty))
+                    cbxBackupInterval.SelectedIndex = CInt(inConf.backupIntervalProperty)
                 Case language.Language.Español
                     cbxUpdateInterval.DataSource = [Enum].GetNames(GetType(language.updateInterval_Spa))
                     cbxUpdateInterval.SelectedIndex = CInt(inConf.selectedUpdate)
                     cbxTimeInterval.DataSource = [Enum].GetNames(GetType(language.timeInterval_Spa))
-                    cbxTimeInterval.SelectedIndex = Integer.Parse(CStr(inConf.timeReminderInterval))
+                    cbxTimeInterval.SelectedIndex = CInt(inConf.timeReminderInterval)
                     cbxBackupInterval.DataSource = [Enum].GetNames(GetType(language.backupInterval_Spa))
-                    cbxBackupInterval.SelectedIndex = Integer.Parse(CStr(inConf.backupIntervalProperty))
+                    cbxBackupInterval.SelectedIndex = CInt(inConf.backupIntervalProperty)
             End Select
         Catch ex As Exception
         End Try

@@ -100,8 +100,8 @@ Public Class frmEditReminder
             ' the tries and interval defaults below are skipped.
             Me.cbxReminderType.SelectedIndex = aCurconf.selectedReminderIndex
             ' Index 2 is saved as 3, because the save code adds 1.
-            Me.cbxTries.SelectedIndex = 2
-            cbxInterval.SelectedIndex = 2
+            Me.cbxTries.SelectedIndex = curConf.Tries.Three
+            cbxInterval.SelectedIndex = curConf.tryInterval.ThreeHours
 
         Catch ex As Exception
             If mDevMode Then
