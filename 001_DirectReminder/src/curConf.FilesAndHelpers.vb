@@ -207,7 +207,7 @@ Partial Public Class curConf
             Dim ky As RegistryKey = Nothing
             If m_accessChecked = False Then
                 m_accessChecked = True
-                Dim index As Int32 = 10, accessPath As String = Nothing, FAttrb As FileAttributes = Nothing
+                Dim index As Int32 = 10, accessPath As String = Nothing
 
                 Try
                     Do While accessPath = Nothing And index < 13

@@ -401,10 +401,9 @@ Partial Public Class curConf
                 objRegkey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
                 objRegkey.CreateSubKey(getCorpAppName & "\Settings\Reminders")
                 objRegkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & getCorpAppName & "\Settings\Reminders", True)
-                ' CStr on an enum yields its underlying number as text, and Integer.Parse turns it
-                ' back into that number. The language is therefore stored as a DWORD, not as its
-                ' name. For example, a member whose value is 2 becomes "2", then 2.
-                objRegkey.SetValue("language", Integer.Parse(CStr(m_language)))
+                ' CInt gives the enum's underlying number, so the language is stored as a DWORD,
+                ' not as its name. For example, a member whose value is 2 is stored as 2.
+                objRegkey.SetValue("language", CInt(m_language))
                 objRegkey.Close()
             Catch ex As Exception
                 If objRegkey IsNot Nothing Then objRegkey.Close()
@@ -503,10 +502,9 @@ Partial Public Class curConf
                 objRegkey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
                 objRegkey.CreateSubKey(getCorpAppName & "\Settings\Backup")
                 objRegkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & getCorpAppName & "\Settings\Backup", True)
-                ' Same enum-to-number round trip as the language. The interval is stored as its
-                ' underlying integer, so renaming members keeps stored values valid but
-                ' renumbering them does not.
-                objRegkey.SetValue("backupInterval", Integer.Parse(CStr(m_backupInterval)))
+                ' As with the language, the interval is stored as its underlying integer, so
+                ' renaming members keeps stored values valid but renumbering them does not.
+                objRegkey.SetValue("backupInterval", CInt(m_backupInterval))
                 objRegkey.Close()
             Catch ex As Exception
                 If objRegkey IsNot Nothing Then objRegkey.Close()

@@ -180,7 +180,7 @@ Partial Public Class curConf
                 regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
                 regKey.CreateSubKey(getCorpAppName + "\Program")
                 regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" + getCorpAppName + "\Program", True)
-                regKey.SetValue("selectedUpdate", Integer.Parse(m_selectedUpdate))
+                regKey.SetValue("selectedUpdate", CInt(m_selectedUpdate))
                 regKey.Close()
             Catch ex As Exception
                 If regKey IsNot Nothing Then regKey.Close()
@@ -312,7 +312,7 @@ Partial Public Class curConf
                 regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
                 regKey.CreateSubKey(getCorpAppName + "\Settings\General")
                 regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" + getCorpAppName + "\Settings\General", True)
-                regKey.SetValue("timeReminderInterval", Integer.Parse(m_timeReminderInterval))
+                regKey.SetValue("timeReminderInterval", CInt(m_timeReminderInterval))
                 regKey.Close()
             Catch ex As Exception
                 If regKey IsNot Nothing Then regKey.Close()
@@ -430,8 +430,7 @@ Partial Public Class curConf
                 ' The catch swallows that, so nothing is registered and no error reaches the
                 ' caller.
                 regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-                Dim addRegister As Boolean = value
-                If addRegister Then
+                If value Then
                     ' curDirectory must be set before this and must have no trailing backslash,
                     ' since one is added here. For example, "C:\Apps" gives
                     ' "C:\Apps\DirectReminder.exe".
@@ -578,7 +577,7 @@ Partial Public Class curConf
     Public Shared mDebug As debug
 
     ''' <summary>
-    ''' The key under HKEY_LOCAL_MACHINE\SOFTWARE that holds every setting, the same as part 003's.
+    ''' The key under HKEY_LOCAL_MACHINE\SOFTWARE that holds every setting, the same as licenseReader's.
     ''' </summary>
     Public Shared ReadOnly Property getCorpAppName() As String
         Get
