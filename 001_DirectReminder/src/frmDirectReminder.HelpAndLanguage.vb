@@ -186,7 +186,7 @@ Partial Public Class frmDirectReminder
             DeleteReminderToolStripMenuItem.Text = oCurConf.programLanguage.curLanguage.mnuDelete
             PlayReminderToolStripMenuItem1.Text = oCurConf.programLanguage.curLanguage.mnuPlayReminder
             PlayOnPhoneToolStripMenuItem1.Text = oCurConf.programLanguage.curLanguage.mnuPlayonPhone
-            TestNotifyToolStripMenuItem.Text = oCurConf.programLanguage.curLanguage.mnuProgram
+            ProgramToolStripMenuItem.Text = oCurConf.programLanguage.curLanguage.mnuProgram
             OptionsToolStripMenuItem.Text = oCurConf.programLanguage.curLanguage.mnuOptions
             DefaultOptionsToolStripMenuItem.Text = oCurConf.programLanguage.curLanguage.mnuDefaultOptions
             DBBackupToolStripMenuItem.Text = oCurConf.programLanguage.curLanguage.mnuDBBackups

@@ -56,7 +56,7 @@ Partial Public Class frmDirectReminder
         Me.PlayReminderToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.PlayOnPhoneToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuStrip = New System.Windows.Forms.MenuStrip()
-        Me.TestNotifyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ProgramToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SwitchModesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DefaultOptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -415,19 +415,19 @@ Partial Public Class frmDirectReminder
         '
         'MenuStrip
         '
-        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TestNotifyToolStripMenuItem, Me.EditToolStripMenuItem, Me.RemindersToolStripMenuItem1, Me.HelpToolStripMenuItem})
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ProgramToolStripMenuItem, Me.EditToolStripMenuItem, Me.RemindersToolStripMenuItem1, Me.HelpToolStripMenuItem})
         Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip.Name = "MenuStrip"
         Me.MenuStrip.Size = New System.Drawing.Size(882, 24)
         Me.MenuStrip.TabIndex = 4
         Me.MenuStrip.Text = "MenuStrip"
         '
-        'TestNotifyToolStripMenuItem
+        'ProgramToolStripMenuItem
         '
-        Me.TestNotifyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SwitchModesToolStripMenuItem, Me.OptionsToolStripMenuItem, Me.DefaultOptionsToolStripMenuItem, Me.ToolStripMenuItem4, Me.DBReloadToolStripMenuItem, Me.DBBackupToolStripMenuItem, Me.DBCompactToolStripMenuItem, Me.DBRestoreToolStripMenuItem, Me.ToolStripMenuItem3, Me.ExitToolStripMenuItem1})
-        Me.TestNotifyToolStripMenuItem.Name = "TestNotifyToolStripMenuItem"
-        Me.TestNotifyToolStripMenuItem.Size = New System.Drawing.Size(59, 20)
-        Me.TestNotifyToolStripMenuItem.Text = "&Program"
+        Me.ProgramToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SwitchModesToolStripMenuItem, Me.OptionsToolStripMenuItem, Me.DefaultOptionsToolStripMenuItem, Me.ToolStripMenuItem4, Me.DBReloadToolStripMenuItem, Me.DBBackupToolStripMenuItem, Me.DBCompactToolStripMenuItem, Me.DBRestoreToolStripMenuItem, Me.ToolStripMenuItem3, Me.ExitToolStripMenuItem1})
+        Me.ProgramToolStripMenuItem.Name = "ProgramToolStripMenuItem"
+        Me.ProgramToolStripMenuItem.Size = New System.Drawing.Size(59, 20)
+        Me.ProgramToolStripMenuItem.Text = "&Program"
         '
         'SwitchModesToolStripMenuItem
         '

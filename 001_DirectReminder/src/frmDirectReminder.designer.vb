@@ -10,7 +10,7 @@ Partial Class frmDirectReminder
     Friend WithEvents listMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents AddNewReminderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TestNotifyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgramToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VRTimer As System.Windows.Forms.Timer
     Friend WithEvents MainContainer As System.Windows.Forms.SplitContainer
     Friend WithEvents reminderBox As System.Windows.Forms.GroupBox
