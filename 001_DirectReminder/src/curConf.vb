@@ -577,7 +577,8 @@ Partial Public Class curConf
     Public Shared mDebug As debug
 
     ''' <summary>
-    ''' The key under HKEY_LOCAL_MACHINE\SOFTWARE that holds every setting, the same as licenseReader's.
+    ''' The key under HKEY_LOCAL_MACHINE\SOFTWARE that holds every setting, the same as
+    ''' licenseReader's.
     ''' </summary>
     Public Shared ReadOnly Property getCorpAppName() As String
         Get
